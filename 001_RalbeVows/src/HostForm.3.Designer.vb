@@ -1,0 +1,61 @@
+Partial NotInheritable Class HostForm
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Friend WithEvents _browseButton As System.Windows.Forms.Button
+	Friend WithEvents _testConnectionButton As System.Windows.Forms.Button
+	Friend WithEvents _usernameTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _passwordTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _usernameLabel As System.Windows.Forms.Label
+	Friend WithEvents _passwordLabel As System.Windows.Forms.Label
+	Friend WithEvents _pathLabel As System.Windows.Forms.Label
+	Friend WithEvents _mainTabControl As System.Windows.Forms.TabControl
+	Friend WithEvents _generalTabPage As System.Windows.Forms.TabPage
+	Friend WithEvents _invoiceTabPage As System.Windows.Forms.TabPage
+	Friend WithEvents _logoPictureBox As System.Windows.Forms.PictureBox
+	Friend WithEvents _versionLabel As System.Windows.Forms.Label
+	Friend WithEvents _proxyEnabledRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _proxyDisabledRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _scheduleEnabledCheckBox As System.Windows.Forms.CheckBox
+	Friend WithEvents _scheduleIntervalNumericUpDown As System.Windows.Forms.NumericUpDown
+	Friend WithEvents _scheduleIntervalLabel As System.Windows.Forms.Label
+	Friend WithEvents _scheduleUnitLabel As System.Windows.Forms.Label
+	Friend WithEvents _scheduleTabPage As System.Windows.Forms.TabPage
+	Friend WithEvents _dataPathLabel As System.Windows.Forms.Label
+	Friend WithEvents _dataPathBrowseButton As System.Windows.Forms.Button
+	Friend WithEvents _userLabel As System.Windows.Forms.Label
+	Friend WithEvents _passwordBrowseButton As System.Windows.Forms.Button
+	Friend WithEvents _numberingTabPage As System.Windows.Forms.TabPage
+	Friend WithEvents _numberingAutoRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _numberingManualRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _numberingLabel As System.Windows.Forms.Label
+	Friend WithEvents _numberingPrefixRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _numberingSuffixRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _numberingSampleLabel As System.Windows.Forms.Label
+	Friend WithEvents _stockLevelsPanel As System.Windows.Forms.Panel
+	Friend WithEvents _multiLocationCheckBox As System.Windows.Forms.CheckBox
+	Friend WithEvents _stockLocationComboBox As System.Windows.Forms.ComboBox
+	Friend WithEvents _stockLocationLabel As System.Windows.Forms.Label
+	Friend WithEvents _stockItemTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _stockBrowseButton As System.Windows.Forms.Button
+	Friend WithEvents _stockResetButton As System.Windows.Forms.Button
+	Friend WithEvents _stockLabelOne As System.Windows.Forms.Label
+	Friend WithEvents _stockLabelTwo As System.Windows.Forms.Label
+	Friend WithEvents _stockLabelThree As System.Windows.Forms.Label
+	Friend WithEvents _stockCodeTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _stockCodeButton As System.Windows.Forms.Button
+	Friend WithEvents _stockCodeLabel As System.Windows.Forms.Label
+	Friend WithEvents _stockUnitComboBox As System.Windows.Forms.ComboBox
+	Friend WithEvents _stockNameTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _stockNameLabel As System.Windows.Forms.Label
+	Friend WithEvents _stockDescriptionTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _stockDescriptionLabel As System.Windows.Forms.Label
+	Friend WithEvents _stockNoteLabel As System.Windows.Forms.Label
+	Friend WithEvents _stockNoteButton As System.Windows.Forms.Button
+	Friend WithEvents _customerPanel As System.Windows.Forms.Panel
+	Friend WithEvents _customerOptionOneRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _customerOptionTwoRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _customerOptionThreeRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _customerSearchButton As System.Windows.Forms.Button
+	Friend WithEvents _customerNameLabel As System.Windows.Forms.Label
+#End Region
+End Class

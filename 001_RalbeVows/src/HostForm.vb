@@ -1,0 +1,689 @@
+Imports System.Data.Odbc
+
+Partial Public NotInheritable Class HostForm
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetTitleLabel() As System.Windows.Forms.Label
+        Return _customerCodeLabel
+    End Function
+
+    ''' <summary>
+    ''' Synchronized locks on this form instance for each setter call. The getters take no lock, so
+    ''' a read can run while a set is in progress.
+    ''' </summary>
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetTitleLabel(value As System.Windows.Forms.Label)
+        _customerCodeLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetProtocolComboBox() As System.Windows.Forms.ComboBox
+        Return _customerCodeComboBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetProtocolComboBox(value As System.Windows.Forms.ComboBox)
+        _customerCodeComboBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetGeneralTab() As System.Windows.Forms.TabPage
+        Return _customerTabPage
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetGeneralTab(value As System.Windows.Forms.TabPage)
+        _customerTabPage = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetShowInactiveCheckBox() As System.Windows.Forms.CheckBox
+        Return _customerHoldCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetShowInactiveCheckBox(value As System.Windows.Forms.CheckBox)
+        ' A fresh delegate can remove the one added earlier because delegate equality compares
+        ' target and method, not instance. Removing from the old checkbox before assigning keeps a
+        ' replaced control from still calling OnSalesPersonToggled. It also keeps a re-assigned
+        ' control at one subscription.
+        Dim handler As New System.EventHandler(AddressOf OnSalesPersonToggled)
+        If _customerHoldCheckBox IsNot Nothing Then
+            ' Skipped on the first assignment, when no control has been set yet.
+            RemoveHandler _customerHoldCheckBox.CheckedChanged, handler
+        End If
+        _customerHoldCheckBox = value
+        ' Passing Nothing detaches the old control and leaves no handler attached.
+        If _customerHoldCheckBox IsNot Nothing Then
+            AddHandler _customerHoldCheckBox.CheckedChanged, handler
+        End If
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetEnableOnlineCheckBox() As System.Windows.Forms.CheckBox
+        Return _customerActiveCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetEnableOnlineCheckBox(value As System.Windows.Forms.CheckBox)
+        _customerActiveCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetBankAccountComboBox() As System.Windows.Forms.ComboBox
+        Return _bankAccountComboBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetBankAccountComboBox(value As System.Windows.Forms.ComboBox)
+        _bankAccountComboBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetBankAccountLabel() As System.Windows.Forms.Label
+        Return _bankAccountLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetBankAccountLabel(value As System.Windows.Forms.Label)
+        _bankAccountLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetCardTypeComboBox() As System.Windows.Forms.ComboBox
+        Return _cardTypeComboBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetCardTypeComboBox(value As System.Windows.Forms.ComboBox)
+        _cardTypeComboBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetCardTypeLabel() As System.Windows.Forms.Label
+        Return _cardTypeLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetCardTypeLabel(value As System.Windows.Forms.Label)
+        _cardTypeLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetReferenceLabel() As System.Windows.Forms.Label
+        Return _customerNoteLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetReferenceLabel(value As System.Windows.Forms.Label)
+        _customerNoteLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetReferenceTextBox() As System.Windows.Forms.TextBox
+        Return _customerNoteTextBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetReferenceTextBox(value As System.Windows.Forms.TextBox)
+        _customerNoteTextBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetSurchargeCheckBox() As System.Windows.Forms.CheckBox
+        Return _customerTaxCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetSurchargeCheckBox(value As System.Windows.Forms.CheckBox)
+        _customerTaxCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetRoundingCheckBox() As System.Windows.Forms.CheckBox
+        Return _customerCreditCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetRoundingCheckBox(value As System.Windows.Forms.CheckBox)
+        _customerCreditCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetSurchargeLabel() As System.Windows.Forms.Label
+        Return _customerCreditLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetSurchargeLabel(value As System.Windows.Forms.Label)
+        _customerCreditLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetSurchargePanel() As System.Windows.Forms.Panel
+        Return _jobPanel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetSurchargePanel(value As System.Windows.Forms.Panel)
+        _jobPanel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetRateLabel() As System.Windows.Forms.Label
+        Return _jobNameLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetRateLabel(value As System.Windows.Forms.Label)
+        _jobNameLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetMinimumLabel() As System.Windows.Forms.Label
+        Return _jobCodeLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetMinimumLabel(value As System.Windows.Forms.Label)
+        _jobCodeLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetMaximumLabel() As System.Windows.Forms.Label
+        Return _jobStatusLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetMaximumLabel(value As System.Windows.Forms.Label)
+        _jobStatusLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetRateNumeric() As System.Windows.Forms.NumericUpDown
+        Return _jobIdNumericUpDown
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetRateNumeric(value As System.Windows.Forms.NumericUpDown)
+        _jobIdNumericUpDown = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetMinimumNumeric() As System.Windows.Forms.NumericUpDown
+        Return _jobPriceNumericUpDown
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetMinimumNumeric(value As System.Windows.Forms.NumericUpDown)
+        _jobPriceNumericUpDown = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetMaximumNumeric() As System.Windows.Forms.NumericUpDown
+        Return _jobQuantityNumericUpDown
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetMaximumNumeric(value As System.Windows.Forms.NumericUpDown)
+        _jobQuantityNumericUpDown = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetFeeLabel() As System.Windows.Forms.Label
+        Return _feeLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetFeeLabel(value As System.Windows.Forms.Label)
+        _feeLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetFeeCheckBox() As System.Windows.Forms.CheckBox
+        Return _feeCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetFeeCheckBox(value As System.Windows.Forms.CheckBox)
+        ' Same detach-then-attach pattern as the other event-wired setters, here for
+        ' OnCustomerStatusToggled. A swapped-in checkbox must not leave the old one subscribed.
+        Dim handler As New System.EventHandler(AddressOf OnCustomerStatusToggled)
+        If _feeCheckBox IsNot Nothing Then
+            RemoveHandler _feeCheckBox.CheckedChanged, handler
+        End If
+        _feeCheckBox = value
+        If _feeCheckBox IsNot Nothing Then
+            AddHandler _feeCheckBox.CheckedChanged, handler
+        End If
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetFeePanel() As System.Windows.Forms.Panel
+        Return _feePanel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetFeePanel(value As System.Windows.Forms.Panel)
+        _feePanel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetFlatFeeRadio() As System.Windows.Forms.RadioButton
+        Return _flatFeeRadio
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetFlatFeeRadio(value As System.Windows.Forms.RadioButton)
+        _flatFeeRadio = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetPercentFeeRadio() As System.Windows.Forms.RadioButton
+        Return _jobOptionTwoRadioButton
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetPercentFeeRadio(value As System.Windows.Forms.RadioButton)
+        _jobOptionTwoRadioButton = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetPercentLabel() As System.Windows.Forms.Label
+        Return _jobOptionLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetPercentLabel(value As System.Windows.Forms.Label)
+        _jobOptionLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetPercentPanel() As System.Windows.Forms.Panel
+        Return _percentPanel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetPercentPanel(value As System.Windows.Forms.Panel)
+        _percentPanel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetPercentNumeric() As System.Windows.Forms.NumericUpDown
+        Return _percentNumeric
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetPercentNumeric(value As System.Windows.Forms.NumericUpDown)
+        _percentNumeric = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetCreditLabel() As System.Windows.Forms.Label
+        Return _creditLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetCreditLabel(value As System.Windows.Forms.Label)
+        _creditLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetCreditRadio() As System.Windows.Forms.RadioButton
+        Return _creditRadio
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetCreditRadio(value As System.Windows.Forms.RadioButton)
+        ' The credit and debit radios share OnRoundingToggled. If both sit in the same container,
+        ' switching between them raises CheckedChanged on each, so the handler runs twice per
+        ' switch: once for the button that clears and once for the one that sets.
+        Dim handler As New System.EventHandler(AddressOf OnRoundingToggled)
+        If _creditRadio IsNot Nothing Then
+            RemoveHandler _creditRadio.CheckedChanged, handler
+        End If
+        _creditRadio = value
+        If _creditRadio IsNot Nothing Then
+            AddHandler _creditRadio.CheckedChanged, handler
+        End If
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetDebitRadio() As System.Windows.Forms.RadioButton
+        Return _debitRadio
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetDebitRadio(value As System.Windows.Forms.RadioButton)
+        ' Must use the same handler as the credit radio so both sides of the choice reach
+        ' OnRoundingToggled. Keep the two setters in step if the handler changes.
+        Dim handler As New System.EventHandler(AddressOf OnRoundingToggled)
+        If _debitRadio IsNot Nothing Then
+            RemoveHandler _debitRadio.CheckedChanged, handler
+        End If
+        _debitRadio = value
+        If _debitRadio IsNot Nothing Then
+            AddHandler _debitRadio.CheckedChanged, handler
+        End If
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetDebitLabel() As System.Windows.Forms.Label
+        Return _debitLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetDebitLabel(value As System.Windows.Forms.Label)
+        _debitLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetDebitPanel() As System.Windows.Forms.Panel
+        Return _debitPanel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetDebitPanel(value As System.Windows.Forms.Panel)
+        _debitPanel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetLogoPictureBox() As System.Windows.Forms.PictureBox
+        Return _logoPictureBox2
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetLogoPictureBox(value As System.Windows.Forms.PictureBox)
+        _logoPictureBox2 = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetHelpPictureBox() As System.Windows.Forms.PictureBox
+        Return _helpPictureBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetHelpPictureBox(value As System.Windows.Forms.PictureBox)
+        _helpPictureBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetOptionsPanel() As System.Windows.Forms.Panel
+        Return _optionsPanel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetOptionsPanel(value As System.Windows.Forms.Panel)
+        _optionsPanel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetManualRadio() As System.Windows.Forms.RadioButton
+        Return _manualRadio
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetManualRadio(value As System.Windows.Forms.RadioButton)
+        _manualRadio = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetAutomaticRadio() As System.Windows.Forms.RadioButton
+        Return _automaticRadio
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetAutomaticRadio(value As System.Windows.Forms.RadioButton)
+        _automaticRadio = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetTestModeCheckBox() As System.Windows.Forms.CheckBox
+        Return _salesCheckBoxOne
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetTestModeCheckBox(value As System.Windows.Forms.CheckBox)
+        _salesCheckBoxOne = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetExportCheckBox() As System.Windows.Forms.CheckBox
+        Return _exportCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetExportCheckBox(value As System.Windows.Forms.CheckBox)
+        _exportCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetArchiveCheckBox() As System.Windows.Forms.CheckBox
+        Return _archiveCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetArchiveCheckBox(value As System.Windows.Forms.CheckBox)
+        ' Only this checkbox in the options group is wired to an event. The other option
+        ' checkboxes are read without notification.
+        Dim handler As New System.EventHandler(AddressOf OnJobCommentsToggled)
+        If _archiveCheckBox IsNot Nothing Then
+            RemoveHandler _archiveCheckBox.CheckedChanged, handler
+        End If
+        _archiveCheckBox = value
+        If _archiveCheckBox IsNot Nothing Then
+            AddHandler _archiveCheckBox.CheckedChanged, handler
+        End If
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetPrintCheckBox() As System.Windows.Forms.CheckBox
+        Return _printCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetPrintCheckBox(value As System.Windows.Forms.CheckBox)
+        _printCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetEmailCheckBox() As System.Windows.Forms.CheckBox
+        Return _emailCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetEmailCheckBox(value As System.Windows.Forms.CheckBox)
+        _emailCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetNotifyCheckBox() As System.Windows.Forms.CheckBox
+        Return _notifyCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetNotifyCheckBox(value As System.Windows.Forms.CheckBox)
+        _notifyCheckBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetPaymentTypeComboBox() As System.Windows.Forms.ComboBox
+        Return _paymentTypeComboBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetPaymentTypeComboBox(value As System.Windows.Forms.ComboBox)
+        _paymentTypeComboBox = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetAccountLabel() As System.Windows.Forms.Label
+        Return _accountLabel
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetAccountLabel(value As System.Windows.Forms.Label)
+        _accountLabel = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetStartDatePicker() As System.Windows.Forms.DateTimePicker
+        Return _startDatePicker
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetStartDatePicker(value As System.Windows.Forms.DateTimePicker)
+        _startDatePicker = value
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Function GetActiveCheckBox() As System.Windows.Forms.CheckBox
+        Return _activeCheckBox
+    End Function
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Friend Sub SetActiveCheckBox(value As System.Windows.Forms.CheckBox)
+        ' Detach-then-attach as above, so only the current checkbox raises OnUploadDateToggled.
+        Dim handler As New System.EventHandler(AddressOf OnUploadDateToggled)
+        If _activeCheckBox IsNot Nothing Then
+            RemoveHandler _activeCheckBox.CheckedChanged, handler
+        End If
+        _activeCheckBox = value
+        If _activeCheckBox IsNot Nothing Then
+            AddHandler _activeCheckBox.CheckedChanged, handler
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Fills the payment-account list from the open company file, then selects either the saved
+    ''' account or the first entry. It requires the shared connection to have a file open;
+    ''' TryApplyProtocol opens one before calling this and closes it afterwards.
+    ''' </summary>
+    Private Sub LoadPaymentAccounts()
+
+        ' The command runs on the shared connection owned by ConnectionProvider. This method never
+        ' opens or closes that connection itself.
+        Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.Con.CreateCommand
+        ' The query text is resolved at runtime. The column names read in the loop below must be
+        ' among the columns this query returns, or the reader lookup fails.
+        cmd.CommandText = StringDecoder.ResolveString(-86026665)
+        ' If the query fails, the exception leaves here before the list is cleared, so the
+        ' previous items stay in place.
+        Dim reader As OdbcDataReader = cmd.ExecuteReader
+
+        ' The list is cleared only after the query succeeds, so reloading after a file switch
+        ' replaces entries instead of appending duplicates. Clearing also resets SelectedIndex to
+        ' -1, which the fallback below depends on.
+        GetComboBox1().Items.Clear()
+
+        While reader.Read
+            ' One item per returned row. Duplicate rows become duplicate items; nothing here
+            ' filters them.
+            Dim cashAccount As New LabelItem
+
+            ' Code keeps the bare column value so the saved setting can be matched against it. The
+            ' display text is built separately on the next line.
+            cashAccount.Code = reader(StringDecoder.ResolveString(-86030032))
+            ' The description is the same code column, then a separator string, then a second
+            ' column. Renaming or removing either column breaks this line.
+            cashAccount.Description = reader(StringDecoder.ResolveString(-86030032)) & StringDecoder.ResolveString(-86044248) & reader(StringDecoder.ResolveString(-86030044))
+            GetComboBox1().Items.Add(cashAccount)
+        End While
+
+        ' The reader is closed before the command is disposed and before anything else runs on the
+        ' shared connection. The caller closes the file right after this method returns.
+        reader.Close()
+        cmd.Dispose()
+
+        ' An empty saved account number skips the lookup, so a first run falls through to the
+        ' default selection below.
+        If AppSettingsAccess.GetSettings().PaymentAccountNumber <> String.Empty Then
+            ' Whatever this call selects, the check below still covers the case where nothing was
+            ' selected. That happens when the saved account is not in the file just loaded, or
+            ' when the lookup was skipped.
+            AppHelpers.SelectComboItem(GetComboBox1(), AppSettingsAccess.GetSettings().PaymentAccountNumber)
+        End If
+
+        ' -1 means neither the saved account nor any earlier selection survived the clear above.
+        If GetComboBox1().SelectedIndex = -1 Then
+            ' This requires at least one account to have been read. On an empty list, setting
+            ' SelectedIndex to 0 raises ArgumentOutOfRangeException.
+            GetComboBox1().SelectedIndex = 0
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens the company file named in the second combo using the protocol from the settings, loads
+    ''' the payment accounts, and closes the file again. It returns True only when the file opened.
+    ''' Otherwise it returns the default False and leaves the account list as it was.
+    ''' </summary>
+    Private Function TryApplyProtocol() As Boolean
+
+        ' The file is opened only for the duration of the account load, so no connection stays
+        ' open while the settings window sits idle.
+        If AppHelpers.ConnectionProvider.SelectFile(GetComboBox2().Text, AppSettingsAccess.GetSettings().MYOB_Protocol, False) = True Then
+            ' Loading must happen between SelectFile and CloseFile because LoadPaymentAccounts
+            ' runs on the connection that SelectFile opens.
+            LoadPaymentAccounts()
+            ' CloseFile is reached only on the success path. When SelectFile returns anything
+            ' other than True, nothing here closes a file.
+            AppHelpers.ConnectionProvider.CloseFile()
+            ' Setting the function name as the return value leaves False in place on every path
+            ' that does not reach this line.
+            TryApplyProtocol = True
+        End If
+
+    End Function
+
+End Class
