@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.frmInstaller
+            Me.MainForm = Global.RalbeVo.ws.SyncForm
         End Sub
     End Class
 End Namespace
