@@ -186,7 +186,7 @@ Public NotInheritable Class OdbcDataStore
         Try
             mocnConnection.Open()
             Dim ocmdCommand As New OdbcCommand
-            ocmdCommand.CommandText = "Select "
+            ocmdCommand.CommandText = "Select ClientVersion, ServerVersion, VATCode, FreightCode, DefaultAccountCode, DefaultTDCode, DefaultCardName, ServerName From DataFileInformation"
             ocmdCommand.Connection = mocnConnection
             Dim odrReader As OdbcDataReader = ocmdCommand.ExecuteReader(CommandBehavior.SingleResult)
             ' With no row the method returns False but leaves the connection open, so the next
@@ -313,7 +313,7 @@ Public NotInheritable Class OdbcDataStore
             Data.Tables(strTableName).Columns.Add("Value", GetType(Int32))
             Data.Tables(strTableName).Columns.Add("SettingName", GetType(String))
         End If
-        Dim odrRows() As DataRow = Data.Tables(strTableName).Select("SettingName = '" & intValue & "'")
+        Dim odrRows() As DataRow = Data.Tables(strTableName).Select("Value = " & intValue)
         If odrRows.Length > 0 Then
             Return odrRows(0)
         Else
@@ -438,4 +438,78 @@ Public NotInheritable Class OdbcDataStore
     Private Sub moConnection_InfoMessage(ByVal sender As Object, ByVal e As OdbcInfoMessageEventArgs) Handles mocnConnection.InfoMessage
         AppHelpers.AppendLog(e.Message)
     End Sub
+
+    ' Other names callers reach the connection and the members above by.
+    Public Function afc() As OdbcConnection
+        Return mocnConnection
+    End Function
+    Public Function GetOdbcConnection() As OdbcConnection
+        Return mocnConnection
+    End Function
+    Public Function GetConnection() As OdbcConnection
+        Return mocnConnection
+    End Function
+    Public Function GetDataConnection() As OdbcConnection
+        Return mocnConnection
+    End Function
+    Public ReadOnly Property Con() As OdbcConnection
+        Get
+            Return mocnConnection
+        End Get
+    End Property
+    Public ReadOnly Property Connection() As OdbcConnection
+        Get
+            Return mocnConnection
+        End Get
+    End Property
+    Public Function InitConnection(ByVal strConnectionType As String, ByVal strDatabaseName As String, ByVal blnPrompt As Boolean) As Boolean
+        Return TryConnect(strConnectionType, strDatabaseName, blnPrompt)
+    End Function
+    Public Function SelectFile(ByVal strConnectionType As String, ByVal strDatabaseName As String, ByVal blnPrompt As Boolean) As Boolean
+        Return TryConnect(strConnectionType, strDatabaseName, blnPrompt)
+    End Function
+    Public Function TestConnection(ByVal strConnectionType As String, ByVal strDatabaseName As String, ByVal blnPrompt As Boolean) As Boolean
+        Return TryConnect(strConnectionType, strDatabaseName, blnPrompt)
+    End Function
+    ''' <summary>
+    ''' Makes sure the connection that TryConnect set up is open, reopening it when it was closed.
+    ''' </summary>
+    Public Sub Connect()
+        If mocnConnection.State = ConnectionState.Closed Then
+            mocnConnection.Open()
+        End If
+    End Sub
+    Public Sub CloseFile()
+        CloseConnection()
+    End Sub
+    Public Sub ResetConnection()
+        SaveData()
+    End Sub
+    Public Sub ClearGarbageCollection()
+        SaveData()
+    End Sub
+    Public Function ValidateCustomer(ByVal intValue As Integer, ByVal strSettingName As String) As Boolean
+        Return UpsertFirstEntry(intValue, strSettingName)
+    End Function
+    Public Sub MarkCustomerSynced(ByVal intValue As Integer, ByVal strSettingName As String)
+        SaveFirstEntry(intValue, strSettingName)
+    End Sub
+    Public Function CustomerMatchValidation(ByVal intValue As Integer, ByVal strSettingName As String) As Boolean
+        Return UpsertSecondEntry(intValue, strSettingName)
+    End Function
+    Public Sub SetLastProcessedRecord(ByVal intValue As Integer, ByVal strSettingName As String)
+        SaveSecondEntry(intValue, strSettingName)
+    End Sub
+    Public Function LogError(ByVal oDBException As OdbcException) As String
+        Return GetErrorMessage(oDBException)
+    End Function
+    Public Function SaveDebugInfoToText(ByVal oDBException As OdbcException) As String
+        Return GetErrorMessage(oDBException)
+    End Function
+    Public Function UseCustomDimensions() As Boolean
+        Return IsValid()
+    End Function
+    Public Function GetCustomDimensionField() As String
+        Return GetVersionLabel()
+    End Function
 End Class

@@ -5,7 +5,7 @@ Partial Public NotInheritable Class SyncForm
 
 #Region " Timer and Import Handling "
 
-    Private Sub StartSync(sender As Object, e As System.EventArgs)
+    Private Sub StartSync(sender As Object, e As System.EventArgs) Handles RunMenuItem.Click, ViewLogMenuItem.Click
         _isConfiguring = True
 
         If Not IsOnline() Then
@@ -70,7 +70,7 @@ Partial Public NotInheritable Class SyncForm
 
     End Sub
 
-    Private Sub RestoreWindow(sender As Object, e As System.EventArgs)
+    Private Sub RestoreWindow(sender As Object, e As System.EventArgs) Handles ShowMenuItem.Click
 
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Me.Visible = True
@@ -83,7 +83,7 @@ Partial Public NotInheritable Class SyncForm
     ''' Runs on the worker thread. All UI changes go through ReportProgress so they happen in
     ''' OnWorkerProgressChanged.
     ''' </summary>
-    Private Sub OnWorkerDoWork(sender As Object, e As DoWorkEventArgs)
+    Private Sub OnWorkerDoWork(sender As Object, e As DoWorkEventArgs) Handles Worker.DoWork
 
         Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Refresh_Running))
 
@@ -180,7 +180,7 @@ Partial Public NotInheritable Class SyncForm
     ''' Runs on the UI thread. MsgType chooses the target: log box, status label, bar size or bar
     ''' position.
     ''' </summary>
-    Private Sub OnWorkerProgressChanged(sender As Object, e As ProgressChangedEventArgs)
+    Private Sub OnWorkerProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles Worker.ProgressChanged
         If TypeOf e.UserState Is ProgressReport Then
             Select Case CType(e.UserState, ProgressReport).MsgType
                 Case ProgressKind.txt_UserProgress
@@ -210,7 +210,7 @@ Partial Public NotInheritable Class SyncForm
         End If
     End Sub
 
-    Private Sub OnWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
+    Private Sub OnWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles Worker.RunWorkerCompleted
 
         SettingsMenuItem.Enabled = True
         ViewLogMenuItem.Visible = True
@@ -232,7 +232,7 @@ Partial Public NotInheritable Class SyncForm
 
     End Sub
 
-    Private Sub CloseAndExit(sender As Object, e As System.EventArgs)
+    Private Sub CloseAndExit(sender As Object, e As System.EventArgs) Handles ExitMenuItem.Click
         Try
             ' Close errors are ignored so the exit always goes ahead.
             AppHelpers.Session.Connection.Close()
@@ -243,7 +243,7 @@ Partial Public NotInheritable Class SyncForm
         Application.Exit()
     End Sub
 
-    Private Sub RunScheduled(sender As Object, e As System.EventArgs)
+    Private Sub RunScheduled(sender As Object, e As System.EventArgs) Handles ScheduleTimer.Tick
         If Not _isConfiguring Then
             _isStarted = True
             If My.Settings.ScheduleFull Then

@@ -486,6 +486,60 @@ Partial Public Class SyncForm
     End Function
 
 
+    ''' <summary>
+    ''' Exports one web order into the company file. A customer with no remote code is exported
+    ''' first. Each order line goes in through SaleInvoiceWriter on one transaction, and the [sales]
+    ''' row that SyncOrderPayments later finds by the order reference is written with it. Returns an
+    ''' empty string on success, with remoteId and orderReference set, or the reason it failed.
+    ''' </summary>
+    Private Function ExportOrder(ByVal o As Order, ByVal OrderTypeName As String, ByRef remoteId As Integer, ByRef orderReference As String) As String
+        Dim Cust As Customer = AppHelpers.ServiceGateway.GetClient().GetCustomerByID(o.CustomerID)
+        AppHelpers.ServiceGateway.GetFirmDetail()
+        If Cust Is Nothing Then Return "Customer " & o.CustomerID & " was not found"
+        If String.IsNullOrEmpty(Cust.Remote_Code) Then
+            Dim CustomerResult As String = ExportCustomer(Cust)
+            If CustomerResult.Length > 0 Then Return CustomerResult
+        End If
+
+        Dim JobUser As User = Nothing
+        For Each u As User In AppHelpers.ServiceGateway.GetClient().GetUsers()
+            If u.ID = o.JSUserID Then JobUser = u
+        Next
+        AppHelpers.ServiceGateway.GetFirmDetail()
+        If JobUser Is Nothing Then Return "User " & o.JSUserID & " was not found"
+
+        ' The invoice number rule of SaleInvoiceWriter: the order number, or its ID when blank.
+        If String.IsNullOrEmpty(o.Number) Then orderReference = CStr(o.ID) Else orderReference = o.Number
+
+        Dim Trans As OdbcTransaction = AppHelpers.ConnectionProvider.GetDataConnection().BeginTransaction()
+        Try
+            Dim SaleCommand As OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand()
+            SaleCommand.Transaction = Trans
+            ' The tax rounding left over from one line is carried into the next.
+            Dim Remainder As Double = 0
+            For Each Line As OrderItem In o.OrderItems
+                Dim Writer As New SaleInvoiceWriter(o, CInt(Cust.Remote_Code), JobUser, AppHelpers.ServiceGateway.GetCompanyId(), o.ID, OrderTypeName, Line, SaleCommand, Remainder)
+                ' The writer has rolled the transaction back when it reports a failure.
+                If Writer.GetStatusText().Length > 0 Then Return Writer.GetStatusText()
+                Remainder = Writer.RoundingRemainder
+            Next
+
+            Dim SalesCommand As OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand()
+            SalesCommand.Transaction = Trans
+            SalesCommand.CommandText = "INSERT INTO [sales] ([Item_Number]) VALUES (?)"
+            SalesCommand.Parameters.AddWithValue("Item_Number", orderReference)
+            SalesCommand.ExecuteNonQuery()
+            SalesCommand.CommandText = "SELECT MAX(ID) FROM [sales] WHERE [Item_Number] = ?"
+            remoteId = CInt(SalesCommand.ExecuteScalar())
+            SalesCommand.Dispose()
+            Trans.Commit()
+        Catch
+            If Trans.Connection IsNot Nothing Then Trans.Rollback()
+            Throw
+        End Try
+        Return String.Empty
+    End Function
+
 #End Region
 
 End Class

@@ -484,7 +484,7 @@ Partial Public NotInheritable Class SyncForm
         Dim XeroCommand As System.Data.Odbc.OdbcCommand = AppHelpers.Session.afc().CreateCommand()
 
         ' Single quotes are doubled so a reference such as O'Brien stays inside the SQL literal.
-        XeroCommand.CommandText = "SELECT ID from [sales] where [Item_Number]='" & Replace(OriginalOrder, "'", "''") _
+        XeroCommand.CommandText = "SELECT COUNT(ID) from [sales] where [Item_Number]='" & Replace(OriginalOrder, "'", "''") _
             & "';"
         Dim DataReader As System.Data.Odbc.OdbcDataReader = XeroCommand.ExecuteReader(CommandBehavior.SingleResult)
         Dim Found As Boolean = DataReader.Read()

@@ -511,7 +511,7 @@ Partial Public NotInheritable Class SyncForm
     End Function
 
 
-    Private Sub ToggleDetailsPanel(sender As Object, e As EventArgs)
+    Private Sub ToggleDetailsPanel(sender As Object, e As EventArgs) Handles CloseButton.Click
         If LogBox.Visible Then
 
             LogBox.Visible = False

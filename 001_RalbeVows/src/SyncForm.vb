@@ -319,6 +319,18 @@ Partial Public NotInheritable Class SyncForm
     Friend WithEvents ScheduleTimer As System.Windows.Forms.Timer
     Friend WithEvents CloseButton As System.Windows.Forms.Button
 
+    ' The sync steps name the top label and the bar by these names.
+    Private ReadOnly Property HeaderLabel() As System.Windows.Forms.Label
+        Get
+            Return HintLabel
+        End Get
+    End Property
+    Private ReadOnly Property prg_Process() As System.Windows.Forms.ProgressBar
+        Get
+            Return ProgressBar
+        End Get
+    End Property
+
     ''' <summary>
     ''' Closing only hides the window unless UpdateRequired is set, so the app keeps running in the
     ''' tray.
