@@ -146,12 +146,12 @@ Partial Public NotInheritable Class HostForm
     Private Sub OnUploadDateToggled(ByVal sender As Object, ByVal e As System.EventArgs)
         GetStartDatePicker().Enabled = GetActiveCheckBox().Checked
     End Sub
-    Private Sub OnOkClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnOkClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _browseButton.Click ' Button1
         If SaveSettings() = True Then
             DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
-    Private Sub BrowseMyobPath(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BrowseMyobPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockResetButton.Click ' Button6
         Dim oDialog As New OpenFileDialog
         oDialog.Filter = StringDecoder.ResolveString(-86030269)
         oDialog.InitialDirectory = StringDecoder.ResolveString(-86029402)
@@ -169,7 +169,7 @@ Partial Public NotInheritable Class HostForm
         End If
 
     End Sub
-    Private Sub BrowseDataPath(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BrowseDataPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockBrowseButton.Click ' Button5
         Dim oDialog As New OpenFileDialog
         oDialog.Filter = StringDecoder.ResolveString(-86029418)
         oDialog.InitialDirectory = StringDecoder.ResolveString(-86029402)
@@ -187,12 +187,12 @@ Partial Public NotInheritable Class HostForm
         End If
     End Sub
 
-    Private Sub OnScheduleToggled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnScheduleToggled(ByVal sender As Object, ByVal e As System.EventArgs) Handles _scheduleEnabledCheckBox.CheckedChanged ' CheckBox1
         GetNumericUpDown1().Enabled = GetCheckBox1().Checked
         GetRadioButton2().Enabled = GetCheckBox1().Checked
         GetRadioButton1().Enabled = GetCheckBox1().Checked
     End Sub
-    Private Sub OnSyncItemsClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSyncItemsClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _dataPathBrowseButton.Click ' Button3
         Dim confirmed As Boolean = MsgBox(StringDecoder.ResolveString(-86029350), vbYesNo Or vbQuestion) = vbYes
         If confirmed = False Then Return
 
@@ -229,7 +229,7 @@ Partial Public NotInheritable Class HostForm
             MsgBox(StringDecoder.ResolveString(-86029747), vbExclamation)
         End Try
     End Sub
-    Private Sub OnResetClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnResetClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _passwordBrowseButton.Click ' Button4
         If MsgBox(StringDecoder.ResolveString(-86028902), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, StringDecoder.ResolveString(-86042939)) = MsgBoxResult.Yes Then
             If System.IO.File.Exists(AppHelpers.Session.DataFilePath) Then System.IO.File.Delete(AppHelpers.Session.DataFilePath)
             AppSettingsAccess.GetSettings().UploadInvoiceLastSaleID = 0
@@ -237,7 +237,7 @@ Partial Public NotInheritable Class HostForm
             AppHelpers.Session = New OdbcDataStore()
         End If
     End Sub
-    Private Sub OnTestConnectionClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTestConnectionClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockCodeButton.Click ' Button7
         If ValidateCredentials() = True Then PopulateStatusLists() : MsgBox(StringDecoder.ResolveString(-86029026), vbInformation, StringDecoder.ResolveString(-86042939))
     End Sub
     Private Sub PopulateStatusLists()
@@ -281,7 +281,7 @@ Partial Public NotInheritable Class HostForm
         If AppHelpers.Store.GetUserId() = 0 Then MsgBox(StringDecoder.ResolveString(-86029078), vbExclamation, StringDecoder.ResolveString(-86042939)) : Return False
         Return True
     End Function
-    Private Sub OnSyncCustomerStatusClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSyncCustomerStatusClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockNoteButton.Click ' Button8
         Dim confirmed As Boolean = MsgBox(StringDecoder.ResolveString(-86029350), vbYesNo Or vbQuestion) = vbYes
         If confirmed = False Then Return
 
@@ -320,7 +320,7 @@ Partial Public NotInheritable Class HostForm
     Private Sub OnCustomerStatusToggled(ByVal sender As Object, ByVal e As System.EventArgs)
         GetSurchargePanel().Enabled = GetFeeCheckBox().Checked
     End Sub
-    Private Sub OnVersionClicked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnVersionClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _customerSearchButton.Click ' Button9
         If AppHelpers.Session.TryConnect(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True) = True Then
             Dim queryForm As New OdbcQueryForm : queryForm.ShowDialog()
             AppHelpers.Session.CloseConnection()
@@ -336,7 +336,7 @@ Partial Public NotInheritable Class HostForm
         GetRoundingCheckBox().Visible = GetArchiveCheckBox().Checked
     End Sub
 
-    Private Sub OnStockLevelsToggled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStockLevelsToggled(ByVal sender As Object, ByVal e As System.EventArgs) Handles _numberingSuffixRadioButton.CheckedChanged ' RadioButton6
         GetPrintCheckBox().Visible = GetRadioButton6().Checked
         GetNotifyCheckBox().Visible = GetRadioButton6().Checked
     End Sub

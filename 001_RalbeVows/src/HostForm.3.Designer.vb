@@ -58,4 +58,518 @@ Partial NotInheritable Class HostForm
 	Friend WithEvents _customerSearchButton As System.Windows.Forms.Button
 	Friend WithEvents _customerNameLabel As System.Windows.Forms.Label
 #End Region
+	' InitializeComponent creates these controls under the designer's default names, numbered per
+	' type in the order of the fields above.
+	Friend Property Button1 As System.Windows.Forms.Button
+		Get
+			Return _browseButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_browseButton = value
+		End Set
+	End Property
+	Friend Property Button2 As System.Windows.Forms.Button
+		Get
+			Return _testConnectionButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_testConnectionButton = value
+		End Set
+	End Property
+	Friend Property TextBox1 As System.Windows.Forms.TextBox
+		Get
+			Return _usernameTextBox
+		End Get
+		Set(value As System.Windows.Forms.TextBox)
+			_usernameTextBox = value
+		End Set
+	End Property
+	Friend Property TextBox2 As System.Windows.Forms.TextBox
+		Get
+			Return _passwordTextBox
+		End Get
+		Set(value As System.Windows.Forms.TextBox)
+			_passwordTextBox = value
+		End Set
+	End Property
+	Friend Property Label1 As System.Windows.Forms.Label
+		Get
+			Return _usernameLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_usernameLabel = value
+		End Set
+	End Property
+	Friend Property Label2 As System.Windows.Forms.Label
+		Get
+			Return _passwordLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_passwordLabel = value
+		End Set
+	End Property
+	Friend Property Label3 As System.Windows.Forms.Label
+		Get
+			Return _pathLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_pathLabel = value
+		End Set
+	End Property
+	Friend Property TabControl1 As System.Windows.Forms.TabControl
+		Get
+			Return _mainTabControl
+		End Get
+		Set(value As System.Windows.Forms.TabControl)
+			_mainTabControl = value
+		End Set
+	End Property
+	Friend Property TabPage1 As System.Windows.Forms.TabPage
+		Get
+			Return _generalTabPage
+		End Get
+		Set(value As System.Windows.Forms.TabPage)
+			_generalTabPage = value
+		End Set
+	End Property
+	Friend Property TabPage2 As System.Windows.Forms.TabPage
+		Get
+			Return _invoiceTabPage
+		End Get
+		Set(value As System.Windows.Forms.TabPage)
+			_invoiceTabPage = value
+		End Set
+	End Property
+	Friend Property PictureBox1 As System.Windows.Forms.PictureBox
+		Get
+			Return _logoPictureBox
+		End Get
+		Set(value As System.Windows.Forms.PictureBox)
+			_logoPictureBox = value
+		End Set
+	End Property
+	Friend Property Label4 As System.Windows.Forms.Label
+		Get
+			Return _versionLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_versionLabel = value
+		End Set
+	End Property
+	Friend Property RadioButton1 As System.Windows.Forms.RadioButton
+		Get
+			Return _proxyEnabledRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_proxyEnabledRadioButton = value
+		End Set
+	End Property
+	Friend Property RadioButton2 As System.Windows.Forms.RadioButton
+		Get
+			Return _proxyDisabledRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_proxyDisabledRadioButton = value
+		End Set
+	End Property
+	Friend Property CheckBox1 As System.Windows.Forms.CheckBox
+		Get
+			Return _scheduleEnabledCheckBox
+		End Get
+		Set(value As System.Windows.Forms.CheckBox)
+			_scheduleEnabledCheckBox = value
+		End Set
+	End Property
+	Friend Property NumericUpDown1 As System.Windows.Forms.NumericUpDown
+		Get
+			Return _scheduleIntervalNumericUpDown
+		End Get
+		Set(value As System.Windows.Forms.NumericUpDown)
+			_scheduleIntervalNumericUpDown = value
+		End Set
+	End Property
+	Friend Property Label5 As System.Windows.Forms.Label
+		Get
+			Return _scheduleIntervalLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_scheduleIntervalLabel = value
+		End Set
+	End Property
+	Friend Property Label6 As System.Windows.Forms.Label
+		Get
+			Return _scheduleUnitLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_scheduleUnitLabel = value
+		End Set
+	End Property
+	Friend Property TabPage3 As System.Windows.Forms.TabPage
+		Get
+			Return _scheduleTabPage
+		End Get
+		Set(value As System.Windows.Forms.TabPage)
+			_scheduleTabPage = value
+		End Set
+	End Property
+	Friend Property Label7 As System.Windows.Forms.Label
+		Get
+			Return _dataPathLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_dataPathLabel = value
+		End Set
+	End Property
+	Friend Property Button3 As System.Windows.Forms.Button
+		Get
+			Return _dataPathBrowseButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_dataPathBrowseButton = value
+		End Set
+	End Property
+	Friend Property Label8 As System.Windows.Forms.Label
+		Get
+			Return _userLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_userLabel = value
+		End Set
+	End Property
+	Friend Property Button4 As System.Windows.Forms.Button
+		Get
+			Return _passwordBrowseButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_passwordBrowseButton = value
+		End Set
+	End Property
+	Friend Property TabPage4 As System.Windows.Forms.TabPage
+		Get
+			Return _numberingTabPage
+		End Get
+		Set(value As System.Windows.Forms.TabPage)
+			_numberingTabPage = value
+		End Set
+	End Property
+	Friend Property RadioButton3 As System.Windows.Forms.RadioButton
+		Get
+			Return _numberingAutoRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_numberingAutoRadioButton = value
+		End Set
+	End Property
+	Friend Property RadioButton4 As System.Windows.Forms.RadioButton
+		Get
+			Return _numberingManualRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_numberingManualRadioButton = value
+		End Set
+	End Property
+	Friend Property Label9 As System.Windows.Forms.Label
+		Get
+			Return _numberingLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_numberingLabel = value
+		End Set
+	End Property
+	Friend Property RadioButton5 As System.Windows.Forms.RadioButton
+		Get
+			Return _numberingPrefixRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_numberingPrefixRadioButton = value
+		End Set
+	End Property
+	Friend Property RadioButton6 As System.Windows.Forms.RadioButton
+		Get
+			Return _numberingSuffixRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_numberingSuffixRadioButton = value
+		End Set
+	End Property
+	Friend Property Label10 As System.Windows.Forms.Label
+		Get
+			Return _numberingSampleLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_numberingSampleLabel = value
+		End Set
+	End Property
+	Friend Property Panel1 As System.Windows.Forms.Panel
+		Get
+			Return _stockLevelsPanel
+		End Get
+		Set(value As System.Windows.Forms.Panel)
+			_stockLevelsPanel = value
+		End Set
+	End Property
+	Friend Property CheckBox2 As System.Windows.Forms.CheckBox
+		Get
+			Return _multiLocationCheckBox
+		End Get
+		Set(value As System.Windows.Forms.CheckBox)
+			_multiLocationCheckBox = value
+		End Set
+	End Property
+	Friend Property ComboBox1 As System.Windows.Forms.ComboBox
+		Get
+			Return _stockLocationComboBox
+		End Get
+		Set(value As System.Windows.Forms.ComboBox)
+			_stockLocationComboBox = value
+		End Set
+	End Property
+	Friend Property Label11 As System.Windows.Forms.Label
+		Get
+			Return _stockLocationLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockLocationLabel = value
+		End Set
+	End Property
+	Friend Property TextBox3 As System.Windows.Forms.TextBox
+		Get
+			Return _stockItemTextBox
+		End Get
+		Set(value As System.Windows.Forms.TextBox)
+			_stockItemTextBox = value
+		End Set
+	End Property
+	Friend Property Button5 As System.Windows.Forms.Button
+		Get
+			Return _stockBrowseButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_stockBrowseButton = value
+		End Set
+	End Property
+	Friend Property Button6 As System.Windows.Forms.Button
+		Get
+			Return _stockResetButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_stockResetButton = value
+		End Set
+	End Property
+	Friend Property Label12 As System.Windows.Forms.Label
+		Get
+			Return _stockLabelOne
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockLabelOne = value
+		End Set
+	End Property
+	Friend Property Label13 As System.Windows.Forms.Label
+		Get
+			Return _stockLabelTwo
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockLabelTwo = value
+		End Set
+	End Property
+	Friend Property Label14 As System.Windows.Forms.Label
+		Get
+			Return _stockLabelThree
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockLabelThree = value
+		End Set
+	End Property
+	Friend Property TextBox4 As System.Windows.Forms.TextBox
+		Get
+			Return _stockCodeTextBox
+		End Get
+		Set(value As System.Windows.Forms.TextBox)
+			_stockCodeTextBox = value
+		End Set
+	End Property
+	Friend Property Button7 As System.Windows.Forms.Button
+		Get
+			Return _stockCodeButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_stockCodeButton = value
+		End Set
+	End Property
+	Friend Property Label15 As System.Windows.Forms.Label
+		Get
+			Return _stockCodeLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockCodeLabel = value
+		End Set
+	End Property
+	Friend Property ComboBox2 As System.Windows.Forms.ComboBox
+		Get
+			Return _stockUnitComboBox
+		End Get
+		Set(value As System.Windows.Forms.ComboBox)
+			_stockUnitComboBox = value
+		End Set
+	End Property
+	Friend Property TextBox5 As System.Windows.Forms.TextBox
+		Get
+			Return _stockNameTextBox
+		End Get
+		Set(value As System.Windows.Forms.TextBox)
+			_stockNameTextBox = value
+		End Set
+	End Property
+	Friend Property Label16 As System.Windows.Forms.Label
+		Get
+			Return _stockNameLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockNameLabel = value
+		End Set
+	End Property
+	Friend Property TextBox6 As System.Windows.Forms.TextBox
+		Get
+			Return _stockDescriptionTextBox
+		End Get
+		Set(value As System.Windows.Forms.TextBox)
+			_stockDescriptionTextBox = value
+		End Set
+	End Property
+	Friend Property Label17 As System.Windows.Forms.Label
+		Get
+			Return _stockDescriptionLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockDescriptionLabel = value
+		End Set
+	End Property
+	Friend Property Label18 As System.Windows.Forms.Label
+		Get
+			Return _stockNoteLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_stockNoteLabel = value
+		End Set
+	End Property
+	Friend Property Button8 As System.Windows.Forms.Button
+		Get
+			Return _stockNoteButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_stockNoteButton = value
+		End Set
+	End Property
+	Friend Property Panel2 As System.Windows.Forms.Panel
+		Get
+			Return _customerPanel
+		End Get
+		Set(value As System.Windows.Forms.Panel)
+			_customerPanel = value
+		End Set
+	End Property
+	Friend Property RadioButton7 As System.Windows.Forms.RadioButton
+		Get
+			Return _customerOptionOneRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_customerOptionOneRadioButton = value
+		End Set
+	End Property
+	Friend Property RadioButton8 As System.Windows.Forms.RadioButton
+		Get
+			Return _customerOptionTwoRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_customerOptionTwoRadioButton = value
+		End Set
+	End Property
+	Friend Property RadioButton9 As System.Windows.Forms.RadioButton
+		Get
+			Return _customerOptionThreeRadioButton
+		End Get
+		Set(value As System.Windows.Forms.RadioButton)
+			_customerOptionThreeRadioButton = value
+		End Set
+	End Property
+	Friend Property Button9 As System.Windows.Forms.Button
+		Get
+			Return _customerSearchButton
+		End Get
+		Set(value As System.Windows.Forms.Button)
+			_customerSearchButton = value
+		End Set
+	End Property
+	Friend Property Label19 As System.Windows.Forms.Label
+		Get
+			Return _customerNameLabel
+		End Get
+		Set(value As System.Windows.Forms.Label)
+			_customerNameLabel = value
+		End Set
+	End Property
+	' Accessors the settings code calls for them.
+	Friend Function GetUsernameTextBox() As System.Windows.Forms.TextBox
+		Return TextBox1
+	End Function
+	Friend Function GetTextBox2() As System.Windows.Forms.TextBox
+		Return TextBox2
+	End Function
+	Friend Function GetTextBox3() As System.Windows.Forms.TextBox
+		Return TextBox3
+	End Function
+	Friend Function GetTextBox4() As System.Windows.Forms.TextBox
+		Return TextBox4
+	End Function
+	Friend Function GetTextBox5() As System.Windows.Forms.TextBox
+		Return TextBox5
+	End Function
+	Friend Function GetTextBox6() As System.Windows.Forms.TextBox
+		Return TextBox6
+	End Function
+	Friend Function GetComboBox1() As System.Windows.Forms.ComboBox
+		Return ComboBox1
+	End Function
+	Friend Function GetComboBox2() As System.Windows.Forms.ComboBox
+		Return ComboBox2
+	End Function
+	Friend Function GetCheckBox1() As System.Windows.Forms.CheckBox
+		Return CheckBox1
+	End Function
+	Friend Function GetCheckBox2() As System.Windows.Forms.CheckBox
+		Return CheckBox2
+	End Function
+	Friend Function GetNumericUpDown1() As System.Windows.Forms.NumericUpDown
+		Return NumericUpDown1
+	End Function
+	Friend Function GetRadioButton1() As System.Windows.Forms.RadioButton
+		Return RadioButton1
+	End Function
+	Friend Function GetRadioButton2() As System.Windows.Forms.RadioButton
+		Return RadioButton2
+	End Function
+	Friend Function GetRadioButton3() As System.Windows.Forms.RadioButton
+		Return RadioButton3
+	End Function
+	Friend Function GetRadioButton4() As System.Windows.Forms.RadioButton
+		Return RadioButton4
+	End Function
+	Friend Function GetRadioButton5() As System.Windows.Forms.RadioButton
+		Return RadioButton5
+	End Function
+	Friend Function GetRadioButton6() As System.Windows.Forms.RadioButton
+		Return RadioButton6
+	End Function
+	Friend Function GetRadioButton7() As System.Windows.Forms.RadioButton
+		Return RadioButton7
+	End Function
+	Friend Function GetRadioButton8() As System.Windows.Forms.RadioButton
+		Return RadioButton8
+	End Function
+	Friend Function GetRadioButton9() As System.Windows.Forms.RadioButton
+		Return RadioButton9
+	End Function
+	Friend Function GetCustomerUsersRadio() As System.Windows.Forms.RadioButton ' CustomerJSUsers = 0, as Sub New loads it
+		Return RadioButton4
+	End Function
 End Class

@@ -604,6 +604,411 @@ Partial Public NotInheritable Class HostForm
         End If
     End Sub
 
+    ' The names InitializeComponent gives the controls held by the accessor pairs above; three
+    ' labels go by other names. Assigning through them runs the setters, which wire their handlers.
+    Friend Property TitleLabel As System.Windows.Forms.Label
+        Get
+            Return GetTitleLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetTitleLabel(value)
+        End Set
+    End Property
+    Friend Property ProtocolComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetProtocolComboBox()
+        End Get
+        Set(value As System.Windows.Forms.ComboBox)
+            SetProtocolComboBox(value)
+        End Set
+    End Property
+    Friend Property GeneralTab As System.Windows.Forms.TabPage
+        Get
+            Return GetGeneralTab()
+        End Get
+        Set(value As System.Windows.Forms.TabPage)
+            SetGeneralTab(value)
+        End Set
+    End Property
+    Friend Property ShowInactiveCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetShowInactiveCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetShowInactiveCheckBox(value)
+        End Set
+    End Property
+    Friend Property EnableOnlineCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetEnableOnlineCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetEnableOnlineCheckBox(value)
+        End Set
+    End Property
+    Friend Property BankAccountComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetBankAccountComboBox()
+        End Get
+        Set(value As System.Windows.Forms.ComboBox)
+            SetBankAccountComboBox(value)
+        End Set
+    End Property
+    Friend Property CustomerNameLabel As System.Windows.Forms.Label ' Get/SetBankAccountLabel
+        Get
+            Return GetBankAccountLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetBankAccountLabel(value)
+        End Set
+    End Property
+    Friend Property CardTypeComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetCardTypeComboBox()
+        End Get
+        Set(value As System.Windows.Forms.ComboBox)
+            SetCardTypeComboBox(value)
+        End Set
+    End Property
+    Friend Property CardTypeLabel As System.Windows.Forms.Label
+        Get
+            Return GetCardTypeLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetCardTypeLabel(value)
+        End Set
+    End Property
+    Friend Property ReferenceLabel As System.Windows.Forms.Label
+        Get
+            Return GetReferenceLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetReferenceLabel(value)
+        End Set
+    End Property
+    Friend Property ReferenceTextBox As System.Windows.Forms.TextBox
+        Get
+            Return GetReferenceTextBox()
+        End Get
+        Set(value As System.Windows.Forms.TextBox)
+            SetReferenceTextBox(value)
+        End Set
+    End Property
+    Friend Property SurchargeCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetSurchargeCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetSurchargeCheckBox(value)
+        End Set
+    End Property
+    Friend Property RoundingCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetRoundingCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetRoundingCheckBox(value)
+        End Set
+    End Property
+    Friend Property SurchargeLabel As System.Windows.Forms.Label
+        Get
+            Return GetSurchargeLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetSurchargeLabel(value)
+        End Set
+    End Property
+    Friend Property SurchargePanel As System.Windows.Forms.Panel
+        Get
+            Return GetSurchargePanel()
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            SetSurchargePanel(value)
+        End Set
+    End Property
+    Friend Property RateLabel As System.Windows.Forms.Label
+        Get
+            Return GetRateLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetRateLabel(value)
+        End Set
+    End Property
+    Friend Property MinimumLabel As System.Windows.Forms.Label
+        Get
+            Return GetMinimumLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetMinimumLabel(value)
+        End Set
+    End Property
+    Friend Property MaximumLabel As System.Windows.Forms.Label
+        Get
+            Return GetMaximumLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetMaximumLabel(value)
+        End Set
+    End Property
+    Friend Property RateNumeric As System.Windows.Forms.NumericUpDown
+        Get
+            Return GetRateNumeric()
+        End Get
+        Set(value As System.Windows.Forms.NumericUpDown)
+            SetRateNumeric(value)
+        End Set
+    End Property
+    Friend Property MinimumNumeric As System.Windows.Forms.NumericUpDown
+        Get
+            Return GetMinimumNumeric()
+        End Get
+        Set(value As System.Windows.Forms.NumericUpDown)
+            SetMinimumNumeric(value)
+        End Set
+    End Property
+    Friend Property MaximumNumeric As System.Windows.Forms.NumericUpDown
+        Get
+            Return GetMaximumNumeric()
+        End Get
+        Set(value As System.Windows.Forms.NumericUpDown)
+            SetMaximumNumeric(value)
+        End Set
+    End Property
+    Friend Property FeeLabel As System.Windows.Forms.Label
+        Get
+            Return GetFeeLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetFeeLabel(value)
+        End Set
+    End Property
+    Friend Property FeeCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetFeeCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetFeeCheckBox(value)
+        End Set
+    End Property
+    Friend Property FeePanel As System.Windows.Forms.Panel
+        Get
+            Return GetFeePanel()
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            SetFeePanel(value)
+        End Set
+    End Property
+    Friend Property FlatFeeRadio As System.Windows.Forms.RadioButton
+        Get
+            Return GetFlatFeeRadio()
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            SetFlatFeeRadio(value)
+        End Set
+    End Property
+    Friend Property PercentFeeRadio As System.Windows.Forms.RadioButton
+        Get
+            Return GetPercentFeeRadio()
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            SetPercentFeeRadio(value)
+        End Set
+    End Property
+    Friend Property PercentLabel As System.Windows.Forms.Label
+        Get
+            Return GetPercentLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetPercentLabel(value)
+        End Set
+    End Property
+    Friend Property PercentPanel As System.Windows.Forms.Panel
+        Get
+            Return GetPercentPanel()
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            SetPercentPanel(value)
+        End Set
+    End Property
+    Friend Property PercentNumeric As System.Windows.Forms.NumericUpDown
+        Get
+            Return GetPercentNumeric()
+        End Get
+        Set(value As System.Windows.Forms.NumericUpDown)
+            SetPercentNumeric(value)
+        End Set
+    End Property
+    Friend Property EstimateLabel As System.Windows.Forms.Label ' Get/SetCreditLabel
+        Get
+            Return GetCreditLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetCreditLabel(value)
+        End Set
+    End Property
+    Friend Property CreditRadio As System.Windows.Forms.RadioButton
+        Get
+            Return GetCreditRadio()
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            SetCreditRadio(value)
+        End Set
+    End Property
+    Friend Property DebitRadio As System.Windows.Forms.RadioButton
+        Get
+            Return GetDebitRadio()
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            SetDebitRadio(value)
+        End Set
+    End Property
+    Friend Property DebitLabel As System.Windows.Forms.Label
+        Get
+            Return GetDebitLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetDebitLabel(value)
+        End Set
+    End Property
+    Friend Property DebitPanel As System.Windows.Forms.Panel
+        Get
+            Return GetDebitPanel()
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            SetDebitPanel(value)
+        End Set
+    End Property
+    Friend Property LogoPictureBox As System.Windows.Forms.PictureBox
+        Get
+            Return GetLogoPictureBox()
+        End Get
+        Set(value As System.Windows.Forms.PictureBox)
+            SetLogoPictureBox(value)
+        End Set
+    End Property
+    Friend Property HelpPictureBox As System.Windows.Forms.PictureBox
+        Get
+            Return GetHelpPictureBox()
+        End Get
+        Set(value As System.Windows.Forms.PictureBox)
+            SetHelpPictureBox(value)
+        End Set
+    End Property
+    Friend Property OptionsPanel As System.Windows.Forms.Panel
+        Get
+            Return GetOptionsPanel()
+        End Get
+        Set(value As System.Windows.Forms.Panel)
+            SetOptionsPanel(value)
+        End Set
+    End Property
+    Friend Property ManualRadio As System.Windows.Forms.RadioButton
+        Get
+            Return GetManualRadio()
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            SetManualRadio(value)
+        End Set
+    End Property
+    Friend Property AutomaticRadio As System.Windows.Forms.RadioButton
+        Get
+            Return GetAutomaticRadio()
+        End Get
+        Set(value As System.Windows.Forms.RadioButton)
+            SetAutomaticRadio(value)
+        End Set
+    End Property
+    Friend Property TestModeCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetTestModeCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetTestModeCheckBox(value)
+        End Set
+    End Property
+    Friend Property ExportCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetExportCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetExportCheckBox(value)
+        End Set
+    End Property
+    Friend Property ArchiveCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetArchiveCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetArchiveCheckBox(value)
+        End Set
+    End Property
+    Friend Property PrintCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetPrintCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetPrintCheckBox(value)
+        End Set
+    End Property
+    Friend Property EmailCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetEmailCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetEmailCheckBox(value)
+        End Set
+    End Property
+    Friend Property NotifyCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetNotifyCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetNotifyCheckBox(value)
+        End Set
+    End Property
+    Friend Property PaymentTypeComboBox As System.Windows.Forms.ComboBox
+        Get
+            Return GetPaymentTypeComboBox()
+        End Get
+        Set(value As System.Windows.Forms.ComboBox)
+            SetPaymentTypeComboBox(value)
+        End Set
+    End Property
+    Friend Property CustomerFieldLabel As System.Windows.Forms.Label ' Get/SetAccountLabel
+        Get
+            Return GetAccountLabel()
+        End Get
+        Set(value As System.Windows.Forms.Label)
+            SetAccountLabel(value)
+        End Set
+    End Property
+    Friend Property StartDatePicker As System.Windows.Forms.DateTimePicker
+        Get
+            Return GetStartDatePicker()
+        End Get
+        Set(value As System.Windows.Forms.DateTimePicker)
+            SetStartDatePicker(value)
+        End Set
+    End Property
+    Friend Property ActiveCheckBox As System.Windows.Forms.CheckBox
+        Get
+            Return GetActiveCheckBox()
+        End Get
+        Set(value As System.Windows.Forms.CheckBox)
+            SetActiveCheckBox(value)
+        End Set
+    End Property
+    ' Accessor names the settings code uses for three of these controls.
+    Friend Function GetEmailTextBox() As System.Windows.Forms.TextBox
+        Return GetReferenceTextBox()
+    End Function
+    Friend Function GetItemDescriptionCheckBox() As System.Windows.Forms.CheckBox
+        Return GetEmailCheckBox()
+    End Function
+    Friend Function GetInvoiceSalesPersonRadio() As System.Windows.Forms.RadioButton
+        Return GetAutomaticRadio()
+    End Function
+
     ''' <summary>
     ''' Fills the payment-account list from the open company file, then selects either the saved
     ''' account or the first entry. It requires the shared connection to have a file open;

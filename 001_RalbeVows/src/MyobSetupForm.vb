@@ -15,7 +15,7 @@ Public NotInheritable Class MyobSetupForm
 
         ' The designer spreads the page panels over a large client area. Shrinking to 561x385
         ' keeps only the first 558-wide column and the button row in view.
-        Me.Size = New Size(561, 385)
+        Me.Size = New System.Drawing.Size(561, 385)
         Button2.Text = StringDecoder.ResolveString(-86039500)
         Button3.Text = StringDecoder.ResolveString(-86028544)
         ComboBox2.Text = StringDecoder.ResolveString(-86040796)
@@ -219,17 +219,17 @@ Public NotInheritable Class MyobSetupForm
 
                 ' The session takes the typed values first so that TestConnection checks them
                 ' rather than the saved ones.
-                AppHelpers.Session.SetMyobPath(TextBox4.Text)  ' ukazovatele myob
-                AppHelpers.Session.SetDataPath(TextBox5.Text)
-                AppHelpers.Session.SetUserName(TextBox1.Text)
-                AppHelpers.Session.SetPassword(TextBox2.Text)
+                AppHelpers.Session.SetDataPath(TextBox4.Text)  ' ukazovatele myob
+                AppHelpers.Session.SetUserName(TextBox5.Text)
+                AppHelpers.Session.SetDataSource(TextBox1.Text)
+                AppHelpers.Session.SetHostName(TextBox2.Text)
                 If (AppHelpers.Session.TestConnection(ComboBox2.Text, ComboBox1.Text, False) = False) Then
                     ' On failure the session gets the saved settings back, and the user stays on
                     ' page 3.
-                    AppHelpers.Session.SetMyobPath(AppSettingsAccess.GetSettings().MYOB_Path)
-                    AppHelpers.Session.SetDataPath(AppSettingsAccess.GetSettings().MYOB_Data_Path)
-                    AppHelpers.Session.SetUserName(AppSettingsAccess.GetSettings().MYOB_User)
-                    AppHelpers.Session.SetPassword(AppSettingsAccess.GetSettings().MYOB_Password)
+                    AppHelpers.Session.SetDataPath(AppSettingsAccess.GetSettings().MYOB_Path)
+                    AppHelpers.Session.SetUserName(AppSettingsAccess.GetSettings().MYOB_Data_Path)
+                    AppHelpers.Session.SetDataSource(AppSettingsAccess.GetSettings().MYOB_User)
+                    AppHelpers.Session.SetHostName(AppSettingsAccess.GetSettings().MYOB_Password)
                     Exit Sub
                 Else
                     'mozme robit

@@ -47,7 +47,7 @@ Public NotInheritable Class OdbcQueryForm
             command.Connection = AppHelpers.Session.afc()
             adapter.SelectCommand = command
             adapter.Fill(dataSet)
-            DataGrid.DataSource = dataSet.Tables(0)
+            If dataSet.Tables.Count > 0 Then DataGrid.DataSource = dataSet.Tables(0)
         Catch ex As OdbcException
             MsgBox(ex.Message)
         End Try
