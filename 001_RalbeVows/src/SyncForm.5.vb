@@ -26,7 +26,7 @@ Partial Public NotInheritable Class SyncForm
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Maximum, recordCount))
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Progress, 0))
 
-            cmd.CommandText = "Select Co_UID AS 'Remote_Code', Co_Name AS 'Name', Co_Regd_For_GST_Yorn AS 'Status', Co_Sales_Anal1 AS 'Custom_String_11', Co_Sales_Anal2 AS 'Custom_String_12', Co_Sales_Anal3 AS 'Custom_String_13', Co_Sales_Price_Level AS 'Custom_String_15', Co_Branch_Co_UID AS 'Branch', Co_Visible_on_Web 'Custom_String_29' From _BTName With (NoLock) Where CO_Cust_Acc = -1 Order By Co_Branch_Co_UID"
+            cmd.CommandText = "Select Co_UID AS 'Remote_Code', Co_Name AS 'Name', Co_Regd_For_GST_Yorn AS 'Status', Co_Sales_Anal1 AS 'Custom_String_11', Co_Sales_Anal2 AS 'Custom_String_12', Co_Sales_Anal3 AS 'Custom_String_13', Co_Sales_Price_Level AS 'Custom_String_15', Co_Branch_Co_UID AS 'Branch', Co_Visible_on_Web 'Custom_String_29', Co_Float_5 AS 'Custom_Float_5', Co_Float_6 AS 'Custom_Float_6', Co_Float_7 AS 'Custom_Float_7', Co_Float_10 AS 'Custom_Float_10', Co_Float_14 AS 'Custom_Float_14', Co_String_16 AS 'Custom_String_16', Co_String_23 AS 'Custom_String_23' From _BTName With (NoLock) Where CO_Cust_Acc = -1 Order By Co_Branch_Co_UID"
 
             ' The value returned here becomes the ItemCategoryID of every new item.
             Dim existingCustomerCount As Integer = EnsureItemCategory()
