@@ -13,28 +13,10 @@ Public Class UpdateServerFixture
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Dim Root As String = Path.GetDirectoryName(New Uri(GetType(UpdateServerFixture).Assembly.CodeBase).LocalPath)
-        Do Until Directory.Exists(Path.Combine(Root, "stubs"))
-            Root = Path.GetDirectoryName(Root)
-        Loop
-        Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        Probe.Start()
-        Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
-        Probe.Stop()
+        Dim Port As Integer = FreePort()
         Directory.CreateDirectory(DbDir)
-        Dim Stubs As String = Path.Combine(Root, "stubs")
-        Dim Info As New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}"" ""{3}"" --blob ""Updates.DataZip:FileName=Restarter.exe:{4}""",
-            Path.Combine(Stubs, "TdsServer/bin/Debug/net48/TdsServer.exe"), Port, Path.Combine(DbDir, "updates.db"),
-            Path.Combine(Stubs, "TdsServer/updates.sql"), Path.Combine(Stubs, "Restarter/bin/Debug/net48/Restarter.exe")))
-        Info.UseShellExecute = False
-        Info.RedirectStandardOutput = True
-        Server = Process.Start(Info)
-        Dim Line As String
-        Do
-            Line = Server.StandardOutput.ReadLine()
-            If Line Is Nothing Then Throw New InvalidOperationException("TDS stand-in did not start")
-        Loop Until Line.StartsWith("listening")
-        Server.StandardOutput.BaseStream.CopyToAsync(Stream.Null)
+        Server = Start("TdsServer", String.Format("{0} ""{1}"" ""{2}"" --blob ""Updates.DataZip:FileName=Restarter.exe:{3}""", Port,
+            Path.Combine(DbDir, "updates.db"), Path.Combine(Root, "stubs/TdsServer/updates.sql"), Path.Combine(Root, "stubs/Restarter/bin/Debug/net48/Restarter.exe")))
         Home = "Server=127.0.0.1," & Port & ";Database=Updates;User ID=sa;Password=sa"
         Using Connection As New SqlConnection(Home), Command As New SqlCommand("SELECT FileName FROM Updates WHERE Application_ID = -1 AND Status <> 1", Connection)
             Connection.Open()
@@ -47,8 +29,7 @@ Public Class UpdateServerFixture
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Server.HasExited Then Server.Kill()
-        Server.WaitForExit()
+        [Stop](Server)
         Directory.Delete(DbDir, True)
     End Sub
 End Class
