@@ -146,6 +146,8 @@ Partial Public NotInheritable Class SyncForm
         Try
             If disposing AndAlso _components IsNot Nothing Then
                 _components.Dispose()
+                ' Mono's NotifyIcon does not join the container it is given; left to its finalizer it fails at exit.
+                TrayIcon.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
@@ -403,6 +405,8 @@ Partial Public NotInheritable Class SyncForm
         If _closeAfterError Then
             ' This must be set before Close(), or OnFormClosing cancels the close.
             AppHelpers.UpdateRequired = True
+            ' Mono cannot close a minimised form from its Load event.
+            WindowState = FormWindowState.Normal
             Close()
         ElseIf AppHelpers.ForceSync = True Then
             ' Under ForceSync the sync starts straight away, without waiting for the timer.
