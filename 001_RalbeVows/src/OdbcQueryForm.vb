@@ -12,6 +12,8 @@ Public NotInheritable Class OdbcQueryForm
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        ' The grid comes first in tab order, and Mono's DataGrid throws when it loses the focus with no data yet.
+        ActiveControl = FilterBox
     End Sub
 
 #End Region
