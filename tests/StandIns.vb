@@ -61,6 +61,8 @@ Public Class ProgramStandIns
         Environment.SetEnvironmentVariable("TDSHOST", "127.0.0.1")
         Environment.SetEnvironmentVariable("TDSPORT", CStr(TdsPort))
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & WsPort)
+        ' Mono reads http_proxy once per process: read it again for this fixture's port.
+        Net.WebRequest.DefaultWebProxy = Net.WebRequest.GetSystemWebProxy()
         RalbeVo.ws.My.MySettings.Default("JobSync_MYOB_ws_Integration") = "http://127.0.0.1:" & WsPort & "/Integration.asmx"
     End Sub
 
