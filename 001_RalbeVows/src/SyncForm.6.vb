@@ -518,6 +518,8 @@ Partial Public Class SyncForm
             ' The tax rounding left over from one line is carried into the next.
             Dim Remainder As Double = 0
             For Each Line As OrderItem In o.OrderItems
+                ' Lines with a Status other than 0 are closed (removed from the order), as in SumQuantity.
+                If Line.Status <> 0 Then Continue For
                 Dim Writer As New SaleInvoiceWriter(o, CInt(Cust.Remote_Code), JobUser, AppHelpers.ServiceGateway.GetCompanyId(), o.ID, OrderTypeName, Line, SaleCommand, Remainder)
                 ' The writer has rolled the transaction back when it reports a failure.
                 If Writer.GetStatusText().Length > 0 Then Return Writer.GetStatusText()

@@ -8,14 +8,16 @@ CREATE TABLE DataFileInformation (ClientVersion NVARCHAR(20) NOT NULL, ServerVer
 INSERT INTO DataFileInformation VALUES ('14.0', '14.0', 'GST', 'FRE', '4-1000', 'N-T', 'Cash Sale', 'localhost');
 
 -- Customer cards. DISABLED '0' = active; DISCOUNT 'NONE' = no discount group; BCSTOPSALE 'H' = on hold;
--- CARDJOBSTAT = EMPLOYEE.AUTOID (sales person); FREESALESYR = FREESALESYR.AUTOID; STATUS 'Active' or 'Inactive'.
+-- CARDJOBSTAT = EMPLOYEE.AUTOID (sales person); FREESALESYR = FREESALESYR.AUTOID; STATUS 'A' active, 'I' inactive
+-- (SQL_Customer_Status_Active names the value that keeps a card from being created in the service).
 CREATE TABLE Customer (CARDID INT PRIMARY KEY, NAME NVARCHAR(50) NOT NULL, UPDATEDATE DATETIME NOT NULL, DISABLED NVARCHAR(1) NOT NULL,
   DISCOUNT NVARCHAR(20) NOT NULL, NOTE NVARCHAR(255) NOT NULL, CARDJOBSTAT INT, BCSTOPSALE NVARCHAR(1) NOT NULL,
-  ALTERNATENAME NVARCHAR(50) NOT NULL, CREDITLIMIT FLOAT NOT NULL, FREESALESYR INT, STATUS NVARCHAR(10) NOT NULL);
+  ALTERNATENAME NVARCHAR(50) NOT NULL, CREDITLIMIT FLOAT NOT NULL, FREESALESYR INT NOT NULL, STATUS NVARCHAR(1) NOT NULL);
 INSERT INTO Customer VALUES
-  (101, 'Harbour Plumbing', '2026-11-02 09:15:00', '0', 'TRADE', 'Pays on time', 1, ' ', 'Harbour Plumbing Pty', 5000, 101, 'Active'),
-  (102, 'Bluegum Cafe', '2026-11-20 14:00:00', '0', 'NONE', '', NULL, 'H', 'Bluegum', 1500.5, 102, 'Active'),
-  (103, 'Old Mill Joinery', '2025-06-30 17:45:00', '1', 'NONE', 'Closed down', 2, ' ', '', 0, NULL, 'Inactive');
+  (101, 'Harbour Plumbing', '2026-11-02 09:15:00', '0', 'A', 'Pays on time', 1, ' ', 'Harbour Plumbing Pty', 5000, 101, 'A'),
+  (102, 'Bluegum Cafe', '2026-11-20 14:00:00', '0', 'NONE', '', NULL, 'H', 'Bluegum', 1500.5, 102, 'A'),
+  (103, 'Old Mill Joinery', '2025-06-30 17:45:00', '1', 'NONE', 'Closed down', 2, ' ', '', 0, 103, 'I'),
+  (104, 'Riverside Motors', '2026-12-01 08:30:00', '0', 'B', '', NULL, ' ', 'Riverside', 2500, 104, 'A');
 
 -- Contacts of a card; ISDEFAULT 1 = the card's main address.
 CREATE TABLE CARD_CONT (CARDID NVARCHAR(10) NOT NULL, ISDEFAULT INT NOT NULL, BADDR1 NVARCHAR(50) NOT NULL, BADDR2 NVARCHAR(50) NOT NULL,
@@ -25,7 +27,8 @@ INSERT INTO CARD_CONT VALUES
   ('101', 1, '12 Wharf St', 'Unit 3', 'Portside', 'NSW', 'Australia', '2000', '02 9000 1001', '02 9000 1002', '0400 100 101', '02 9000 1003', 'office@harbour.example', 'Ann Lee'),
   ('101', 0, '40 Depot Rd', '', 'Portside', 'NSW', 'Australia', '2000', NULL, NULL, NULL, NULL, NULL, 'Yard'),
   ('102', 1, '5 Gum Tree Ln', '', 'Hillview', 'VIC', 'Australia', '3000', '03 9000 2001', '', '', '', 'hello@bluegum.example', 'Tom'),
-  ('103', 1, '1 Mill Rd', '', 'Riverbend', 'QLD', 'Australia', '4000', '07 9000 3001', '', '', '', '', 'Joe Smith');
+  ('103', 1, '1 Mill Rd', '', 'Riverbend', 'QLD', 'Australia', '4000', '07 9000 3001', '', '', '', '', 'Joe Smith'),
+  ('104', 1, '88 River Rd', '', 'Riverbend', 'QLD', 'Australia', '4000', '07 9000 4001', '', '', '', 'parts@riverside.example', 'Lea M Ford');
 
 -- Sales people (CARDJOBSTAT) and the demo line's Memo.
 CREATE TABLE EMPLOYEE (AUTOID INT PRIMARY KEY, EMPNAME NVARCHAR(30), EMPID NVARCHAR(30), Memo NVARCHAR(255) NOT NULL);
@@ -36,10 +39,13 @@ CREATE TABLE FREESALESYR (AUTOID INT NOT NULL, FINALYR INT NOT NULL, FREESALES F
 INSERT INTO FREESALESYR VALUES (101, 2025, 18250.4), (101, 2026, 20110), (101, 2027, 7400.25), (102, 2026, 2300), (102, 2027, NULL);
 
 CREATE TABLE DISCOUNT (AUTOID INT PRIMARY KEY, DISCOUNT NVARCHAR(20) NOT NULL, DISCDESC NVARCHAR(50) NOT NULL);
-INSERT INTO DISCOUNT VALUES (1, 'TRADE', 'Trade customers 10%'), (2, 'VIP', 'Preferred customers 15%');
+INSERT INTO DISCOUNT VALUES (1, 'A', 'Trade customers'), (2, 'B', 'Preferred customers'), (3, 'L', 'List'), (4, 'G', 'Government'),
+  (5, 'D', 'Dealers'), (6, 'F', 'Fleet');
 
+-- Read by card ID for a customer's terms: a mode other than Electronic/Bank/BPay gives COD, BPay the terms of
+-- PaymentTypeID days after the end of the month; a card without a row gets EOM.
 CREATE TABLE Payment (ID INT PRIMARY KEY, PaymentTypeID INT NOT NULL, PaymentMode NVARCHAR(20) NOT NULL);
-INSERT INTO Payment VALUES (101, 1, 'Cheque'), (102, 2, 'Credit Card');
+INSERT INTO Payment VALUES (101, 1, 'Cheque'), (102, 30, 'BPay');
 
 CREATE TABLE Product (ID INT PRIMARY KEY, Code NVARCHAR(30) NOT NULL, Name NVARCHAR(50) NOT NULL);
 INSERT INTO Product VALUES (1, 'SAM', 'Sam Carter'), (2, 'KIM', 'Kim Nguyen');
@@ -69,14 +75,15 @@ CREATE TABLE _BTName (Co_UID INT PRIMARY KEY, Co_Name NVARCHAR(100) NOT NULL, Co
   Co_Float_14 FLOAT NOT NULL, Co_String_16 NVARCHAR(3) NOT NULL, Co_String_23 NVARCHAR(1) NOT NULL);
 INSERT INTO _BTName VALUES
   (201, 'Copper pipe 20mm', 'N', '1', 'EA', 'PIPE-20', 'Copper pipe 20mm x 3m', 'MAIN', 'Y', -1, 12.5, 27.5, 120, 0, 20, 'GST', 'Y'),
-  (202, 'Mixer tap', 'N', '1', 'EA', 'TAP-01', 'Chrome mixer tap', 'MAIN', 'Y', -1, NULL, 40, 8, 2, 1, 'GST', 'N'),
+  (202, 'Mixer tap', 'N', '1', 'EA', 'TAP-01', 'Chrome mixer tap', 'MAIN', 'Y', -1, NULL, 40, 8, 2, 1, 'N-T', 'N'),
   (203, 'Coffee beans 1kg', 'Y', '1', 'BAG', 'COFFEE-1KG', 'House blend beans', 'MAIN', 'N', -1, 21, 38.5, 30, 0, 0, 'FRE', 'N'),
   (204, 'Harbour Plumbing', 'N', '0', '', '', '', 'MAIN', 'N', 101, NULL, 0, 0, 0, 0, 'GST', 'N');
 
 CREATE TABLE _BTTaxCode (TC_UID NVARCHAR(10) NOT NULL, TC_Code NVARCHAR(3) NOT NULL, TC_Description NVARCHAR(50) NOT NULL,
   TC_Rate FLOAT NOT NULL, TC_Is_In_Use_Flag NVARCHAR(1) NOT NULL);
-INSERT INTO _BTTaxCode VALUES ('T1', 'GST', 'Goods and services tax', 10, 'Y'), ('T2', 'FRE', 'GST free', 0, 'Y'),
-  ('T3', 'N-T', 'Not reportable', 0, 'Y'), ('T4', 'WET', 'Wine tax', 29, 'N');
+-- TC_UID is the code an item names and the service's Remote_Code for it.
+INSERT INTO _BTTaxCode VALUES ('GST', 'GST', 'Goods and services tax', 10, 'Y'), ('FRE', 'FRE', 'GST free', 0, 'Y'),
+  ('N-T', 'N-T', 'Not reportable', 0, 'Y'), ('WET', 'WET', 'Wine tax', 29, 'N');
 
 -- Texts for the driver's native error numbers (GetErrorMessage); the stand-in's native error is SQLite's result code.
 CREATE TABLE ErrorCodes (ErrorNumber INT NOT NULL, Description NVARCHAR(255) NOT NULL);

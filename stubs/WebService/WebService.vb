@@ -265,9 +265,13 @@ SetCustomerStatusByByRemote_Codes Status Customer Remote_Code"
         Return record
     End Function
 
-    ' A copy of the record with its linked lists filled in.
+    ' A copy of the record with its linked lists filled in. A customer's sales people are a list too, empty
+    ' when it has none.
     Private Function Expand(ByVal record As XElement) As XElement
         Dim copy As New XElement(record)
+        If record.Name.LocalName = "Customer" AndAlso Not copy.Elements().Any(Function(e) e.Name.LocalName = "JSUserID") Then
+            copy.Add(New XElement(FieldNamespace(record) + "JSUserID"))
+        End If
         For Each link() As String In Links.Where(Function(l) l(0) = record.Name.LocalName)
             Dim ns As XNamespace = FieldNamespace(record)
             copy.Add(New XElement(ns + link(1), From r In Records(link(2)) Where Field(r, link(0) & "ID") = Field(record, "ID")
