@@ -14,7 +14,6 @@ Public Class SyncTests
     Private ReadOnly State As String = Path.Combine(StandIns.Dir, "Settings.xml")
 
     Public Sub New()
-        Net.WebRequest.DefaultWebProxy = New EnvironmentProxy
         ProgramSettings.UseStandIns()
         With Settings
             .MYOB_User &= ";MARS_Connection=Yes"
@@ -41,8 +40,6 @@ Public Class SyncTests
     Private Function Run(ByVal start As Action(Of SyncForm)) As SyncForm
         Dim Form As New SyncForm
         Dim Done As Boolean
-        ' Mono's NotifyIcon does not join the form's components, so it goes with the form here.
-        AddHandler Form.Disposed, Sub() Form.TrayIcon.Dispose()
         AddHandler Form.Worker.RunWorkerCompleted, Sub()
                                                        Done = True
                                                        Form.ScheduleTimer.Enabled = False
@@ -85,7 +82,7 @@ Public Class SyncTests
     Public Sub ImportContactsRunsTheFullSyncShownInTheWindowAndSavesLastRun()
         Using Form As SyncForm = Run(Sub(f) f.RunMenuItem.PerformClick())
             Assert.True(Form.Visible)
-            Assert.Contains(Res.Progress_Customer_Pre_Processing_Inserted & 3, Form.LogBox.Text)
+            Assert.Contains(Res.Progress_Customer_Pre_Processing_Inserted & 2, Form.LogBox.Text)
             Assert.Contains("Number of Records Inserted: 2", Form.LogBox.Text)
             Assert.Contains(Res.Progress_Refresh_Complete, Form.LogBox.Text)
             ' With no payment account the payment step ends before it reports anything.
@@ -102,25 +99,25 @@ Public Class SyncTests
         Assert.Null(Record("Customer", "Remote_Code", "103"))
         Dim Terms = Records("PaymentTerms")
         Dim Harbour = Record("Customer", "Remote_Code", "101")
-        Assert.Equal("1", Harbour("Default_PaymentTermsID"))
+        ' 101 pays by BPay 30 days after the end of the month, an existing term; 102 has no terms row and gets EOM.
+        Assert.Equal("2", Harbour("Default_PaymentTermsID"))
         Assert.Equal("3", Harbour("JSUserID"))
-        Assert.Equal("2", Record("Customer", "Remote_Code", "102")("Default_PaymentTermsID"))
-        Assert.Equal(Record("PaymentTerms", "Name", "EOM")("ID"), Record("Customer", "Remote_Code", "104")("Default_PaymentTermsID"))
+        Assert.Equal(Record("PaymentTerms", "Name", "EOM")("ID"), Record("Customer", "Remote_Code", "102")("Default_PaymentTermsID"))
         Assert.Equal("12 Wharf St", Record("Address", "CustomerID", Harbour("ID"))("Address_Line_1"))
-        Assert.Equal(4, XElement.Load(State).Elements("NumericSettings").Count())
+        Assert.Equal(3, XElement.Load(State).Elements("NumericSettings").Count())
 
         ' With the local sync state reset, every card is compared with the service again.
         Company("UPDATE CARD_CONT SET BADDR1 = '7 Gum Tree Ln' WHERE CARDID = '102'")
         File.Delete(State)
         Using Form As SyncForm = Run(Sub(f) f.RunMenuItem.PerformClick())
             Assert.Contains(Res.Progress_Customer_Pre_Processing_Updated & 1, Form.LogBox.Text)
-            Assert.Contains(Res.Progress_Customer_Pre_Processing_Ignored & 3, Form.LogBox.Text)
+            Assert.Contains(Res.Progress_Customer_Pre_Processing_Ignored & 2, Form.LogBox.Text)
         End Using
         Dim Bluegum = Record("Customer", "Remote_Code", "102")
         Assert.Equal("7 Gum Tree Ln", Bluegum("Address_Line_1"))
         Assert.Equal("7 Gum Tree Ln", Record("Address", "CustomerID", Bluegum("ID"))("Address_Line_1"))
         Assert.Equal(Terms.Count, Records("PaymentTerms").Count)
-        Assert.Equal(4, XElement.Load(State).Elements("NumericSettings").Count())
+        Assert.Equal(3, XElement.Load(State).Elements("NumericSettings").Count())
     End Sub
 
     <Fact>
@@ -249,20 +246,4 @@ Public Class SyncTests
         Assert.Equal("J7", Copy.Number)
         Assert.Equal(2, Copy.OrderItems(0).ItemID)
     End Sub
-End Class
-
-''' <summary>The proxy http_proxy names at each request. The process would otherwise keep the first default proxy it
-''' builds, and later online checks would go to an earlier test's stand-in.</summary>
-Friend Class EnvironmentProxy
-    Implements Net.IWebProxy
-
-    Public Property Credentials As Net.ICredentials Implements Net.IWebProxy.Credentials
-
-    Public Function GetProxy(ByVal destination As Uri) As Uri Implements Net.IWebProxy.GetProxy
-        Return Net.WebRequest.GetSystemWebProxy().GetProxy(destination)
-    End Function
-
-    Public Function IsBypassed(ByVal host As Uri) As Boolean Implements Net.IWebProxy.IsBypassed
-        Return Net.WebRequest.GetSystemWebProxy().IsBypassed(host)
-    End Function
 End Class

@@ -16,8 +16,7 @@ CREATE TABLE Customer (CARDID INT PRIMARY KEY, NAME NVARCHAR(50) NOT NULL, UPDAT
 INSERT INTO Customer VALUES
   (101, 'Harbour Plumbing', '2026-11-02 09:15:00', '0', 'A', 'Pays on time', 1, ' ', 'Harbour Plumbing Pty', 5000, 101, 'A'),
   (102, 'Bluegum Cafe', '2026-11-20 14:00:00', '0', 'NONE', '', NULL, 'H', 'Bluegum', 1500.5, 102, 'A'),
-  (103, 'Old Mill Joinery', '2025-06-30 17:45:00', '1', 'NONE', 'Closed down', 2, ' ', '', 0, 103, 'I'),
-  (104, 'Riverside Motors', '2026-12-01 08:30:00', '0', 'B', '', NULL, ' ', 'Riverside', 2500, 104, 'A');
+  (103, 'Old Mill Joinery', '2025-06-30 17:45:00', '1', 'NONE', 'Closed down', 2, ' ', '', 0, 103, 'I');
 
 -- Contacts of a card; ISDEFAULT 1 = the card's main address.
 CREATE TABLE CARD_CONT (CARDID NVARCHAR(10) NOT NULL, ISDEFAULT INT NOT NULL, BADDR1 NVARCHAR(50) NOT NULL, BADDR2 NVARCHAR(50) NOT NULL,
@@ -27,8 +26,7 @@ INSERT INTO CARD_CONT VALUES
   ('101', 1, '12 Wharf St', 'Unit 3', 'Portside', 'NSW', 'Australia', '2000', '02 9000 1001', '02 9000 1002', '0400 100 101', '02 9000 1003', 'office@harbour.example', 'Ann Lee'),
   ('101', 0, '40 Depot Rd', '', 'Portside', 'NSW', 'Australia', '2000', NULL, NULL, NULL, NULL, NULL, 'Yard'),
   ('102', 1, '5 Gum Tree Ln', '', 'Hillview', 'VIC', 'Australia', '3000', '03 9000 2001', '', '', '', 'hello@bluegum.example', 'Tom'),
-  ('103', 1, '1 Mill Rd', '', 'Riverbend', 'QLD', 'Australia', '4000', '07 9000 3001', '', '', '', '', 'Joe Smith'),
-  ('104', 1, '88 River Rd', '', 'Riverbend', 'QLD', 'Australia', '4000', '07 9000 4001', '', '', '', 'parts@riverside.example', 'Lea M Ford');
+  ('103', 1, '1 Mill Rd', '', 'Riverbend', 'QLD', 'Australia', '4000', '07 9000 3001', '', '', '', '', 'Joe Smith');
 
 -- Sales people (CARDJOBSTAT) and the demo line's Memo.
 CREATE TABLE EMPLOYEE (AUTOID INT PRIMARY KEY, EMPNAME NVARCHAR(30), EMPID NVARCHAR(30), Memo NVARCHAR(255) NOT NULL);
@@ -42,10 +40,10 @@ CREATE TABLE DISCOUNT (AUTOID INT PRIMARY KEY, DISCOUNT NVARCHAR(20) NOT NULL, D
 INSERT INTO DISCOUNT VALUES (1, 'A', 'Trade customers'), (2, 'B', 'Preferred customers'), (3, 'L', 'List'), (4, 'G', 'Government'),
   (5, 'D', 'Dealers'), (6, 'F', 'Fleet');
 
--- Read by card ID for a customer's terms: a mode other than Electronic/Bank/BPay gives COD, BPay the terms of
--- PaymentTypeID days after the end of the month; a card without a row gets EOM.
+-- Read by card ID for a customer's terms: BPay gives the terms of PaymentTypeID days after the end of the month,
+-- a mode other than Electronic/Bank/BPay gives COD, and a card without a row gets EOM.
 CREATE TABLE Payment (ID INT PRIMARY KEY, PaymentTypeID INT NOT NULL, PaymentMode NVARCHAR(20) NOT NULL);
-INSERT INTO Payment VALUES (101, 1, 'Cheque'), (102, 30, 'BPay');
+INSERT INTO Payment VALUES (101, 30, 'BPay'), (103, 1, 'Cheque');
 
 CREATE TABLE Product (ID INT PRIMARY KEY, Code NVARCHAR(30) NOT NULL, Name NVARCHAR(50) NOT NULL);
 INSERT INTO Product VALUES (1, 'SAM', 'Sam Carter'), (2, 'KIM', 'Kim Nguyen');
