@@ -206,7 +206,7 @@ Public Module ProgramSettings
             .Password = "secret"
             .MYOB_Path = Path.Combine(StandInProcess.Root, "stubs/TdsServer/bin/Debug/net48/TdsServer.exe")
             .MYOB_Data_Path = "Clearwater.myo"
-            .MYOB_User = "Administrator;UID=Administrator"
+            .MYOB_User = "Administrator;UID=Administrator;MARS_Connection=Yes"
             .MYOB_Password = ""
             .MYOB_Version = "Account Right"
             .MYOB_Protocol = "Clearwater"

@@ -3,8 +3,7 @@ Imports Res = RalbeVo.ws.My.Resources
 
 ''' <summary>Sync runs (StartSync, Worker, OnWorkerDoWork) started the ways the program starts them, on fresh stand-in
 ''' data for each test. A step failing outside a Try skips the later ones, so each test picks the settings that let its
-''' step run: job statuses 0 end SyncOrders, no payment account ends SyncOrderPayments, no upload date skips invoices.
-''' The steps read the company file while a reader is open, which FreeTDS allows with MARS_Connection=Yes.</summary>
+''' step run: job statuses 0 end SyncOrders, no payment account ends SyncOrderPayments, no upload date skips invoices.</summary>
 Public Class SyncTests
     Implements IDisposable
 
@@ -16,7 +15,6 @@ Public Class SyncTests
     Public Sub New()
         ProgramSettings.UseStandIns()
         With Settings
-            .MYOB_User &= ";MARS_Connection=Yes"
             .Get_JobStatusID = 0
             .Set_JobStatusID = 0
             .EmailAddress = ""

@@ -61,6 +61,11 @@ Friend Class TdsSession
     Private LastHandle As Integer
     ' The TDS version as LOGINACK sends it (major byte first); taken from the client's LOGIN7.
     Private Version As Byte() = {&H74, 0, 0, 4}
+    ' MARS (asked for in PRELOGIN, as FreeTDS does with MARS_Connection=Yes): after the login every TDS packet
+    ' travels in an SMP DATA packet of a session, and each reply goes to the session of its request.
+    Private MarsAsked, Mars As Boolean
+    Private Sid As Integer
+    Private ReadOnly SendSeq As New Dictionary(Of Integer, Integer), RecvSeq As New Dictionary(Of Integer, Integer)
 
     Public Sub New(ByVal client As TcpClient, ByVal db As SqliteConnection)
         Me.Client = client
@@ -82,7 +87,7 @@ Friend Class TdsSession
             Do While data IsNot Nothing
                 Try
                     Select Case kind
-                        Case &H12 : PreLogin()
+                        Case &H12 : PreLogin(data)
                         Case &H10 : Login(data)
                         Case &H1 : Batch(data)
                         Case &H3 : Rpc(data)
@@ -96,6 +101,7 @@ Friend Class TdsSession
                     Done(&HFD, 2, 0)
                 End Try
                 Send()
+                If kind = &H10 Then Mars = MarsAsked
                 data = ReadMessage(kind)
             Loop
         Catch ex As IOException
@@ -109,6 +115,7 @@ Friend Class TdsSession
         Dim message As New MemoryStream
         Dim header(7) As Byte
         Do
+            If Mars AndAlso Not ReadSmpData() Then Return Nothing
             If Not ReadFull(header) Then Return Nothing
             kind = header(0)
             Dim body(header(2) * 256 + header(3) - 9) As Byte
@@ -116,6 +123,30 @@ Friend Class TdsSession
             message.Write(body, 0, body.Length)
         Loop Until (header(1) And 1) = 1
         Return message.ToArray()
+    End Function
+
+    ' Reads SMP headers up to the next DATA one, whose TDS packet follows. SYN opens a session, FIN is answered
+    ' with FIN, ACK only moves the client's window, which this server does not wait for.
+    Private Function ReadSmpData() As Boolean
+        Dim smp(15) As Byte
+        Do
+            If Not ReadFull(smp) Then Return False
+            Dim id As Integer = smp(2) + smp(3) * 256
+            If smp(1) = 1 Then SendSeq(id) = 0
+            RecvSeq(id) = BitConverter.ToInt32(smp, 8)
+            If smp(1) = 4 Then Net.Write(SmpHeader(4, id, 16), 0, 16)
+            If smp(1) = 8 Then Sid = id : Return True
+        Loop
+    End Function
+
+    ' SMP header: SMID, flags (4 FIN, 8 DATA), session, size, sequence number and the window granted to the client.
+    Private Function SmpHeader(ByVal flags As Byte, ByVal id As Integer, ByVal size As Integer) As Byte()
+        If flags = 8 Then SendSeq(id) += 1
+        Dim header As New List(Of Byte) From {&H53, flags, CByte(id And 255), CByte(id >> 8)}
+        header.AddRange(BitConverter.GetBytes(size))
+        header.AddRange(BitConverter.GetBytes(SendSeq(id)))
+        header.AddRange(BitConverter.GetBytes(RecvSeq(id) + 64))
+        Return header.ToArray()
     End Function
 
     Private Function ReadFull(ByVal buffer As Byte()) As Boolean
@@ -137,6 +168,7 @@ Friend Class TdsSession
         Do
             Dim size As Integer = Math.Min(4088, data.Length - offset)
             Dim header As Byte() = {4, CByte(If(offset + size >= data.Length, 1, 0)), CByte((size + 8) >> 8), CByte((size + 8) And 255), 0, 0, CByte(packet And 255), 0}
+            If Mars Then Net.Write(SmpHeader(8, Sid, size + 24), 0, 16)
             Net.Write(header, 0, 8)
             Net.Write(data, offset, size)
             offset += size
@@ -196,9 +228,14 @@ Friend Class TdsSession
 
 #Region " Login"
 
-    ' Options VERSION, ENCRYPTION (2 = not supported, so nothing is encrypted), INSTOPT and MARS (off).
-    Private Sub PreLogin()
-        Put(0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF, 11, 0, 0, 0, 0, 0, 2, 0, 0)
+    ' Options VERSION, ENCRYPTION (2 = not supported, so nothing is encrypted), INSTOPT and MARS (on when asked).
+    Private Sub PreLogin(ByVal data As Byte())
+        MarsAsked = False
+        For i As Integer = 0 To data.Length - 5 Step 5
+            If data(i) = &HFF Then Exit For
+            If data(i) = 4 Then MarsAsked = data(data(i + 1) * 256 + data(i + 2)) = 1
+        Next
+        Put(0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF, 11, 0, 0, 0, 0, 0, 2, 0, CByte(If(MarsAsked, 1, 0)))
     End Sub
 
     Private Sub Login(ByVal data As Byte())
