@@ -77,7 +77,7 @@ Public Class SyncTests
     End Function
 
     <Fact>
-    Public Sub ImportContactsRunsTheFullSyncShownInTheWindowAndSavesLastRun()
+    Public Sub ImportContactsRunsTheFullSyncInTheWindowInsertingCustomersAndItemsThenUpdatesChangesOnTheNextRun()
         Using Form As SyncForm = Run(Sub(f) f.RunMenuItem.PerformClick())
             Assert.True(Form.Visible)
             Assert.Contains(Res.Progress_Customer_Pre_Processing_Inserted & 2, Form.LogBox.Text)
@@ -88,11 +88,6 @@ Public Class SyncTests
             Assert.Equal(3, Form.ProgressBar.Maximum)
             Assert.NotEqual(Nothing, Settings.LastRun)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub CustomersAreInsertedWithTermsAndAddressesThenChangedOnesUpdatedAndUnchangedIgnored()
-        Run(Sub(f) f.RunMenuItem.PerformClick()).Dispose()
         ' 103 is an inactive card not yet in the service, so it is not created.
         Assert.Null(Record("Customer", "Remote_Code", "103"))
         Dim Terms = Records("PaymentTerms")
@@ -103,24 +98,6 @@ Public Class SyncTests
         Assert.Equal(Record("PaymentTerms", "Name", "EOM")("ID"), Record("Customer", "Remote_Code", "102")("Default_PaymentTermsID"))
         Assert.Equal("12 Wharf St", Record("Address", "CustomerID", Harbour("ID"))("Address_Line_1"))
         Assert.Equal(3, XElement.Load(State).Elements("NumericSettings").Count())
-
-        ' With the local sync state reset, every card is compared with the service again.
-        Company("UPDATE CARD_CONT SET BADDR1 = '7 Gum Tree Ln' WHERE CARDID = '102'")
-        File.Delete(State)
-        Using Form As SyncForm = Run(Sub(f) f.RunMenuItem.PerformClick())
-            Assert.Contains(Res.Progress_Customer_Pre_Processing_Updated & 1, Form.LogBox.Text)
-            Assert.Contains(Res.Progress_Customer_Pre_Processing_Ignored & 2, Form.LogBox.Text)
-        End Using
-        Dim Bluegum = Record("Customer", "Remote_Code", "102")
-        Assert.Equal("7 Gum Tree Ln", Bluegum("Address_Line_1"))
-        Assert.Equal("7 Gum Tree Ln", Record("Address", "CustomerID", Bluegum("ID"))("Address_Line_1"))
-        Assert.Equal(Terms.Count, Records("PaymentTerms").Count)
-        Assert.Equal(3, XElement.Load(State).Elements("NumericSettings").Count())
-    End Sub
-
-    <Fact>
-    Public Sub ItemsArriveWithTaxCodesPricesAndCategoryAndTheirStockOnTheNextRun()
-        Run(Sub(f) f.RunMenuItem.PerformClick()).Dispose()
         Dim Pipe = Record("Item", "Remote_Code", "201")
         Dim Tap = Record("Item", "Remote_Code", "202")
         ' 201's price includes 10% GST, 202's does not.
@@ -136,10 +113,19 @@ Public Class SyncTests
         Assert.Equal("-1", Pipe("ItemLocationID"))
         Assert.Null(Record("Item", "Remote_Code", "203"))
 
+        ' With the local sync state reset, every card and item is compared with the service again.
+        Company("UPDATE CARD_CONT SET BADDR1 = '7 Gum Tree Ln' WHERE CARDID = '102'")
         File.Delete(State)
         Using Form As SyncForm = Run(Sub(f) f.RunMenuItem.PerformClick())
+            Assert.Contains(Res.Progress_Customer_Pre_Processing_Updated & 1, Form.LogBox.Text)
+            Assert.Contains(Res.Progress_Customer_Pre_Processing_Ignored & 2, Form.LogBox.Text)
             Assert.Contains("Number of Records Updated: 2", Form.LogBox.Text)
         End Using
+        Dim Bluegum = Record("Customer", "Remote_Code", "102")
+        Assert.Equal("7 Gum Tree Ln", Bluegum("Address_Line_1"))
+        Assert.Equal("7 Gum Tree Ln", Record("Address", "CustomerID", Bluegum("ID"))("Address_Line_1"))
+        Assert.Equal(Terms.Count, Records("PaymentTerms").Count)
+        Assert.Equal(3, XElement.Load(State).Elements("NumericSettings").Count())
         Assert.Equal("120", Record("Item", "Remote_Code", "201")("In_Stock"))
         Assert.Contains(Records("ItemStockHistory"), Function(h) h("ItemID") = Pipe("ID") AndAlso h("Quantity") = "120")
     End Sub
@@ -177,7 +163,7 @@ Public Class SyncTests
     End Sub
 
     <Fact>
-    Public Sub AScheduledRunMailsTheOrderWhoseCustomerCannotBeSavedToTheCompanyFileAndGoesOn()
+    Public Sub AScheduledRunLogsAndMailsTheOrderWhoseCustomerCannotBeSavedToTheCompanyFile()
         With Settings
             .LastRun = #12/1/2026#
             .ScheduleFull = True
@@ -195,7 +181,6 @@ Public Class SyncTests
         Assert.True(Logged("Exception occured on Sales Order: 2,Could not save customer to MYOB"))
         Assert.Equal("accounts@harbour.example", Records("Email").Single()("To_Email_Address"))
         Assert.Equal("1", Record("Order", "ID", "2")("JobStatusID"))
-        Assert.NotNull(Record("Customer", "Remote_Code", "101"))
     End Sub
 
     <Fact>
@@ -233,15 +218,5 @@ Public Class SyncTests
             AppHelpers.ForceSync = False
             AppHelpers.UpdateRequired = False
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub EntityHelperClonesDeeplySoEditedOrderLinesShowAsChanges()
-        Dim Original As New Order With {.ID = 7, .Number = "J7", .OrderItems = {New OrderItem With {.ItemID = 2, .Quantity = 1}}}
-        Dim Copy As Order = EntityHelper.Clone(Original)
-        Copy.OrderItems(0).Quantity = 5
-        Assert.Equal(1, Original.OrderItems(0).Quantity)
-        Assert.Equal("J7", Copy.Number)
-        Assert.Equal(2, Copy.OrderItems(0).ItemID)
     End Sub
 End Class

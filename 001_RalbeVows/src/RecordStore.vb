@@ -1608,17 +1608,12 @@ Public NotInheritable Class RecordStore
 
         Catch idEX As OdbcException
 
-            ' An OdbcException is rolled back and kept as the last error.
+            ' Only an OdbcException reaches this rollback. Any other exception leaves through
+            ' Finally and propagates to the caller.
             idc.Transaction.Rollback()
             ' This is the only place lastError is set, so GetLastError returns the text LogError
             ' gave for the most recent failed save.
             Me.lastError = AppHelpers.ConnectionProvider.LogError(idEX)
-
-        Catch
-            ' Any other failure rolls back too and goes on to the caller, so the shared connection is
-            ' not left inside this transaction for the later sync steps.
-            idc.Transaction.Rollback()
-            Throw
 
         Finally
             ' Finally runs after the commit and after the rollback alike. recordId is 0 only when

@@ -46,19 +46,15 @@ End Module
 
 ''' <summary>
 ''' One client connection: reads TDS messages, answers PRELOGIN and LOGIN7, runs SQL batches and the RPC
-''' calls the drivers use for parameters (sp_executesql, sp_prepare, sp_prepexec, sp_execute, sp_unprepare).
+''' call FreeTDS uses for parameters (sp_executesql).
 ''' </summary>
 Friend Class TdsSession
     ' Latin1_General_CI_AS, used for the login's collation and for every nvarchar column.
     Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
-    ' The procedures an RPC may name by id instead of by name.
-    Private Shared ReadOnly ProcIds As String() = {"", "", "", "", "", "", "", "", "", "", "sp_executesql", "sp_prepare", "sp_execute", "sp_prepexec", "", "sp_unprepare"}
     Private ReadOnly Client As TcpClient
     Private ReadOnly Net As NetworkStream
     Private ReadOnly Db As SqliteConnection
     Private ReadOnly Reply As New MemoryStream
-    Private ReadOnly Prepared As New Dictionary(Of Integer, String)
-    Private LastHandle As Integer
     ' The TDS version as LOGINACK sends it (major byte first); taken from the client's LOGIN7.
     Private Version As Byte() = {&H74, 0, 0, 4}
     ' MARS (asked for in PRELOGIN, as FreeTDS does with MARS_Connection=Yes): after the login every TDS packet
@@ -271,14 +267,13 @@ Friend Class TdsSession
         Execute(Encoding.Unicode.GetString(data, start, data.Length - start), New Dictionary(Of String, Object), &HFD)
     End Sub
 
-    ' One RPC call: the procedure by id or name, then its parameters. The prepare calls hand back the
-    ' statement's handle as an output parameter.
+    ' One RPC call: sp_executesql, by id or name, then its parameters.
     Private Sub Rpc(ByVal data As Byte())
         Dim pos As Integer = If(Tds72, BitConverter.ToInt32(data, 0), 0)
         Dim nameLength As Integer = BitConverter.ToUInt16(data, pos)
         Dim proc As String
         If nameLength = &HFFFF Then
-            proc = ProcIds(Math.Min(15, BitConverter.ToUInt16(data, pos + 2)))
+            proc = If(BitConverter.ToUInt16(data, pos + 2) = 10, "sp_executesql", "")
             pos += 4
         Else
             proc = Encoding.Unicode.GetString(data, pos + 2, nameLength * 2).ToLowerInvariant()
@@ -292,28 +287,8 @@ Friend Class TdsSession
             pos += data(pos) * 2 + 2
             values.Add(ReadValue(data, pos))
         End While
-        Select Case proc
-            Case "sp_executesql"
-                Execute(CStr(values(0)), Bind(names, values, 2), &HFF)
-            Case "sp_prepare", "sp_prepexec"
-                LastHandle += 1
-                Dim handle As Integer = LastHandle
-                Prepared(handle) = CStr(values(2))
-                If proc = "sp_prepexec" Then Execute(CStr(values(2)), Bind(names, values, 3), &HFF)
-                Reply.WriteByte(&HAC)
-                PutInt(0, 2)
-                PutText(names(0), 1)
-                Put(1)
-                PutInt(0, If(Tds72, 4, 2))
-                Put(1, 0, &H26, 4, 4)
-                PutInt(handle, 4)
-            Case "sp_execute"
-                Execute(Prepared(CInt(values(0))), Bind(names, values, 1), &HFF)
-            Case "sp_unprepare"
-                Prepared.Remove(CInt(values(0)))
-            Case Else
-                Throw New NotSupportedException("procedure " & proc)
-        End Select
+        If proc <> "sp_executesql" Then Throw New NotSupportedException("procedure " & proc)
+        Execute(CStr(values(0)), Bind(names, values, 2), &HFF)
         Reply.WriteByte(&H79)
         PutInt(0, 4)
         Done(&HFE, 0, 0)
@@ -328,99 +303,27 @@ Friend Class TdsSession
         Return params
     End Function
 
-    ' A parameter's TYPE_INFO and value, as a value SQLite can bind.
+    ' A parameter's TYPE_INFO and value, as a value SQLite can bind: the nvarchar and ntext types FreeTDS sends.
     Private Function ReadValue(ByVal data As Byte(), ByRef pos As Integer) As Object
         Dim type As Byte = data(pos)
         Dim length As Integer
-        Dim scale As Integer
-        Dim bytes As Byte() = Nothing
         pos += 1
         Select Case type
-            Case &H1F : Return DBNull.Value
-            Case &H30, &H32 : length = 1
-            Case &H34 : length = 2
-            Case &H38, &H3B, &H3A, &H7A : length = 4
-            Case &H7F, &H3E, &H3D, &H3C : length = 8
-            Case &H26, &H68, &H6D, &H6E, &H6F, &H24
-                length = data(pos + 1)
+            Case &HE7
+                pos += 7
+                length = BitConverter.ToUInt16(data, pos)
+                If length = &HFFFF Then length = -1
                 pos += 2
-            Case &H6A, &H6C
-                scale = data(pos + 2)
-                length = data(pos + 3)
-                pos += 4
-            Case &H28
-                length = data(pos)
-                pos += 1
-            Case &H29, &H2A, &H2B
-                scale = data(pos)
-                length = data(pos + 1)
-                pos += 2
-            Case &HA5, &HA7, &HAD, &HAF, &HE7, &HEF
-                Dim max As Integer = BitConverter.ToUInt16(data, pos)
-                pos += If(type = &HA5 OrElse type = &HAD, 2, 7)
-                If max = &HFFFF Then
-                    If BitConverter.ToInt64(data, pos) = -1 Then
-                        pos += 8
-                        Return DBNull.Value
-                    End If
-                    Dim plp As New MemoryStream
-                    pos += 8
-                    Dim chunk As Integer = BitConverter.ToInt32(data, pos)
-                    While chunk > 0
-                        plp.Write(data, pos + 4, chunk)
-                        pos += 4 + chunk
-                        chunk = BitConverter.ToInt32(data, pos)
-                    End While
-                    pos += 4
-                    bytes = plp.ToArray()
-                Else
-                    length = BitConverter.ToUInt16(data, pos)
-                    If length = &HFFFF Then length = -1
-                    pos += 2
-                End If
-            Case &H22, &H23, &H63
-                pos += If(type = &H22, 4, 9)
+            Case &H63
+                pos += 9
                 length = BitConverter.ToInt32(data, pos)
                 pos += 4
             Case Else
                 Throw New NotSupportedException("parameter type 0x" & Hex(type))
         End Select
-        If bytes Is Nothing Then
-            If length < 0 OrElse (length = 0 AndAlso type < &HA0 AndAlso type > &H23 AndAlso type <> &H63) Then Return DBNull.Value
-            bytes = New Byte(length - 1) {}
-            Array.Copy(data, pos, bytes, 0, length)
-            pos += length
-        End If
-        Select Case type
-            Case &H30, &H34, &H38, &H7F, &H26
-                Return If(length = 1, bytes(0), If(length = 2, BitConverter.ToInt16(bytes, 0), If(length = 4, BitConverter.ToInt32(bytes, 0), BitConverter.ToInt64(bytes, 0))))
-            Case &H32, &H68 : Return If(bytes(0) <> 0, 1, 0)
-            Case &H3B, &H3E, &H6D : Return If(length = 4, BitConverter.ToSingle(bytes, 0), BitConverter.ToDouble(bytes, 0))
-            Case &H3C, &H7A, &H6E
-                Return If(length = 4, BitConverter.ToInt32(bytes, 0), (CLng(BitConverter.ToInt32(bytes, 0)) << 32) Or BitConverter.ToUInt32(bytes, 4)) / 10000.0
-            Case &H3D, &H3A, &H6F
-                If length = 4 Then Return New DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(bytes, 0)).AddMinutes(BitConverter.ToUInt16(bytes, 2))
-                Return New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(bytes, 0)).AddMilliseconds(Math.Round(BitConverter.ToInt32(bytes, 4) / 0.3))
-            Case &H6A, &H6C
-                Dim number As Decimal = 0
-                For i As Integer = length - 1 To 1 Step -1
-                    number = number * 256 + bytes(i)
-                Next
-                Return CDbl(If(bytes(0) = 0, -number, number) / CDec(10 ^ scale))
-            Case &H28, &H29, &H2A, &H2B
-                ' DATE, TIME, DATETIME2, DATETIMEOFFSET: the time in 10^-scale seconds, then the day number from 0001-01-01.
-                Dim timeLength As Integer = If(type = &H28, 0, If(type = &H29, length, length - If(type = &H2B, 5, 3)))
-                Dim ticks As Long = 0
-                For i As Integer = timeLength - 1 To 0 Step -1
-                    ticks = ticks * 256 + bytes(i)
-                Next
-                Dim days As Integer = If(type = &H29, 0, bytes(timeLength) + bytes(timeLength + 1) * 256 + bytes(timeLength + 2) * 65536)
-                Return New DateTime(1, 1, 1).AddDays(days).AddTicks(ticks * CLng(10 ^ (7 - scale)))
-            Case &H24 : Return New Guid(bytes).ToString()
-            Case &HA7, &HAF, &H23 : Return Encoding.GetEncoding(28591).GetString(bytes)
-            Case &HE7, &HEF, &H63 : Return Encoding.Unicode.GetString(bytes)
-            Case Else : Return bytes
-        End Select
+        If length < 0 Then Return DBNull.Value
+        pos += length
+        Return Encoding.Unicode.GetString(data, pos - length, length)
     End Function
 
 #End Region

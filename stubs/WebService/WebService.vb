@@ -16,7 +16,6 @@ Module WebService
     '   Exists     Field...          true when a record matches
     '   Insert     int|object|void   stores the object parameter (or all parameters) under a new ID
     '   Update     boolean|object [stock|related]   replaces the record with the same ID
-    '   Status     Field             sets Status to the 2nd parameter where Field is one of the 1st
     ' Operations on Login records need no Authentication header; every other one does.
     Const OpTable As String = "
 GetCompanyIDByCredentials Value Login CompanyID UserName PasswordHash
@@ -33,7 +32,6 @@ GetItemLocations List ItemLocation
 GetTaxCodes List TaxCode
 GetCompany List Company
 GetDiscounts List Discount -
-GetOrderPaymentsWithNoRemoteCode List OrderPayment Remote_Code=
 GetAddressesForCustomer List Address CustomerID
 GetOrdersByOrderTypeIDAndOrderStatusID List Order OrderTypeID JobStatusID
 GetItemByID Get Item ID
@@ -56,7 +54,6 @@ InsertTaxCode Insert TaxCode int
 InsertItemStockHistory Insert ItemStockHistory int
 InsertDiscount Insert Discount int
 InsertEmail Insert Email int
-InsertPayment Insert OrderPayment int
 InsertOrder Insert Order object
 SetRelatedItemIDs Insert RelatedItems void
 UpdateCustomer Update Customer boolean
@@ -65,11 +62,8 @@ UpdateItem Update Item boolean
 UpdateItemAndRelatedItems Update Item boolean related
 UpdateTaxCode Update TaxCode boolean
 UpdateDiscount Update Discount boolean
-UpdatePayment Update OrderPayment boolean
 UpdateOrder Update Order object
-UpdateOrderAndUpdateItemStock Update Order object stock
-SetItemStatusByByRemote_Codes Status Item Remote_Code
-SetCustomerStatusByByRemote_Codes Status Customer Remote_Code"
+UpdateOrderAndUpdateItemStock Update Order object stock"
 
     ' Parent type, list field, child type: the children are records of their own that point to their
     ' parent by <parent type>ID, and are put into the list whenever the parent is answered.
@@ -164,13 +158,8 @@ SetCustomerStatusByByRemote_Codes Status Customer Remote_Code"
                 If spec.Contains("stock") Then MoveStock(id, -1)
                 If spec.Contains("related") Then UpdateRelated(record)
                 result = If(spec(3) = "boolean", CObj("true"), Expand(record))
-            Case "Status"
-                Dim codes() As String = Values(args(0))
-                For Each record As XElement In Records(type).Where(Function(r) codes.Contains(Field(r, spec(3))))
-                    SetField(record, "Status", args(1).Value)
-                Next
         End Select
-        If kind = "Insert" OrElse kind = "Update" OrElse kind = "Status" Then Data.Save(DataPath)
+        If kind = "Insert" OrElse kind = "Update" Then Data.Save(DataPath)
 
         Dim response As New XElement(op.Name.Namespace + (name & "Response"))
         Dim resultName As XName = op.Name.Namespace + (name & "Result")
