@@ -86,6 +86,18 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub OkAfterARejectedLoginSavesTheCorrectedPasswordWithTheStatusListsEmpty()
+        Settings.Password = "wrong"
+        Answer(Click("OK"))
+        Using Host As HostForm = ShownHostForm()
+            Host.TextBox2.Text = "secret"
+            Host.Button1.PerformClick()
+            Assert.Equal(DialogResult.OK, Host.DialogResult)
+        End Using
+        Assert.Equal("secret", Reloaded().Password)
+    End Sub
+
+    <Fact>
     Public Sub SettingsFromTheTrayStopAtTheHiddenPaymentAccountQuery()
         Using Tray As New SyncForm
             Assert.True(Tray.TrayIcon.Visible)

@@ -100,10 +100,14 @@ Partial Public NotInheritable Class HostForm
             AppSettingsAccess.GetSettings().PaymentAccountNumber = oNum.Code
         End If
 
-        oNum = GetCardTypeComboBox().SelectedItem
-        AppSettingsAccess.GetSettings().Get_JobStatusID = oNum.Code
-        oNum = GetBankAccountComboBox().SelectedItem
-        AppSettingsAccess.GetSettings().Set_JobStatusID = oNum.Code
+        If GetCardTypeComboBox().SelectedIndex <> -1 Then
+            oNum = GetCardTypeComboBox().SelectedItem
+            AppSettingsAccess.GetSettings().Get_JobStatusID = oNum.Code
+        End If
+        If GetBankAccountComboBox().SelectedIndex <> -1 Then
+            oNum = GetBankAccountComboBox().SelectedItem
+            AppSettingsAccess.GetSettings().Set_JobStatusID = oNum.Code
+        End If
 
         If GetPercentFeeRadio().Checked = True Then AppSettingsAccess.GetSettings().InvoiceNumbering = 0
         If GetFlatFeeRadio().Checked = True Then AppSettingsAccess.GetSettings().InvoiceNumbering = 1
@@ -202,19 +206,21 @@ Partial Public NotInheritable Class HostForm
         If MsgBox(StringDecoder.ResolveString(-86029559), MsgBoxStyle.Information Or MsgBoxStyle.OkCancel) = vbCancel Then Return
 
         Dim oCMD As Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
-        Dim oDR As Odbc.OdbcDataReader
+        Dim oDR As Odbc.OdbcDataReader = Nothing
         Dim aItems As New List(Of String)
 
-        oCMD.CommandText = StringDecoder.ResolveString(-86029638)
+        Try
+            oCMD.CommandText = StringDecoder.ResolveString(-86029638)
 
-        oDR = oCMD.ExecuteReader
+            oDR = oCMD.ExecuteReader
 
-        While oDR.Read
-            aItems.Add(oDR(0))
-        End While
-
-        oDR.Close()
-        oCMD.Dispose()
+            While oDR.Read
+                aItems.Add(oDR(0))
+            End While
+        Finally
+            If oDR IsNot Nothing Then oDR.Close()
+            oCMD.Dispose()
+        End Try
 
         Try
             AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029687), MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
@@ -291,18 +297,20 @@ Partial Public NotInheritable Class HostForm
         If MsgBox(StringDecoder.ResolveString(-86029559), MsgBoxStyle.Information Or MsgBoxStyle.OkCancel) = vbCancel Then Return
 
         Dim oCMD As Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
-        Dim oDR As Odbc.OdbcDataReader
+        Dim oDR As Odbc.OdbcDataReader = Nothing
         Dim aItems As New List(Of String)
 
-        oCMD.CommandText = StringDecoder.ResolveString(-86029259)
-        oDR = oCMD.ExecuteReader
+        Try
+            oCMD.CommandText = StringDecoder.ResolveString(-86029259)
+            oDR = oCMD.ExecuteReader
 
-        While oDR.Read
-            aItems.Add(oDR(0))
-        End While
-
-        oDR.Close()
-        oCMD.Dispose()
+            While oDR.Read
+                aItems.Add(oDR(0))
+            End While
+        Finally
+            If oDR IsNot Nothing Then oDR.Close()
+            oCMD.Dispose()
+        End Try
 
         Try
             AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029200), MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
