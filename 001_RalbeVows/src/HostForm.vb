@@ -1060,7 +1060,7 @@ Partial Public NotInheritable Class HostForm
         End If
 
         ' -1 means neither the saved account nor any earlier selection survived the clear above.
-        If GetComboBox1().SelectedIndex = -1 Then
+        If GetComboBox1().SelectedIndex = -1 AndAlso GetComboBox1().Items.Count > 0 Then
             ' This requires at least one account to have been read. On an empty list, setting
             ' SelectedIndex to 0 raises ArgumentOutOfRangeException.
             GetComboBox1().SelectedIndex = 0
@@ -1080,10 +1080,13 @@ Partial Public NotInheritable Class HostForm
         If AppHelpers.ConnectionProvider.SelectFile(GetComboBox2().Text, AppSettingsAccess.GetSettings().MYOB_Protocol, False) = True Then
             ' Loading must happen between SelectFile and CloseFile because LoadPaymentAccounts
             ' runs on the connection that SelectFile opens.
-            LoadPaymentAccounts()
-            ' CloseFile is reached only on the success path. When SelectFile returns anything
-            ' other than True, nothing here closes a file.
-            AppHelpers.ConnectionProvider.CloseFile()
+            Try
+                LoadPaymentAccounts()
+            Finally
+                ' CloseFile runs whenever SelectFile returned True, even if the load throws. When
+                ' SelectFile returns anything other than True, nothing here closes a file.
+                AppHelpers.ConnectionProvider.CloseFile()
+            End Try
             ' Setting the function name as the return value leaves False in place on every path
             ' that does not reach this line.
             TryApplyProtocol = True
