@@ -79,13 +79,16 @@ Public NotInheritable Class ReceiptRecord
             cmd.ExecuteNonQuery()
         Catch ex As Odbc.OdbcException
             LastError = AppHelpers.ConnectionProvider.SaveDebugInfoToText(ex)
+            cmd.Dispose()
             Return False
         End Try
+        cmd.Dispose()
 
         ' The ID lookup matches on Period and Amount and runs on the shared data connection, not
         ' on the connection passed to the constructor.
         cmd = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand()
-        cmd.CommandText = StringDecoder.ResolveString(-86043794) & Period & StringDecoder.ResolveString(-86044007) & Amount & StringDecoder.ResolveString(-86043915)
+        cmd.CommandText = StringDecoder.ResolveString(-86043794) & Period & StringDecoder.ResolveString(-86044007) & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringDecoder.ResolveString(-86043915)
+        RecordId = 0
         Dim reader As Odbc.OdbcDataReader = cmd.ExecuteReader()
         If reader.Read() Then
             If Not TypeOf reader(0) Is DBNull Then
