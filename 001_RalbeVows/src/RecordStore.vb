@@ -1107,7 +1107,8 @@ Public NotInheritable Class RecordStore
         ' PrimaryKey is an Integer, so the appended text is only digits, with a leading minus sign
         ' for negative keys.
         idc.CommandText = StringDecoder.ResolveString(-86042185) & PrimaryKey
-        Dim idr As OdbcDataReader
+        Dim idr As OdbcDataReader = Nothing
+        Try
         idr = idc.ExecuteReader
         If idr.Read Then
             ' recordId is set only when the first query finds a row. SaveRecord treats a recordId
@@ -1267,6 +1268,9 @@ Public NotInheritable Class RecordStore
         End If
 
         idr.Close()
+        Finally
+            If idr IsNot Nothing AndAlso Not idr.IsClosed Then idr.Close()
+        End Try
 
     End Sub
 
@@ -1285,6 +1289,7 @@ Public NotInheritable Class RecordStore
 
         ' The transaction is started on the constructor's connection, which must already be open.
         trans = Me.connection.BeginTransaction
+        Dim saved As Boolean = False
 
         Try
             ' A command on a connection with an open transaction must carry that transaction, or
@@ -1604,6 +1609,7 @@ Public NotInheritable Class RecordStore
 
             idc.ExecuteNonQuery()
             trans.Commit()
+            saved = True
 
 
         Catch idEX As OdbcException
@@ -1619,7 +1625,9 @@ Public NotInheritable Class RecordStore
             ' Finally runs after the commit and after the rollback alike. recordId is 0 only when
             ' no LoadRecord call has found a row, so that case is treated as a new record and the
             ' id is fetched from the database. Otherwise the loaded key is reused.
-            If Me.recordId = 0 Then
+            If Not saved Then
+                Me.newId = 0
+            ElseIf Me.recordId = 0 Then
                 idc.CommandText = StringDecoder.ResolveString(-86041380)
                 ' The first column of the first row becomes newId through an implicit Integer
                 ' conversion.
