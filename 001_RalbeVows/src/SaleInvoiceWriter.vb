@@ -39,7 +39,7 @@ Partial Public NotInheritable Class SaleInvoiceWriter
     Private FullTaxRateParam As Odbc.OdbcParameter = New Odbc.OdbcParameter(String.Empty, Odbc.OdbcType.Double, 5)
     Private TaxCodeIDParam As Odbc.OdbcParameter = New Odbc.OdbcParameter(String.Empty, Odbc.OdbcType.Int, 3)
     Private UnitIDNumberParam As Odbc.OdbcParameter = New Odbc.OdbcParameter(String.Empty, Odbc.OdbcType.Int, 30)
-    Private JobNumberParam As Odbc.OdbcParameter = New Odbc.OdbcParameter(String.Empty, Odbc.OdbcType.VarChar, 1)
+    Private JobNumberParam As Odbc.OdbcParameter = New Odbc.OdbcParameter(String.Empty, Odbc.OdbcType.VarChar)
     Private CustomDimensionParam As Odbc.OdbcParameter = New Odbc.OdbcParameter(String.Empty, Odbc.OdbcType.VarChar, 255)
 #End Region
 
