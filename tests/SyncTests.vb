@@ -78,6 +78,8 @@ Public Class SyncTests
 
     <Fact>
     Public Sub ImportContactsRunsTheFullSyncInTheWindowInsertingCustomersAndItemsThenUpdatesChangesOnTheNextRun()
+        ' A main contact with no home phone holds NULL there.
+        Company("UPDATE CARD_CONT SET CPHONE2 = NULL WHERE CARDID = '102'")
         Using Form As SyncForm = Run(Sub(f) f.RunMenuItem.PerformClick())
             Assert.True(Form.Visible)
             Assert.Contains(Res.Progress_Customer_Pre_Processing_Inserted & 2, Form.LogBox.Text)

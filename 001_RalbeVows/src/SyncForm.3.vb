@@ -247,17 +247,17 @@ Partial Public NotInheritable Class SyncForm
 
         Dim reader As OdbcDataReader = cmd.ExecuteReader
         If reader.Read Then
-            cust.Address_Line_1 = CStr(reader("BADDR1"))
-            cust.Address_Line_2 = CStr(reader("BADDR2"))
-            cust.Suburb = CStr(reader("BADDR3"))
-            cust.State = CStr(reader("BADDR4"))
-            cust.Country = CStr(reader("BADDR5"))
-            cust.Postcode = CStr(reader("BADDR6"))
-            cust.Business_Phone = CStr(reader("CPHONE1"))
-            cust.Home_Phone = CStr(reader("CPHONE2"))
-            cust.Mobile_Phone = CStr(reader("CPHONE3"))
-            cust.Fax = CStr(reader("CFAX"))
-            cust.Email = CStr(reader("CEMAIL"))
+            cust.Address_Line_1 = reader("BADDR1").ToString
+            cust.Address_Line_2 = reader("BADDR2").ToString
+            cust.Suburb = reader("BADDR3").ToString
+            cust.State = reader("BADDR4").ToString
+            cust.Country = reader("BADDR5").ToString
+            cust.Postcode = reader("BADDR6").ToString
+            cust.Business_Phone = reader("CPHONE1").ToString
+            cust.Home_Phone = reader("CPHONE2").ToString
+            cust.Mobile_Phone = reader("CPHONE3").ToString
+            cust.Fax = reader("CFAX").ToString
+            cust.Email = reader("CEMAIL").ToString
             ' The first word becomes First_Name and the rest, rejoined with single spaces,
             ' Last_Name. "Mary Ann Lee" gives "Mary" and "Ann Lee"; a leading space gives an empty
             ' First_Name.
@@ -271,7 +271,7 @@ Partial Public NotInheritable Class SyncForm
                     cust.Last_Name = Join(NameSplit.ToArray, " ")
                 End If
             Else
-                cust.First_Name = CStr(reader("CNAME"))
+                cust.First_Name = reader("CNAME").ToString
                 cust.Last_Name = String.Empty
             End If
 
@@ -307,12 +307,12 @@ Partial Public NotInheritable Class SyncForm
 
         Dim reader As OdbcDataReader = cmd.ExecuteReader
         If reader.Read Then
-            addr.Address_Line_1 = CStr(reader("BADDR1"))
-            addr.Address_Line_2 = CStr(reader("BADDR2"))
-            addr.Suburb = CStr(reader("BADDR3"))
-            addr.State = CStr(reader("BADDR4"))
-            addr.Country = CStr(reader("BADDR5"))
-            addr.Postcode = CStr(reader("BADDR6"))
+            addr.Address_Line_1 = reader("BADDR1").ToString
+            addr.Address_Line_2 = reader("BADDR2").ToString
+            addr.Suburb = reader("BADDR3").ToString
+            addr.State = reader("BADDR4").ToString
+            addr.Country = reader("BADDR5").ToString
+            addr.Postcode = reader("BADDR6").ToString
             ' A null phone, email or name leaves the value already in addr untouched.
             If Not TypeOf reader("CPHONE1") Is DBNull Then
                 addr.Phone = CStr(reader("CPHONE1"))
