@@ -27,7 +27,10 @@ Partial Public NotInheritable Class SyncForm
         End With
 
 
-        Dim dr As OdbcDataReader = cmd.ExecuteReader
+        Dim tmpListDiscountItems As List(Of RalbeVo.ws.DiscountItem) = New List(Of RalbeVo.ws.DiscountItem)
+        Dim dr As OdbcDataReader = Nothing
+        Try
+        dr = cmd.ExecuteReader
 
         Dim fila As Integer = Nothing
         For fila = 0 To discount.DiscountItems.Length - 1 'discounts 
@@ -38,7 +41,6 @@ Partial Public NotInheritable Class SyncForm
 
 
         Dim tmpListId As List(Of Integer) = New List(Of Integer)
-        Dim tmpListDiscountItems As List(Of RalbeVo.ws.DiscountItem) = New List(Of RalbeVo.ws.DiscountItem)
 
         Do While dr.Read
 
@@ -87,8 +89,10 @@ siguiente:
 
             End If
         Loop
-        dr.Close()
-        cmd.Dispose()
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cmd.Dispose()
+        End Try
 
         Dim listaTmp As List(Of RalbeVo.ws.DiscountItem) = New List(Of RalbeVo.ws.DiscountItem)
         listaTmp.AddRange(discount.DiscountItems)
