@@ -11,13 +11,15 @@ Partial Public NotInheritable Class SyncForm
     ''' logged at the end.
     ''' </summary>
     Private Sub ImportSalesItems()
+        Dim cmd As OdbcCommand = Nothing
+        Dim dr As OdbcDataReader = Nothing
         Try
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Database: Customer"))
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Progress, 0))
 
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Description, "Reading Data into SysaVio..."))
 
-            Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.GetODBCConnection().CreateCommand()
+            cmd = AppHelpers.ConnectionProvider.GetODBCConnection().CreateCommand()
             cmd.CommandText = "Select COUNT(*) From _BTName With (NoLock) Where CO_Cust_Acc = -1"
 
             ' The count uses the same filter as the row query, so progress reaches recordCount
@@ -38,7 +40,7 @@ Partial Public NotInheritable Class SyncForm
                 GetOtherItemLocationIds(multiLocationID)
             End If
 
-            Dim dr As OdbcDataReader = cmd.ExecuteReader()
+            dr = cmd.ExecuteReader()
 
             Dim d0 As Discount = Nothing
             Dim d1 As Discount = Nothing
@@ -411,6 +413,14 @@ NextRecord:
             AppHelpers.ConnectionProvider.ClearGarbageCollection()
         Catch ex As Exception
             Dim LocalStackTrace As String = ex.Message
+            If dr IsNot Nothing Then dr.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Import stopped: " & ex.Message))
+            Try
+                AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Customer - Import stopped - " & ex.Message, My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
+                AppHelpers.ServiceGateway.ClearGarbageCollection()
+            Catch
+            End Try
         End Try
     End Sub
 
@@ -425,6 +435,7 @@ NextRecord:
         ' ODBC binds "?" by position, so the parameter name is not used for matching.
         cmd.Parameters.AddWithValue("@TC_Code", code)
         Dim dr As OdbcDataReader = cmd.ExecuteReader()
+        Try
 
         Dim ctr As Boolean = dr.Read()
         If ctr = True Then
@@ -435,8 +446,10 @@ NextRecord:
             target.Status = 0
         End If
 
+        Finally
         dr.Close()
         cmd.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
