@@ -144,7 +144,7 @@ Partial Public Class SyncForm
                 End If
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepName, "Update Job in Intergrator Database"))
                 AppHelpers.ServiceGateway.GetClient().UpdateOrder(o)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, OrderTypeName & " number " & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, OrderTypeName & " number " & o.ID & StringDecoder.ResolveString(-86036216) & orderReference))
                 AppHelpers.ServiceGateway.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Updated Sales Order:" & o.ID & StringDecoder.ResolveString(-86036121) & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference, MyInstances.GetComputer().Name, AppHelpers.ServiceGateway.GetWSUserID())
                 AppHelpers.ServiceGateway.GetFirmDetail()
             Else
@@ -317,12 +317,17 @@ Partial Public Class SyncForm
         cmd.CommandText = "SELECT SUM(Quantity) AS sumst FROM OrderItemRecord WHERE OrderID=" & orderId & " AND OrderTypeID=" & orderTypeId
         dr = cmd.ExecuteReader
         Dim Qty As System.Nullable(Of Double)
-        If dr.Read Then
-            Qty = CType(dr(0), System.Nullable(Of Double))
-            _QuoteTotalItemQty = Qty
-        End If
-        dr.Close()
-        cmd.Dispose()
+        Try
+            If dr.Read Then
+                If Not TypeOf dr(0) Is DBNull Then
+                    Qty = CType(dr(0), System.Nullable(Of Double))
+                End If
+                _QuoteTotalItemQty = Qty
+            End If
+        Finally
+            dr.Close()
+            cmd.Dispose()
+        End Try
         Return _QuoteTotalItemQty
     End Function
 
@@ -338,7 +343,9 @@ Partial Public Class SyncForm
         dr = cmd.ExecuteReader
         Dim Qty As System.Nullable(Of Double)
         If dr.Read Then
-            Qty = CType(dr(0), System.Nullable(Of Double))
+            If Not TypeOf dr(0) Is DBNull Then
+                Qty = CType(dr(0), System.Nullable(Of Double))
+            End If
             _CustomerQuantityOfGoodsToShip = Qty
         End If
         dr.Close()
@@ -450,7 +457,7 @@ Partial Public Class SyncForm
                 ' Only the text before the first "-" is used. For example, "A12 - 3" gives "A12".
                 Dim parts As String() = Split(_invoiceNumber, "-")
                 Dim _invoiceNumberPrefix As String = parts(0).Trim
-                cmd.CommandText = "SELECT Remote_Code FROM Order AND Custom_Text_1 LIKE '%" & Replace(_invoiceNumberPrefix, "'", "") & "'"
+                cmd.CommandText = "SELECT Remote_Code FROM [Order] WHERE Custom_Text_1 LIKE '%" & Replace(_invoiceNumberPrefix, "'", "") & "'"
                 dr = cmd.ExecuteReader
                 If dr.Read Then
                     If dr(0) Is DBNull.Value = False Then
