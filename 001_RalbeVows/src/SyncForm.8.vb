@@ -123,6 +123,7 @@ Partial Public NotInheritable Class SyncForm
             dbOdbcCommand.CommandText = dbOdbcCommand.CommandText & " ORDER BY Sale.SaleID ASC"
             dbOdbcDataReader = dbOdbcCommand.ExecuteReader()
             lngHighestTransID = New List(Of Integer)
+            Try
 
             Do While dbOdbcDataReader.Read()
                 lngHighestTransID.Add(ImportOrder(dbOdbcDataReader.Item("SaleID"), AppHelpers.Store, lngOrderTypeID, intStatusId, lstitem, lngPaymentMethodID, arrTerm, arrUsers, intLocationID, totalorderinserted, totalorderupdated, totalpaymentinserted, totalpaymentupdated))
@@ -132,8 +133,9 @@ Partial Public NotInheritable Class SyncForm
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressDetail, "Uploading (" & intCounter & " of " & intRecordCount))
                 AppHelpers.Store.Reconnect()
             Loop
-
+            Finally
             dbOdbcDataReader.Close()
+            End Try
             If lngHighestTransID.Count > 0 Then
 
 
@@ -204,6 +206,7 @@ Partial Public NotInheritable Class SyncForm
         cntCustomer.CommandText = StringDecoder.ResolveString(-86039587) & intRemoteInvoiceID
 
         Dim drNextRecord As Odbc.OdbcDataReader = cntCustomer.ExecuteReader()
+        Try
 
         ' The sale row is expected to exist, because its SaleID came from the caller's reader.
         drNextRecord.Read()
@@ -309,7 +312,10 @@ Partial Public NotInheritable Class SyncForm
                     dataOrderItem = lineItem
                     ' A matched line is looked up at the location of its current item. A new line
                     ' is looked up at intLocationID.
-                    existItemLocationId = FindItemByID(arritems, dataOrderItem.ItemID).ItemLocationID
+                    Dim existItem As Item = FindItemByID(arritems, dataOrderItem.ItemID)
+                    If existItem IsNot Nothing Then
+                        existItemLocationId = existItem.ItemLocationID
+                    End If
                     Exit For
 
                 End If
@@ -448,8 +454,10 @@ Partial Public NotInheritable Class SyncForm
 
 
 
+        Finally
         drNextRecord.Close()
         cntCustomer.Dispose()
+        End Try
         ' The SaleID is returned so the caller can record the highest SaleID imported.
         ImportOrder = currentOrder.Remote_Code
         Return ImportOrder
