@@ -435,6 +435,7 @@ Partial Public NotInheritable Class SyncForm
         Dim SettingForm As New HostForm
 
         SettingForm.ShowDialog(Me)
+        SettingForm.Dispose()
 
         TrayIcon.Visible = True
 
