@@ -169,6 +169,19 @@ Public Class UpdaterTests
     End Sub
 
     <Fact>
+    Public Sub UnderACommaDecimalCultureAFractionalRevisionStillFindsTheNewerRows()
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            File.WriteAllText(Path.Combine(AppDir, "Revision.dat"), "1,5")
+            Assert.True(NewUpdater().UpdatesAvailable())
+            Assert.Equal(Server.FileNames.Count, NewUpdater().GetUpdateRows().Select("Newer = 1").Length)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AtTheSameRevisionAMissingFileCountsUnlessRunnable()
         File.WriteAllText(Path.Combine(AppDir, "Revision.dat"), "2")
         Dim Rows As DataTable = NewUpdater().GetUpdateRows()

@@ -249,6 +249,8 @@ Imports System.Drawing.Imaging
 
         Catch ex As Exception
             RedirectedHome = m_Home
+        Finally
+            GarsaLixConnection.Close()
         End Try
 
         m_Home = RedirectedHome
@@ -451,7 +453,9 @@ Imports System.Drawing.Imaging
                 mAdapter.Fill(mDataTable)
                 Exit Try
             Catch ex As SqlException
-
+                Hold_Open = False
+                Close()
+                Throw
             End Try
             Close()
             If TableName.Trim.Length > 0 Then mDataTable.TableName = TableName
@@ -603,7 +607,7 @@ Imports System.Drawing.Imaging
             InitializeData()
         End If '!m_Home_Initialized
 
-        UpdatesDataTable = GetDataTable("SELECT Revision,FileName,AltPath,Filehash,Overwritable,Runnable FROM Updates WHERE Application_ID = " & m_ID & " AND Revision >= " & m_Revision & " AND Status <> 1")
+        UpdatesDataTable = GetDataTable("SELECT Revision,FileName,AltPath,Filehash,Overwritable,Runnable FROM Updates WHERE Application_ID = " & m_ID & " AND Revision >= " & m_Revision.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND Status <> 1")
 
         If UpdatesDataTable Is Nothing Then Return False
         If UpdatesDataTable.Rows.Count > 0 Then
@@ -671,7 +675,7 @@ Imports System.Drawing.Imaging
             With UpdatesDataTable
                 For X As Integer = 0 To UpdatesDataTable.Rows.Count - 1
                     FilePath = System.IO.Path.Combine(AppPath, UpdatesDataTable.Rows(X).Item("FileName"))
-                    If Not IsDBNull(UpdatesDataTable.Rows(X).Item("AltPath")) Then
+                    If Not IsDBNull(UpdatesDataTable.Rows(X).Item("AltPath")) AndAlso UpdatesDataTable.Rows(X).Item("AltPath").ToString.Trim.Length > 0 Then
                         FilePath = UpdatesDataTable.Rows(X).Item("AltPath")
                     End If
 
@@ -707,14 +711,14 @@ Imports System.Drawing.Imaging
 
     Public Function GetUpdateRows(Optional ByRef RequiresRestart As Boolean = False) As DataTable
         GetUpdateRows = Nothing
-        Dim UpdatesDataTable As DataTable = GetDataTable("SELECT ID,Revision,FileName,Description,AltPath,Filehash,Overwritable,Runnable,DATALENGTH(DataZip) AS FileSize,NULL AS Newer FROM Updates WHERE Application_ID = " & m_ID & " AND Revision >= " & m_Revision & " AND Status <> 1 ORDER BY Run_Order")
+        Dim UpdatesDataTable As DataTable = GetDataTable("SELECT ID,Revision,FileName,Description,AltPath,Filehash,Overwritable,Runnable,DATALENGTH(DataZip) AS FileSize,NULL AS Newer FROM Updates WHERE Application_ID = " & m_ID & " AND Revision >= " & m_Revision.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND Status <> 1 ORDER BY Run_Order")
         If UpdatesDataTable Is Nothing Then Return Nothing
 
         If UpdatesDataTable.Rows.Count > 0 Then
             Dim FilePath As String
             For X As Integer = 0 To UpdatesDataTable.Rows.Count - 1
                 FilePath = System.IO.Path.Combine(AppPath, UpdatesDataTable.Rows(X).Item("FileName"))
-                If Not IsDBNull(UpdatesDataTable.Rows(X).Item("AltPath")) Then FilePath = UpdatesDataTable.Rows(X).Item("AltPath")
+                If Not IsDBNull(UpdatesDataTable.Rows(X).Item("AltPath")) AndAlso UpdatesDataTable.Rows(X).Item("AltPath").ToString.Trim.Length > 0 Then FilePath = UpdatesDataTable.Rows(X).Item("AltPath")
 
                 If System.IO.File.Exists(FilePath) Then
                     Select Case CDec(UpdatesDataTable.Rows(X).Item("Revision"))
@@ -764,6 +768,8 @@ Imports System.Drawing.Imaging
 
             Dim UpdatesDataTable As DataTable = GetUpdateRows()
             If UpdatesDataTable Is Nothing Then
+                Hold_Open = False
+                Close()
                 Exit Sub
             End If
             Dim NewerRows() As DataRow = UpdatesDataTable.Select("Newer = 1")
@@ -773,10 +779,12 @@ Imports System.Drawing.Imaging
 
             If Rows.Count = 0 Then
                 'No downloads necessary.
+                Hold_Open = False
+                Close()
                 Exit Sub
             End If
             RestartFiles.Clear()
-            Dim UpdateFiles As New SortedList(Of String, String)
+            Dim UpdateFiles As New SortedList(Of Integer, String)
             If System.IO.Directory.Exists(UpdateDirectory) Then
                 System.IO.Directory.Delete(UpdateDirectory, True)
             End If
@@ -804,6 +812,13 @@ Imports System.Drawing.Imaging
                     If Not Dr.IsClosed Then
                         Dr.Close()
                     End If
+                End If
+                If Downloader.CancellationPending Then
+                    RestartFiles.Clear()
+                    Com.Dispose()
+                    Hold_Open = False
+                    m_Connection.Close()
+                    Exit Sub
                 End If
                 Downloader.ReportProgress(DownloadedBytes, "Downloading " & CStr(Rows(RowNumber).Item("FileName")))
                 Dim DestinationFile As String = System.IO.Path.Combine(UpdateDirectory, Rows(RowNumber).Item("FileName"))
@@ -846,10 +861,11 @@ Imports System.Drawing.Imaging
                     newRevision = CDec(Rows(RowNumber).Item("Revision"))
                 End If
 
-                If CBool(Rows(RowNumber).Item("Runnable")) And CBool(Rows(RowNumber).Item("Overwritable")) Then UpdateFiles.Add(Rows(RowNumber).Item("ID"), DestinationFile)
+                If CBool(Rows(RowNumber).Item("Runnable")) And CBool(Rows(RowNumber).Item("Overwritable")) Then UpdateFiles.Add(RowNumber, DestinationFile)
                 If System.IO.File.Exists(DestinationFile) Then System.IO.File.Delete(DestinationFile)
                 If Not System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(DestinationFile)) Then System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(DestinationFile))
                 File_Stream = New System.IO.FileStream(DestinationFile, System.IO.FileMode.CreateNew, System.IO.FileAccess.Write, System.IO.FileShare.Write)
+                Try
                 Dim FileSizeInBytes As Integer = Rows(RowNumber).Item("FileSize")
                 Dim Buffer(FileSizeInBytes - 1) As Byte
 
@@ -887,8 +903,10 @@ Imports System.Drawing.Imaging
 
                     End While
                     BW.Close()
-                    File_Stream.Close()
                 End If
+                Finally
+                    File_Stream.Close()
+                End Try
                 Dr.Close()
 
                 Appendlog("ID = " & Rows(RowNumber).Item("ID") & " " & Rows(RowNumber).Item("FileName") & " downloaded")
@@ -911,6 +929,7 @@ Imports System.Drawing.Imaging
             Dr.Close()
             Com.Dispose()
             m_Connection.Close()
+            Hold_Open = False
 
 
             If UpdateFiles.Count > 0 Then
@@ -1106,6 +1125,7 @@ Imports System.Drawing.Imaging
 
         Private Sub DownloadWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DownloadWorker.DoWork
             m_Owner.GetUpdates(DownloadWorker)
+            e.Cancel = DownloadWorker.CancellationPending
 
         End Sub
 
@@ -1148,6 +1168,11 @@ Imports System.Drawing.Imaging
 
         Private Sub DownloadWorker_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles DownloadWorker.RunWorkerCompleted
             PB.Visible = False
+            If e.Error IsNot Nothing OrElse e.Cancelled Then
+                lblPB.Text = m_Owner.Update_Aborted_Message_Prompt
+                btnCancel.Text = "Close"
+                Exit Sub
+            End If
 
             If m_Owner.RestartFiles.Count > 0 Then
                 Dim FilelistString As New System.Text.StringBuilder
@@ -1203,7 +1228,9 @@ Imports System.Drawing.Imaging
             DeleteObject(iconInfo.hbmMask)
 
             If System.Drawing.Bitmap.GetPixelFormatSize(bmp.PixelFormat) < 32 Then
-                Return System.Drawing.Icon.FromHandle(shfi.hIcon).ToBitmap()
+                Dim iconBitmap As Bitmap = System.Drawing.Icon.FromHandle(shfi.hIcon).ToBitmap()
+                DestroyIcon(shfi.hIcon)
+                Return iconBitmap
             End If
 
             Dim nRect As Rectangle = New Rectangle(0, 0, bmp.Width, bmp.Height)
@@ -1227,8 +1254,6 @@ Imports System.Drawing.Imaging
                 End If
             Next
 
-            bmp.UnlockBits(bmpData)
-
             Dim retval As Bitmap = New Bitmap(bmp.Width, bmp.Height)
             Dim g As Graphics = Graphics.FromImage(retval)
             g.Clear(Color.Transparent)
@@ -1240,6 +1265,8 @@ Imports System.Drawing.Imaging
             End If
 
             g.Dispose()
+            bmp.UnlockBits(bmpData)
+            DestroyIcon(shfi.hIcon)
 
             Return retval
         End Function
