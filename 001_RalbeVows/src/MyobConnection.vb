@@ -67,49 +67,4 @@ Public NotInheritable Class MyobConnection
     Public Function GetCompanyId() As Integer
         Return _companyId
     End Function
-
-    ' Other names the sync steps reach these members by.
-    Public ReadOnly Property Client() As IntegrationSoapClient
-        Get
-            Return _client
-        End Get
-    End Property
-    Public Function dwm() As IntegrationSoapClient
-        Return _client
-    End Function
-    Public Function GetService() As IntegrationSoapClient
-        Return _client
-    End Function
-    Public ReadOnly Property ProcessID() As Integer
-        Get
-            Return _userId
-        End Get
-    End Property
-    Public Function dwn() As Integer
-        Return _userId
-    End Function
-    Public Function GetWSUserID() As Integer
-        Return _userId
-    End Function
-    Public Function GetSessionId() As Integer
-        Return _userId
-    End Function
-    Public Function GetWSCompanyID() As Integer
-        Return _companyId
-    End Function
-    Public Sub CommitTransaction()
-        Reconnect()
-    End Sub
-    Public Sub dbc()
-        Reconnect()
-    End Sub
-    Public Sub ClearGarbageCollection()
-        Reconnect()
-    End Sub
-    Public Sub KeepAlive()
-        Reconnect()
-    End Sub
-    Public Sub GetFirmDetail()
-        Reconnect()
-    End Sub
 End Class

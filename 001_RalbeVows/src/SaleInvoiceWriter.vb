@@ -113,8 +113,8 @@ Partial Public NotInheritable Class SaleInvoiceWriter
 
         Dim DefaultTaxCode As TaxCode
         ' Only the first company is used, so the call throws if no companies are returned.
-        Dim DefaultCompany As Company = AppHelpers.ServiceGateway.GetClient().GetCompany()(0)
-        DefaultTaxCode = AppHelpers.ServiceGateway.GetClient().GetTaxCodeByID(DefaultCompany.Default_TaxCodeID)
+        Dim DefaultCompany As Company = AppHelpers.Store.GetClient().GetCompany()(0)
+        DefaultTaxCode = AppHelpers.Store.GetClient().GetTaxCodeByID(DefaultCompany.Default_TaxCodeID)
         If DefaultTaxCode Is Nothing Then
             SaleTaxCodeParam.Value = String.Empty
         Else
@@ -209,7 +209,7 @@ Partial Public NotInheritable Class SaleInvoiceWriter
 
         ' Inserts the custom dimension item
         If AppHelpers.ConnectionProvider.UseCustomDimensions() And Not JobType.ToLower() = StringDecoder.ResolveString(-86040996) Then
-            Dim DimensionItem As Item = AppHelpers.ServiceGateway.GetClient().GetItemByID(OrderItem.ItemID)
+            Dim DimensionItem As Item = AppHelpers.Store.GetClient().GetItemByID(OrderItem.ItemID)
             ' Remote_Code must be numeric for CInt to succeed.
             If IsAutoInsertIntoSale(CInt(DimensionItem.Remote_Code), Command.Transaction) Then
                 UserId &= StringDecoder.ResolveString(-86044224)
@@ -278,7 +278,7 @@ Partial Public NotInheritable Class SaleInvoiceWriter
         Dim UntPrice As Double = GetItemRealUnitPrice(System.Convert.ToDouble(CDec(OrderItem.Price)), CType(OrderItem.Discount_Type, DiscountType), OrderItem.Discount_Value)
         ' Tax is charged on the discounted unit price; for example, 50 × 2 × 10% = 10.
         Dim TaxValue As Double = UntPrice * qty * (OrderItem.TaxCode_Percentage / 100)
-        Dim ItemMYOB As Item = AppHelpers.ServiceGateway.GetClient().GetItemByID(OrderItem.ItemID)
+        Dim ItemMYOB As Item = AppHelpers.Store.GetClient().GetItemByID(OrderItem.ItemID)
 
         Dim ItemFeatureLog As String
 

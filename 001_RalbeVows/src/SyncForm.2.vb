@@ -30,7 +30,7 @@ Partial Public NotInheritable Class SyncForm
 
         ' The integration name is the assembly file name without extension, e.g. a CodeBase ending
         ' "/Sync.exe" gives "Sync".
-        txnStoreBuildSuccess = AppHelpers.Store.Client.TestIntegration(System.IO.Path.GetFileNameWithoutExtension(Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase))
+        txnStoreBuildSuccess = AppHelpers.Store.GetClient().TestIntegration(System.IO.Path.GetFileNameWithoutExtension(Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase))
 
         If Not txnStoreBuildSuccess Then
 
@@ -96,15 +96,15 @@ Partial Public NotInheritable Class SyncForm
         Dim thisRunTime As Date = Now
 
         If AppHelpers.ForceSync Then
-            AppHelpers.Store.Client.InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_PollStarted, My.Computer.Name, AppHelpers.Store.ProcessID)
-            AppHelpers.Store.CommitTransaction()
+            AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_PollStarted, My.Computer.Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
         End If
 
         If AppHelpers.Session.InitConnection(My.Settings.MYOB_Version, My.Settings.MYOB_Protocol, True) Then
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Connected))
 
-            AppHelpers.Store.Client.InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_Connected & My.Application.Info.Description, My.Computer.Name, AppHelpers.Store.ProcessID)
-            AppHelpers.Store.CommitTransaction()
+            AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_Connected & My.Application.Info.Description, My.Computer.Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
 
             Try
 
@@ -137,8 +137,8 @@ Partial Public NotInheritable Class SyncForm
 
                 'Log to Application Event Log
                 Try
-                    AppHelpers.Store.Client.InsertLog(My.Resources.EventViewer_Entry_Point, ex.Message & vbCrLf & ex.StackTrace & vbCrLf & If(ex.InnerException Is Nothing, String.Empty, ex.InnerException.ToString), My.Computer.Name, AppHelpers.Store.ProcessID)
-                    AppHelpers.Store.CommitTransaction()
+                    AppHelpers.Store.GetClient().InsertLog(My.Resources.EventViewer_Entry_Point, ex.Message & vbCrLf & ex.StackTrace & vbCrLf & If(ex.InnerException Is Nothing, String.Empty, ex.InnerException.ToString), My.Computer.Name, AppHelpers.Store.GetUserId())
+                    AppHelpers.Store.Reconnect()
                 Catch
                     ' Reached when logging to the store itself fails, so the error is only shown
                     ' in the log box.
@@ -151,24 +151,24 @@ Partial Public NotInheritable Class SyncForm
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, String.Empty))
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Refresh_Complete & Now))
 
-                AppHelpers.Store.Client.InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_PollComplete, My.Computer.Name, AppHelpers.Store.ProcessID)
+                AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_PollComplete, My.Computer.Name, AppHelpers.Store.GetUserId())
 
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, 0))   'Reset Progress Bar to 0
 
-                AppHelpers.Store.CommitTransaction() 'Commit all those log entries we just made
+                AppHelpers.Store.Reconnect() 'Commit all those log entries we just made
             End Try
         Else
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_CantConnect))
 
-            AppHelpers.Store.Client.InsertLog(My.Resources.Caption_Debug,
+            AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_Debug,
                 My.Resources.Progress_CantConnect_DataPath & My.Settings.MYOB_Data_Path &
                 My.Resources.Progress_CantConnect_Path & My.Settings.MYOB_Path &
                 My.Resources.Progress_CantConnect_Version & My.Settings.MYOB_Version &
                 My.Resources.Progress_CantConnect_Protocol & My.Settings.MYOB_Protocol &
                 My.Resources.Progress_CantConnect_User & My.Settings.MYOB_User &
                 My.Resources.Progress_CantConnect_Password & "********",
-                My.Computer.Name, AppHelpers.Store.ProcessID)
-            AppHelpers.Store.CommitTransaction()
+                My.Computer.Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
         End If
 
         ' Runs whether or not the connection opened.
@@ -225,7 +225,7 @@ Partial Public NotInheritable Class SyncForm
         If _isStarted Then _isStarted = False
 
         If AppHelpers.ForceSync Then
-            AppHelpers.Store.Client.InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_MinimizeOnExport, My.Computer.Name, AppHelpers.Store.ProcessID)
+            AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_MinimizeOnExport, My.Computer.Name, AppHelpers.Store.GetUserId())
             ' A forced run exits the application after one pass instead of staying in the tray.
             CloseAndExit(Nothing, Nothing)
         End If
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class SyncForm
     Private Function BuildDefaultShippingAddress(obdabexCustomer As Customer) As Address
 
         'Find currently attached defualt address object (If any) or create a new one
-        Dim defaultAddressObj As Address = AppHelpers.Store.Client.GetDefaultShippingAddressForCustomer(obdabexCustomer.ID)
+        Dim defaultAddressObj As Address = AppHelpers.Store.GetClient().GetDefaultShippingAddressForCustomer(obdabexCustomer.ID)
 
         If defaultAddressObj Is Nothing Then defaultAddressObj = New Address
 
@@ -361,10 +361,10 @@ Partial Public NotInheritable Class SyncForm
         ' Users and payment terms are loaded once and reused for every customer that MapCustomer
         ' handles.
         Dim obdabexUsers As New List(Of User)
-        obdabexUsers.AddRange(AppHelpers.Store.Client.GetUsers)
+        obdabexUsers.AddRange(AppHelpers.Store.GetClient().GetUsers)
 
         Dim obdabexPaymentTerms As New List(Of PaymentTerms)
-        obdabexPaymentTerms.AddRange(AppHelpers.Store.Client.GetPaymentTerms)
+        obdabexPaymentTerms.AddRange(AppHelpers.Store.GetClient().GetPaymentTerms)
 
         'Pass over all the Customers that appear in the MYOB, and insert stubs for everything not yet in the Tx Store
         _odcCmd.CommandText = My.Resources.SQL_ImportCustomers_ReadCustomers
@@ -386,7 +386,7 @@ Partial Public NotInheritable Class SyncForm
                 Dim customerID As Integer = dtrCustomers.Item(My.Resources.SQL_Field_ID)
                 Dim isNewCustomer As Boolean = False
 
-                customerData = AppHelpers.Store.Client.GetCustomerByRemote_Code(customerID)
+                customerData = AppHelpers.Store.GetClient().GetCustomerByRemote_Code(customerID)
 
                 ' A returned customer with ID 0 is treated as not found.
                 If customerData Is Nothing OrElse customerData.ID = 0 Then
@@ -413,13 +413,13 @@ Partial Public NotInheritable Class SyncForm
 
                         'If this is a new customer inserting
                         Try
-                            Dim newID As Integer = AppHelpers.Store.Client.InsertCustomer(customerData)
+                            Dim newID As Integer = AppHelpers.Store.GetClient().InsertCustomer(customerData)
                             customerData.ID = newID
                             noOfNewCustomers = noOfNewCustomers + 1
                         Catch ex As Exception
                             Try
-                                AppHelpers.Store.Client.InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Error_Ignoring_Customer_Problem_With_Data & ex.Message, My.Computer.Name, AppHelpers.Store.ProcessID)
-                                AppHelpers.Store.CommitTransaction()
+                                AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Error_Ignoring_Customer_Problem_With_Data & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                                AppHelpers.Store.Reconnect()
                             Catch
                             End Try
                             ' Jumping here skips the address step and MarkCustomerSynced, but the
@@ -432,12 +432,12 @@ Partial Public NotInheritable Class SyncForm
                         'If this customer already exists, then we check to see if any information has changed, thus requiring an update
                         If CustomersDiffer(originalCustomer, customerData) Then
                             Try
-                                AppHelpers.Store.Client.UpdateCustomer(customerData)
+                                AppHelpers.Store.GetClient().UpdateCustomer(customerData)
                                 noOfCustomers_Updated = noOfCustomers_Updated + 1
                             Catch ex As Exception
                                 Try
-                                    AppHelpers.Store.Client.InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Error_Ignoring_Customer_Update_Problem_With_Data & ex.Message, My.Computer.Name, AppHelpers.Store.ProcessID)
-                                    AppHelpers.Store.CommitTransaction()
+                                    AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Error_Ignoring_Customer_Update_Problem_With_Data & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                                    AppHelpers.Store.Reconnect()
                                 Catch
                                 End Try
                                 GoTo NextCustomer
@@ -468,23 +468,23 @@ Partial Public NotInheritable Class SyncForm
 
                             If shippingAddress.ID > 0 Then
                                 'Existing Defined address is already set.
-                                Dim shippingAddressPriorStatepPendingState As Address = AppHelpers.Store.Client.GetDefaultShippingAddressForCustomer(customerData.ID)
-                                AppHelpers.Store.CommitTransaction()
+                                Dim shippingAddressPriorStatepPendingState As Address = AppHelpers.Store.GetClient().GetDefaultShippingAddressForCustomer(customerData.ID)
+                                AppHelpers.Store.Reconnect()
 
                                 If AddressesDiffer(shippingAddressPriorStatepPendingState, shippingAddress) Then
-                                    AppHelpers.Store.Client.UpdateAddress(shippingAddress)
+                                    AppHelpers.Store.GetClient().UpdateAddress(shippingAddress)
                                 End If
 
                             Else
-                                AppHelpers.Store.Client.InsertAddress(shippingAddress)
+                                AppHelpers.Store.GetClient().InsertAddress(shippingAddress)
                             End If
 
                         End If
 
                     Catch ex As Exception
                         Try
-                            AppHelpers.Store.Client.InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Error_Ignoring_Address_Problem_With_Data & ex.Message, My.Computer.Name, AppHelpers.Store.ProcessID)
-                            AppHelpers.Store.CommitTransaction()
+                            AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Error_Ignoring_Address_Problem_With_Data & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                            AppHelpers.Store.Reconnect()
                         Catch
                         End Try
                         GoTo NextCustomer
@@ -505,7 +505,7 @@ NextCustomer:
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, My.Resources.Progress_Customer_Arrangment_Progress_Part1 & noOfCustomer_Processed & My.Resources.Progress_Customer_Arrangment_Progress_Part2 & noOfCustomers))
             ' Commits once per customer, whichever path it took, including skipped and failed
             ' ones.
-            AppHelpers.Store.CommitTransaction()    'Commit all those log entries we just made
+            AppHelpers.Store.Reconnect()    'Commit all those log entries we just made
 
         Loop
 
@@ -519,8 +519,8 @@ NextCustomer:
 
         AppHelpers.Session.ResetConnection()
 
-        AppHelpers.Store.Client.InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Debug_Tracking_PreProcess_Customers & noOfNewCustomers & My.Resources.Debug_Tracking_PreProcess_Customers_Updated & noOfCustomers_Updated & My.Resources.Debug_Tracking_PreProcess_Customers_Ignored & noOfCustomers_Ignored, My.Computer.Name, AppHelpers.Store.ProcessID)
-        AppHelpers.Store.CommitTransaction() 'Commit all those log entries we just made
+        AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Debug_Tracking_PreProcess_Customers & noOfNewCustomers & My.Resources.Debug_Tracking_PreProcess_Customers_Updated & noOfCustomers_Updated & My.Resources.Debug_Tracking_PreProcess_Customers_Ignored & noOfCustomers_Ignored, My.Computer.Name, AppHelpers.Store.GetUserId())
+        AppHelpers.Store.Reconnect() 'Commit all those log entries we just made
 
     End Sub
 #End Region

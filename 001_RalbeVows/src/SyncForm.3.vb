@@ -100,8 +100,8 @@ Partial Public NotInheritable Class SyncForm
                 newpaymentterms.Name = "EOM"
                 newpaymentterms.Status = Status.Active
                 newpaymentterms.Modified = Now.ToUniversalTime
-                newpaymentterms.ID = AppHelpers.ServiceGateway.GetService().InsertPaymentTerms(newpaymentterms)
-                AppHelpers.ServiceGateway.KeepAlive()
+                newpaymentterms.ID = AppHelpers.Store.GetClient().InsertPaymentTerms(newpaymentterms)
+                AppHelpers.Store.Reconnect()
                 cust.Default_PaymentTermsID = newpaymentterms.ID
                 ' Adding the new term to the shared list lets later customers in the same run find
                 ' it instead of inserting another copy.
@@ -138,8 +138,8 @@ Partial Public NotInheritable Class SyncForm
                 End If
                 newpaymentterms.Status = Status.Active
                 newpaymentterms.Modified = Now.ToUniversalTime
-                newpaymentterms.ID = AppHelpers.ServiceGateway.GetService().InsertPaymentTerms(newpaymentterms)
-                AppHelpers.ServiceGateway.KeepAlive()
+                newpaymentterms.ID = AppHelpers.Store.GetClient().InsertPaymentTerms(newpaymentterms)
+                AppHelpers.Store.Reconnect()
                 cust.Default_PaymentTermsID = newpaymentterms.ID
                 termsList.Add(newpaymentterms)
             End If
@@ -154,8 +154,8 @@ Partial Public NotInheritable Class SyncForm
             Try
                 cust.Comments = AppHelpers.ConvertEncoding(cust.Comments, asciimyob, asciijs)
             Catch ex As Exception
-                AppHelpers.ServiceGateway.GetService().InsertLog("Customer", "Conversion Job Comment for Customer Failed.<br>" & ex.Message, My.Computer.Name, AppHelpers.ServiceGateway.GetSessionId())
-                AppHelpers.ServiceGateway.KeepAlive()
+                AppHelpers.Store.GetClient().InsertLog("Customer", "Conversion Job Comment for Customer Failed.<br>" & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
             End Try
         End If
 
@@ -429,8 +429,8 @@ Partial Public NotInheritable Class SyncForm
     ''' </summary>
     Public Function EnsureItemCategory() As Integer
 
-        Dim nr As ItemCategory = AppHelpers.ServiceGateway.GetService().GetItemCategoryByName("Discount")
-        AppHelpers.ServiceGateway.KeepAlive()
+        Dim nr As ItemCategory = AppHelpers.Store.GetClient().GetItemCategoryByName("Discount")
+        AppHelpers.Store.Reconnect()
         If Not nr Is Nothing Then
             Return nr.ID
         Else
@@ -438,8 +438,8 @@ Partial Public NotInheritable Class SyncForm
             nr.Status = Status.Active
             nr.Name = "Discount"
             nr.Description = "Items with MarkUp will be Parent"
-            Dim ID As Integer = AppHelpers.ServiceGateway.GetService().InsertItemCategory(nr)
-            AppHelpers.ServiceGateway.KeepAlive()
+            Dim ID As Integer = AppHelpers.Store.GetClient().InsertItemCategory(nr)
+            AppHelpers.Store.Reconnect()
             Return ID
         End If
 
@@ -493,7 +493,7 @@ Partial Public NotInheritable Class SyncForm
 
         ' Fetched once before the loop. Discounts inserted during the loop are not added to this
         ' array.
-        Dim Discounts As Discount() = AppHelpers.ServiceGateway.GetService().GetDiscounts(False)
+        Dim Discounts As Discount() = AppHelpers.Store.GetClient().GetDiscounts(False)
 
         Dim reader As OdbcDataReader = cmd.ExecuteReader
 
@@ -513,12 +513,12 @@ Partial Public NotInheritable Class SyncForm
             ' Every discount row is set Active and sent, whether or not anything changed.
             ' Discounts missing from the table are not deactivated.
             nDiscount.Status = Status.Active
-            AppHelpers.ServiceGateway.KeepAlive()
+            AppHelpers.Store.Reconnect()
 
             If change Then
-                AppHelpers.ServiceGateway.GetService().InsertDiscount(nDiscount)
+                AppHelpers.Store.GetClient().InsertDiscount(nDiscount)
             Else
-                AppHelpers.ServiceGateway.GetService().UpdateDiscount(nDiscount)
+                AppHelpers.Store.GetClient().UpdateDiscount(nDiscount)
             End If
         End While
 
@@ -529,8 +529,8 @@ Partial Public NotInheritable Class SyncForm
 
     Private Function GetDiscount(remoteCode As String) As Discount
 
-        AppHelpers.ServiceGateway.KeepAlive()
-        Dim dScount As Discount = AppHelpers.ServiceGateway.GetService().GetDiscountByRemote_Code(remoteCode)
+        AppHelpers.Store.Reconnect()
+        Dim dScount As Discount = AppHelpers.Store.GetClient().GetDiscountByRemote_Code(remoteCode)
         Return dScount
 
     End Function

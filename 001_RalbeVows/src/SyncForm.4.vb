@@ -238,7 +238,7 @@ siguiente:
     Private Function GetOtherItemLocationIds(ByVal excludedLocationId As Integer) As List(Of Integer)
 
         Dim tmp As New List(Of Integer)
-        Dim arrIL() As RalbeVo.ws.ItemLocation = AppHelpers.ServiceGateway.dwm().GetItemLocations
+        Dim arrIL() As RalbeVo.ws.ItemLocation = AppHelpers.Store.GetClient().GetItemLocations
 
         For x = 0 To arrIL.Length - 1
 

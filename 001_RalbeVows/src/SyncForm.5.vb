@@ -88,7 +88,7 @@ Partial Public NotInheritable Class SyncForm
                 discount5 = CopyDiscount(d5)
             End If
 
-            Dim myobTaxCodes() As TaxCode = AppHelpers.ServiceGateway.GetClient().GetTaxCodes()
+            Dim myobTaxCodes() As TaxCode = AppHelpers.Store.GetClient().GetTaxCodes()
 
             Dim insertCount As Integer = 0
             Dim updateCount As Integer = 0
@@ -106,8 +106,8 @@ Partial Public NotInheritable Class SyncForm
 
                     Dim existingRecordID As Integer = CInt(dr("Remote_Code"))
                     Dim ctr As Boolean = False
-                    Dim salesItem As Item = AppHelpers.ServiceGateway.GetClient().GetItemByRemote_Code(CStr(existingRecordID))
-                    AppHelpers.ServiceGateway.ClearGarbageCollection()
+                    Dim salesItem As Item = AppHelpers.Store.GetClient().GetItemByRemote_Code(CStr(existingRecordID))
+                    AppHelpers.Store.Reconnect()
                     Dim originalItem As Item = Nothing
                     If salesItem Is Nothing OrElse salesItem.ID = 0 Then
                         ctr = True
@@ -120,7 +120,7 @@ Partial Public NotInheritable Class SyncForm
                         ' against the item as it came from the server. Moving it below the
                         ' assignments would make every item look unchanged.
                         originalItem = EntityHelper.Clone(salesItem)
-                        AppHelpers.ServiceGateway.ClearGarbageCollection()
+                        AppHelpers.Store.Reconnect()
                     End If
 
                     If AppSettingsAccess.GetSettings().ItemDescriptionForName = False Then
@@ -171,15 +171,15 @@ Partial Public NotInheritable Class SyncForm
                         Try
                             salesItem.Name = AppHelpers.ConvertEncoding(salesItem.Name, encMYOB, encSysaVio)
                         Catch ex As Exception
-                            AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Customer - Name - " & ex.Message, My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                            AppHelpers.ServiceGateway.ClearGarbageCollection()
+                            AppHelpers.Store.GetClient().InsertLog("Information", "Customer - Name - " & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                            AppHelpers.Store.Reconnect()
                         End Try
 
                         Try
                             salesItem.Description = AppHelpers.ConvertEncoding(salesItem.Description, encMYOB, encSysaVio)
                         Catch ex As Exception
-                            AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Customer - Description - " & ex.Message, My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                            AppHelpers.ServiceGateway.ClearGarbageCollection()
+                            AppHelpers.Store.GetClient().InsertLog("Information", "Customer - Description - " & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                            AppHelpers.Store.Reconnect()
                         End Try
 
                     End If
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class SyncForm
                                 ' With several locations, the stock is compared with the total
                                 ' across locations, and only the difference is added to this item.
                                 ' A total of 12 and newStock 15 add 3.
-                                historicStock = AppHelpers.ServiceGateway.GetClient().GetItemIn_StockTotal(salesItem.ID)
+                                historicStock = AppHelpers.Store.GetClient().GetItemIn_StockTotal(salesItem.ID)
                                 currentStock = 0.0
                                 If historicStock <> newStock Then
                                     currentStock = newStock - historicStock
@@ -253,14 +253,14 @@ Partial Public NotInheritable Class SyncForm
                     ' is then skipped and no tax code is inserted.
                     If tc.Name Is Nothing OrElse tc.Name = String.Empty Then
 
-                        AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Item '" & salesItem.Name & "' (with code '" & salesItem.Code & "') was linked with an empty Tax Code, and thus skipped.", My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                        AppHelpers.ServiceGateway.ClearGarbageCollection()
+                        AppHelpers.Store.GetClient().InsertLog("Information", "Item '" & salesItem.Name & "' (with code '" & salesItem.Code & "') was linked with an empty Tax Code, and thus skipped.", My.Computer.Name, AppHelpers.Store.GetUserId())
+                        AppHelpers.Store.Reconnect()
                         skipCount += 1
 
                     Else
 
                         If insertTaxCode = True Then
-                            tc.ID = AppHelpers.ServiceGateway.GetClient().InsertTaxCode(tc)
+                            tc.ID = AppHelpers.Store.GetClient().InsertTaxCode(tc)
                             salesItem.TaxCodeID = tc.ID
 
                             ' The new tax code is appended to the local array so later rows with
@@ -273,8 +273,8 @@ Partial Public NotInheritable Class SyncForm
                         Else
                             salesItem.TaxCodeID = tc.ID
                             If TaxCodeChanged(TempTaxCode, tc) Then
-                                AppHelpers.ServiceGateway.GetClient().UpdateTaxCode(tc)
-                                AppHelpers.ServiceGateway.ClearGarbageCollection()
+                                AppHelpers.Store.GetClient().UpdateTaxCode(tc)
+                                AppHelpers.Store.Reconnect()
                             End If
                         End If
 
@@ -299,27 +299,27 @@ Partial Public NotInheritable Class SyncForm
                             If salesItem.Status <> 0 Then skipCount += 1 : GoTo NextRecord
 
                             If AppSettingsAccess.GetSettings().MultiLocationSupport = False Then
-                                salesItem.ID = AppHelpers.ServiceGateway.GetClient().InsertItem(salesItem)
-                                AppHelpers.ServiceGateway.GetClient().SetRelatedItemIDs(New Integer() {salesItem.ID})
+                                salesItem.ID = AppHelpers.Store.GetClient().InsertItem(salesItem)
+                                AppHelpers.Store.GetClient().SetRelatedItemIDs(New Integer() {salesItem.ID})
                             Else
-                                salesItem.ID = AppHelpers.ServiceGateway.GetClient().InsertItem(salesItem)
-                                AppHelpers.ServiceGateway.GetClient().SetRelatedItemIDs(New Integer() {salesItem.ID})
+                                salesItem.ID = AppHelpers.Store.GetClient().InsertItem(salesItem)
+                                AppHelpers.Store.GetClient().SetRelatedItemIDs(New Integer() {salesItem.ID})
                             End If
-                            AppHelpers.ServiceGateway.ClearGarbageCollection()
+                            AppHelpers.Store.Reconnect()
                             insertCount += 1
                         Else
                             ' An unchanged item is counted as skipped, but it still gets its
                             ' discounts applied and is marked as last processed below.
                             If ItemChanged(originalItem, salesItem) Then
                                 If AppSettingsAccess.GetSettings().MultiLocationSupport = False Then
-                                    AppHelpers.ServiceGateway.GetClient().UpdateItem(salesItem)
+                                    AppHelpers.Store.GetClient().UpdateItem(salesItem)
                                 Else
-                                    AppHelpers.ServiceGateway.GetClient().UpdateItemAndRelatedItems(salesItem)
-                                    AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Item ID '" & salesItem.ID & "' New Stock set to'" & newStock & "', ItemStockTotal set to '" & historicStock & "', original current Stock set to'" & currentStock & "', e.In_Stock new is'" & salesItem.In_Stock, My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                                    AppHelpers.ServiceGateway.ClearGarbageCollection()
+                                    AppHelpers.Store.GetClient().UpdateItemAndRelatedItems(salesItem)
+                                    AppHelpers.Store.GetClient().InsertLog("Information", "Item ID '" & salesItem.ID & "' New Stock set to'" & newStock & "', ItemStockTotal set to '" & historicStock & "', original current Stock set to'" & currentStock & "', e.In_Stock new is'" & salesItem.In_Stock, My.Computer.Name, AppHelpers.Store.GetUserId())
+                                    AppHelpers.Store.Reconnect()
                                 End If
 
-                                AppHelpers.ServiceGateway.ClearGarbageCollection()
+                                AppHelpers.Store.Reconnect()
                                 updateCount += 1
 
                                 ' Stock history is written only for an existing item that was
@@ -329,14 +329,14 @@ Partial Public NotInheritable Class SyncForm
                                     Dim itemHistory As New ItemStockHistory
                                     itemHistory.ItemID = salesItem.ID
                                     itemHistory.Quantity = currentStock
-                                    itemHistory.CompanyID = AppHelpers.ServiceGateway.GetCompanyId()
-                                    itemHistory.ModifiedUserID = AppHelpers.ServiceGateway.GetUserId()
+                                    itemHistory.CompanyID = AppHelpers.Store.GetCompanyId()
+                                    itemHistory.ModifiedUserID = AppHelpers.Store.GetUserId()
                                     itemHistory.Status = CStr(0)
 
-                                    Dim itemHistoryID As Integer = AppHelpers.ServiceGateway.GetClient().InsertItemStockHistory(itemHistory)
-                                    AppHelpers.ServiceGateway.ClearGarbageCollection()
-                                    AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Item ID '" & salesItem.ID & "' created Item_Stock_History_ID '" & itemHistoryID & "' with '" & itemHistory.Quantity & "'.", My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                                    AppHelpers.ServiceGateway.ClearGarbageCollection()
+                                    Dim itemHistoryID As Integer = AppHelpers.Store.GetClient().InsertItemStockHistory(itemHistory)
+                                    AppHelpers.Store.Reconnect()
+                                    AppHelpers.Store.GetClient().InsertLog("Information", "Item ID '" & salesItem.ID & "' created Item_Stock_History_ID '" & itemHistoryID & "' with '" & itemHistory.Quantity & "'.", My.Computer.Name, AppHelpers.Store.GetUserId())
+                                    AppHelpers.Store.Reconnect()
                                 End If
 
                             Else
@@ -367,7 +367,7 @@ NextRecord:
                 currentRecordNumber += 1
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Progress, currentRecordNumber))
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Description, "Inserting " & currentRecordNumber & " / " & recordCount))
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
+                AppHelpers.Store.Reconnect()
             End While
             dr.Close()
             cmd.Dispose()
@@ -376,8 +376,8 @@ NextRecord:
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Number of Records Updated: " & updateCount))
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Number of Records Skipped: " & skipCount))
 
-            AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "New Customer Added: " & insertCount & " Customer Updated: " & updateCount, My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-            AppHelpers.ServiceGateway.ClearGarbageCollection()
+            AppHelpers.Store.GetClient().InsertLog("Information", "New Customer Added: " & insertCount & " Customer Updated: " & updateCount, My.Computer.Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
 
             ' Discounts are written back only after every row has been applied, each one passing
             ' through RemoveUnchangedItems first.
@@ -388,26 +388,26 @@ NextRecord:
                 RemoveUnchangedItems(discount3, d3)
                 RemoveUnchangedItems(discount4, d4)
                 RemoveUnchangedItems(discount5, d5)
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
-                AppHelpers.ServiceGateway.GetClient().UpdateDiscount(d0)
+                AppHelpers.Store.Reconnect()
+                AppHelpers.Store.GetClient().UpdateDiscount(d0)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount A updated."))
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
-                AppHelpers.ServiceGateway.GetClient().UpdateDiscount(d1)
+                AppHelpers.Store.Reconnect()
+                AppHelpers.Store.GetClient().UpdateDiscount(d1)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount B updated."))
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
-                AppHelpers.ServiceGateway.GetClient().UpdateDiscount(d2)
+                AppHelpers.Store.Reconnect()
+                AppHelpers.Store.GetClient().UpdateDiscount(d2)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount C updated."))
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
-                AppHelpers.ServiceGateway.GetClient().UpdateDiscount(d3)
+                AppHelpers.Store.Reconnect()
+                AppHelpers.Store.GetClient().UpdateDiscount(d3)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount D updated."))
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
-                AppHelpers.ServiceGateway.GetClient().UpdateDiscount(d4)
+                AppHelpers.Store.Reconnect()
+                AppHelpers.Store.GetClient().UpdateDiscount(d4)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount E updated."))
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
-                AppHelpers.ServiceGateway.GetClient().UpdateDiscount(d5)
+                AppHelpers.Store.Reconnect()
+                AppHelpers.Store.GetClient().UpdateDiscount(d5)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount F updated."))
-                AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "All Discount Codes set", My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
+                AppHelpers.Store.GetClient().InsertLog("Information", "All Discount Codes set", My.Computer.Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Item Prices updated."))
             End If
             AppHelpers.ConnectionProvider.ClearGarbageCollection()
@@ -417,8 +417,8 @@ NextRecord:
             If cmd IsNot Nothing Then cmd.Dispose()
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Import stopped: " & ex.Message))
             Try
-                AppHelpers.ServiceGateway.GetClient().InsertLog("Information", "Customer - Import stopped - " & ex.Message, My.Computer.Name, AppHelpers.ServiceGateway.GetUserId())
-                AppHelpers.ServiceGateway.ClearGarbageCollection()
+                AppHelpers.Store.GetClient().InsertLog("Information", "Customer - Import stopped - " & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
             Catch
             End Try
         End Try

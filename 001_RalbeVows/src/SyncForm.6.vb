@@ -25,7 +25,7 @@ Partial Public Class SyncForm
         Dim OrderStatusIDClosed As Integer
         ' OrderStatusIDClosed stays 0 when no status is named "closed". Both job status settings
         ' are checked below to be non-zero, so in that case Date_Closed is never set.
-        Dim _OrderStatuses() As OrderStatus = AppHelpers.ServiceGateway.GetClient().GetOrderStatuses
+        Dim _OrderStatuses() As OrderStatus = AppHelpers.Store.GetClient().GetOrderStatuses
         Dim os As OrderStatus
         For x As Integer = 0 To _OrderStatuses.Length - 1
             os = _OrderStatuses(x)
@@ -48,10 +48,10 @@ Partial Public Class SyncForm
         Dim MYOBOrderTypeIDCollection As Integer = 0
         Dim MYOBOrderTypeIDPickup As Integer = 0
         Dim MYOBOrderTypeIDWillcall As Integer = 0
-        Dim _OrderTypes() As OrderType = AppHelpers.ServiceGateway.GetClient().GetOrderTypes
+        Dim _OrderTypes() As OrderType = AppHelpers.Store.GetClient().GetOrderTypes
         ' Service calls in this method are each followed by GetFirmDetail, like the per-order call
         ' at the end of the loop.
-        AppHelpers.ServiceGateway.GetFirmDetail()
+        AppHelpers.Store.Reconnect()
         ' Only these five lower-cased names are used and any other type is ignored. A repeated
         ' name keeps the last ID.
         For Each ot As OrderType In _OrderTypes
@@ -87,22 +87,22 @@ Partial Public Class SyncForm
                 sIDs &= MYOBOrderTypeIDs(i) & " "
             Next
             sIDs = sIDs.Substring(0, sIDs.Length - 1)
-            AppHelpers.ServiceGateway.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Jobs with Statusid:" & MYOBJobStatusID & " and Connote:" & sIDs & "-", MyInstances.GetComputer().Name, AppHelpers.ServiceGateway.GetWSUserID())
-            AppHelpers.ServiceGateway.GetFirmDetail()
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Jobs with Statusid:" & MYOBJobStatusID & " and Connote:" & sIDs & "-", MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
         End If
 
         Dim UploadOrders As New List(Of Order)
         ' Fetches orders of the chosen types that are at the Get_JobStatusID status. Exported
         ' orders leave this set once their status is changed below.
-        UploadOrders.AddRange(AppHelpers.ServiceGateway.GetClient().GetOrdersByOrderTypeIDAndOrderStatusID(MYOBOrderTypeIDs.ToArray, MYOBJobStatusID, True, False))
+        UploadOrders.AddRange(AppHelpers.Store.GetClient().GetOrdersByOrderTypeIDAndOrderStatusID(MYOBOrderTypeIDs.ToArray, MYOBJobStatusID, True, False))
         ' StepCount is the total, so the StepProgress values sent in the loop run from 1 to Count.
         Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepCount, UploadOrders.Count))
 
         ' An empty fetch is logged both on screen and in the service log before the run ends.
         If UploadOrders.Count = 0 Then
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "No Jobs retrieved from Intergrator"))
-            AppHelpers.ServiceGateway.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "No Jobs retrieved from Intergrator", MyInstances.GetComputer().Name, AppHelpers.ServiceGateway.GetWSUserID())
-            AppHelpers.ServiceGateway.GetFirmDetail()
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "No Jobs retrieved from Intergrator", MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
             Exit Sub
         End If
 
@@ -125,8 +125,8 @@ Partial Public Class SyncForm
             Try
                 result = Me.ExportOrder(o, OrderTypeName, remoteId, orderReference)
             Catch ex As Exception
-                AppHelpers.ServiceGateway.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), StringDecoder.ResolveString(-86036053) & ex.Message & StringDecoder.ResolveString(-86045119) & ex.StackTrace, MyInstances.GetComputer().Name, AppHelpers.ServiceGateway.GetWSUserID())
-                AppHelpers.ServiceGateway.GetFirmDetail()
+                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), StringDecoder.ResolveString(-86036053) & ex.Message & StringDecoder.ResolveString(-86045119) & ex.StackTrace, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86036092)))
                 Exit Sub
             End Try
@@ -143,20 +143,20 @@ Partial Public Class SyncForm
                     o.Date_Closed = Now
                 End If
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepName, "Update Job in Intergrator Database"))
-                AppHelpers.ServiceGateway.GetClient().UpdateOrder(o)
+                AppHelpers.Store.GetClient().UpdateOrder(o)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, OrderTypeName & " number " & o.ID & StringDecoder.ResolveString(-86036216) & orderReference))
-                AppHelpers.ServiceGateway.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Updated Sales Order:" & o.ID & StringDecoder.ResolveString(-86036121) & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference, MyInstances.GetComputer().Name, AppHelpers.ServiceGateway.GetWSUserID())
-                AppHelpers.ServiceGateway.GetFirmDetail()
+                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Updated Sales Order:" & o.ID & StringDecoder.ResolveString(-86036121) & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
             Else
                 'Create log in WS
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86036131) & OrderTypeName & " could not be synchronized." & result))
-                AppHelpers.ServiceGateway.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Exception occured on Sales Order: " & o.ID & "," & result, MyInstances.GetComputer().Name, AppHelpers.ServiceGateway.GetWSUserID())
-                AppHelpers.ServiceGateway.GetFirmDetail()
+                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Exception occured on Sales Order: " & o.ID & "," & result, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
                 ' With no address configured, only the log entries are written.
                 If AppSettingsAccess.GetSettings().EmailAddress.Length > 0 Then
                     Dim email As New Email
-                    email.CompanyID = AppHelpers.ServiceGateway.GetWSCompanyID()
-                    email.From_JSUserID = AppHelpers.ServiceGateway.GetWSUserID()
+                    email.CompanyID = AppHelpers.Store.GetCompanyId()
+                    email.From_JSUserID = AppHelpers.Store.GetUserId()
                     email.Body = "Hi, " & OrderTypeName & " & cannot be synchronized. Reason is: Sales order no: " & o.ID & ", " & result
                     email.Name = "Oh no! Sales Order could not be synchronized."
                     email.Status = 0
@@ -164,13 +164,13 @@ Partial Public Class SyncForm
                     email.To_Email_Address = AppSettingsAccess.GetSettings().EmailAddress
                     ' Modified is stored in UTC, while Date_Closed above uses local time.
                     email.Modified = DateTime.Now.ToUniversalTime
-                    AppHelpers.ServiceGateway.GetClient().InsertEmail(email)
-                    AppHelpers.ServiceGateway.GetFirmDetail()
+                    AppHelpers.Store.GetClient().InsertEmail(email)
+                    AppHelpers.Store.Reconnect()
                 End If
             End If
 
             Application.DoEvents() 'Redraw gui
-            AppHelpers.ServiceGateway.GetFirmDetail() 'reset connection
+            AppHelpers.Store.Reconnect() 'reset connection
         Next
     End Sub
 
@@ -258,7 +258,7 @@ Partial Public Class SyncForm
     ''' does.
     ''' </summary>
     Private Function FindLocationId() As Integer
-        Dim locations() As ItemLocation = AppHelpers.ServiceGateway.GetClient().GetItemLocations
+        Dim locations() As ItemLocation = AppHelpers.Store.GetClient().GetItemLocations
         Dim location As ItemLocation
         For i As Integer = 0 To locations.Length - 1
             location = locations(i)
@@ -500,8 +500,8 @@ Partial Public Class SyncForm
     ''' empty string on success, with remoteId and orderReference set, or the reason it failed.
     ''' </summary>
     Private Function ExportOrder(ByVal o As Order, ByVal OrderTypeName As String, ByRef remoteId As Integer, ByRef orderReference As String) As String
-        Dim Cust As Customer = AppHelpers.ServiceGateway.GetClient().GetCustomerByID(o.CustomerID)
-        AppHelpers.ServiceGateway.GetFirmDetail()
+        Dim Cust As Customer = AppHelpers.Store.GetClient().GetCustomerByID(o.CustomerID)
+        AppHelpers.Store.Reconnect()
         If Cust Is Nothing Then Return "Customer " & o.CustomerID & " was not found"
         If String.IsNullOrEmpty(Cust.Remote_Code) Then
             Dim CustomerResult As String = ExportCustomer(Cust)
@@ -509,10 +509,10 @@ Partial Public Class SyncForm
         End If
 
         Dim JobUser As User = Nothing
-        For Each u As User In AppHelpers.ServiceGateway.GetClient().GetUsers()
+        For Each u As User In AppHelpers.Store.GetClient().GetUsers()
             If u.ID = o.JSUserID Then JobUser = u
         Next
-        AppHelpers.ServiceGateway.GetFirmDetail()
+        AppHelpers.Store.Reconnect()
         If JobUser Is Nothing Then Return "User " & o.JSUserID & " was not found"
 
         ' The invoice number rule of SaleInvoiceWriter: the order number, or its ID when blank.
@@ -527,7 +527,7 @@ Partial Public Class SyncForm
             For Each Line As OrderItem In o.OrderItems
                 ' Lines with a Status other than 0 are closed (removed from the order), as in SumQuantity.
                 If Line.Status <> 0 Then Continue For
-                Dim Writer As New SaleInvoiceWriter(o, CInt(Cust.Remote_Code), JobUser, AppHelpers.ServiceGateway.GetCompanyId(), o.ID, OrderTypeName, Line, SaleCommand, Remainder)
+                Dim Writer As New SaleInvoiceWriter(o, CInt(Cust.Remote_Code), JobUser, AppHelpers.Store.GetCompanyId(), o.ID, OrderTypeName, Line, SaleCommand, Remainder)
                 ' The writer has rolled the transaction back when it reports a failure.
                 If Writer.GetStatusText().Length > 0 Then Return Writer.GetStatusText()
                 Remainder = Writer.RoundingRemainder

@@ -249,13 +249,13 @@ Partial Public NotInheritable Class SyncForm
         ObjCustomer.SetDetail10(IIf(Cust.Home_Phone Is Nothing, String.Empty, Cust.Home_Phone))
         ObjCustomer.SetDetail11(IIf(Cust.Mobile_Phone Is Nothing, String.Empty, Cust.Mobile_Phone))
 
-        Dim Addr As Address = AppHelpers.Store.dwm().GetDefaultShippingAddressForCustomer(Cust.ID)
+        Dim Addr As Address = AppHelpers.Store.GetClient().GetDefaultShippingAddressForCustomer(Cust.ID)
 
         ' When there is no default shipping address, the first address of type Delivery is used.
         ' If none is found, no Summary fields are set.
         If Addr Is Nothing Then
 
-            Dim Addresses() As Address = AppHelpers.Store.dwm().GetAddressesForCustomer(Cust.ID)
+            Dim Addresses() As Address = AppHelpers.Store.GetClient().GetAddressesForCustomer(Cust.ID)
 
             If Addresses Is Nothing = False AndAlso Addresses.Length > 0 Then
 
@@ -308,15 +308,15 @@ Partial Public NotInheritable Class SyncForm
             ObjCustomer.SaveRecord()
 
         Catch ex As Exception
-            AppHelpers.Store.dwm().InsertLog("Connector", "Export Failure - Customer ID " & Cust.ID & " - " & ex.Message, My.Computer.Name, AppHelpers.Store.dwn())
-            AppHelpers.Store.dbc()
+            AppHelpers.Store.GetClient().InsertLog("Connector", "Export Failure - Customer ID " & Cust.ID & " - " & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
         End Try
 
         If ObjCustomer.GetNewId() = 0 Then
             ExportCustomer = "Could not save customer to MYOB"
         Else
             Cust.Remote_Code = ObjCustomer.GetNewId()
-            AppHelpers.Store.dwm().UpdateCustomer(Cust)
+            AppHelpers.Store.GetClient().UpdateCustomer(Cust)
             ExportCustomer = String.Empty
         End If
 
@@ -368,7 +368,7 @@ Partial Public NotInheritable Class SyncForm
 
         Dim TypeID As Integer = 0
 
-        For Each OrderType As OrderType In AppHelpers.Store.dwm().GetOrderTypes
+        For Each OrderType As OrderType In AppHelpers.Store.GetClient().GetOrderTypes
 
             ' The name match ignores case. The first matching type wins.
             If OrderType.Name.ToLower = "wholesale order" Then
@@ -383,14 +383,14 @@ Partial Public NotInheritable Class SyncForm
         End If
 
         Dim Payments As New List(Of OrderPayment)
-        Payments.AddRange(AppHelpers.Store.dwm().GetOrderPaymentsWithNoRemoteCode)
+        Payments.AddRange(AppHelpers.Store.GetClient().GetOrderPaymentsWithNoRemoteCode)
 
         Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.Total, CStr(Payments.Count)))
 
         If Payments.Count = 0 Then
             Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, "No payments found to import"))
-            AppHelpers.Store.dwm().InsertLog("Connector", "No payments found to import", My.Computer.Name, AppHelpers.Store.dwn())
-            AppHelpers.Store.dbc()
+            AppHelpers.Store.GetClient().InsertLog("Connector", "No payments found to import", My.Computer.Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.Reconnect()
             Exit Sub
         End If
 
@@ -402,7 +402,7 @@ Partial Public NotInheritable Class SyncForm
             Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.CurrentEntity, CStr(Count)))
             Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.Log, "Processing Payment " & Count & " of " & Payments.Count))
 
-            Dim Ord As Order = AppHelpers.Store.dwm().GetOrderByID(Pmt.OrderID)
+            Dim Ord As Order = AppHelpers.Store.GetClient().GetOrderByID(Pmt.OrderID)
 
             ' The checks run in this order and only the first one that matches is reported. For
             ' example, a zero-amount payment on an order that was never exported gives only the
@@ -411,8 +411,8 @@ Partial Public NotInheritable Class SyncForm
 
                 Dim StrMessage As String = "Payment " & Pmt.ID & " references Order " & Ord.ID & " which has not been exported"
                 Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
-                AppHelpers.Store.dwm().InsertLog("Connector", "Payment " & Pmt.ID & StringDecoder.ResolveString(-86037352), My.Computer.Name, AppHelpers.Store.dwn())
-                AppHelpers.Store.dbc()
+                AppHelpers.Store.GetClient().InsertLog("Connector", "Payment " & Pmt.ID & StringDecoder.ResolveString(-86037352), My.Computer.Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
                 StrBuilder.AppendLine(StrMessage)
 
             ElseIf CountMatchingRecords(Ord.Custom_Text_1) > 1 Then
@@ -420,21 +420,21 @@ Partial Public NotInheritable Class SyncForm
 
                 Dim StrMessage As String = "Payment " & Pmt.ID & " cannot be imported as the original order reference for order " & Ord.ID & " (" & Ord.Custom_Text_1 & ") is not unique. Delete the exported order for this order in MYOB, and re-export all pending orders to resolve this issue."
                 Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
-                AppHelpers.Store.dwm().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.dwn())
-                AppHelpers.Store.dbc()
+                AppHelpers.Store.GetClient().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
                 StrBuilder.AppendLine(StrMessage)
 
             ElseIf Pmt.Amount = 0 Then
 
                 Dim StrMessage As String = "Payment " & Pmt.ID & " for order " & Ord.ID & " looks like a credit note, so no further work is being done."
                 Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
-                AppHelpers.Store.dwm().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.dwn())
-                AppHelpers.Store.dbc()
+                AppHelpers.Store.GetClient().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.Reconnect()
                 StrBuilder.AppendLine(StrMessage)
 
             Else
 
-                Dim Cust As Customer = AppHelpers.Store.dwm().GetCustomerByID(Ord.CustomerID)
+                Dim Cust As Customer = AppHelpers.Store.GetClient().GetCustomerByID(Ord.CustomerID)
 
                 ObjPayment = New ReceiptRecord(AppHelpers.Session.afc())
                 ObjPayment.Reference = Cust.Name
@@ -458,19 +458,19 @@ Partial Public NotInheritable Class SyncForm
                 ' remote code and stays in the pending set.
                 If ObjPayment.Save() = True Then
                     Pmt.Remote_Code = ObjPayment.RecordId
-                    AppHelpers.Store.dwm().UpdatePayment(Pmt)
-                    AppHelpers.Store.dbc()
+                    AppHelpers.Store.GetClient().UpdatePayment(Pmt)
+                    AppHelpers.Store.Reconnect()
                 Else
                     Dim StrMessage As String = "Could not insert payment for order " & Pmt.ID & ". Message: " & ObjPayment.GetLastError()
                     Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
-                    AppHelpers.Store.dwm().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.dwn())
-                    AppHelpers.Store.dbc()
+                    AppHelpers.Store.GetClient().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.GetUserId())
+                    AppHelpers.Store.Reconnect()
                     StrBuilder.AppendLine(StrMessage)
 
                 End If
 
 
-                Application.DoEvents() : AppHelpers.Store.dbc()
+                Application.DoEvents() : AppHelpers.Store.Reconnect()
 
             End If
 

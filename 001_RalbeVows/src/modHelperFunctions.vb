@@ -14,12 +14,6 @@ Module AppHelpers
     Public Store As MyobConnection
     Public Session As New OdbcDataStore
 
-    ' The sync steps reach the two globals above under these names as well.
-    Public ReadOnly Property ServiceGateway() As MyobConnection
-        Get
-            Return Store
-        End Get
-    End Property
     Public ReadOnly Property ConnectionProvider() As OdbcDataStore
         Get
             Return Session
