@@ -20,23 +20,23 @@ Public Class DataStoreTests
 
     <Fact>
     Public Sub SyncRunConnectsAndReadsTheCompanyFile()
-        Assert.True(AppHelpers.Session.InitConnection(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True))
+        Assert.True(AppHelpers.Session.TryConnect(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True))
         Assert.Equal("Cash Sale", AppHelpers.Session.GetDetailSeven())
-        Using Command As OdbcCommand = AppHelpers.Session.afc().CreateCommand()
+        Using Command As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
             Command.CommandText = "Select NAME From Customer Where CARDID = 101"
             Assert.Equal("Harbour Plumbing", Command.ExecuteScalar())
         End Using
         AppHelpers.Session.CloseConnection()
-        Assert.Equal(ConnectionState.Closed, AppHelpers.Session.Connection.State)
+        Assert.Equal(ConnectionState.Closed, AppHelpers.Session.GetDbConnection().State)
     End Sub
 
     <Fact>
     Public Sub AnyOtherVersionTextOpensTheAccountRightDriver()
         ' The settings dialog passes its version combo's text, whose items are none of the five labels.
-        Assert.True(AppHelpers.ConnectionProvider.SelectFile("Inventory Desc", AppSettingsAccess.GetSettings().MYOB_Protocol, False))
-        Assert.StartsWith("DRIVER={MYOB AccountRight v14};", AppHelpers.ConnectionProvider.Con.ConnectionString)
-        AppHelpers.ConnectionProvider.CloseFile()
-        Assert.Equal(ConnectionState.Closed, AppHelpers.Session.Connection.State)
+        Assert.True(AppHelpers.Session.TryConnect("Inventory Desc", AppSettingsAccess.GetSettings().MYOB_Protocol, False))
+        Assert.StartsWith("DRIVER={MYOB AccountRight v14};", AppHelpers.Session.GetDbConnection().ConnectionString)
+        AppHelpers.Session.CloseConnection()
+        Assert.Equal(ConnectionState.Closed, AppHelpers.Session.GetDbConnection().State)
     End Sub
 
     <Fact>
@@ -44,9 +44,9 @@ Public Class DataStoreTests
         Dim Port As String = Environment.GetEnvironmentVariable("TDSPORT")
         Environment.SetEnvironmentVariable("TDSPORT", CStr(FreePort()))
         Try
-            Dim Shown As List(Of String) = ClosingMessageBoxes(Sub() Assert.False(AppHelpers.Session.InitConnection(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True)))
+            Dim Shown As List(Of String) = ClosingMessageBoxes(Sub() Assert.False(AppHelpers.Session.TryConnect(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True)))
             Assert.Empty(Shown)
-            Shown = ClosingMessageBoxes(Sub() Assert.False(AppHelpers.ConnectionProvider.SelectFile("Inventory Desc", AppSettingsAccess.GetSettings().MYOB_Protocol, False)))
+            Shown = ClosingMessageBoxes(Sub() Assert.False(AppHelpers.Session.TryConnect("Inventory Desc", AppSettingsAccess.GetSettings().MYOB_Protocol, False)))
             Assert.Equal({"Missing File"}, Shown)
         Finally
             Environment.SetEnvironmentVariable("TDSPORT", Port)
@@ -55,11 +55,11 @@ Public Class DataStoreTests
 
     <Fact>
     Public Sub DriverErrorIsLookedUpInTheCompanyFile()
-        Assert.True(AppHelpers.Session.InitConnection(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True))
-        Using Command As OdbcCommand = AppHelpers.Session.afc().CreateCommand()
+        Assert.True(AppHelpers.Session.TryConnect(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True))
+        Using Command As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
             Command.CommandText = "Select * From NoSuchTable"
             Dim Failure As OdbcException = Assert.Throws(Of OdbcException)(Sub() Command.ExecuteReader())
-            Dim Message As String = AppHelpers.Session.LogError(Failure)
+            Dim Message As String = AppHelpers.Session.GetErrorMessage(Failure)
             Assert.StartsWith(". (1). Report to", Message)
             Assert.EndsWith("SQL error or missing table", Message)
         End Using
@@ -71,19 +71,19 @@ Public Class DataStoreTests
         Dim Store As OdbcDataStore = AppHelpers.Session
         Store.DataFilePath = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".xml")
         Try
-            Assert.True(Store.ValidateCustomer(101, "Harbour Plumbing"))
-            Assert.False(Store.ValidateCustomer(101, "Harbour Plumbing"))
-            Assert.True(Store.ValidateCustomer(101, "Harbour Plumbing Pty"))
-            Store.MarkCustomerSynced(101, "Harbour Plumbing Pty")
-            Store.MarkCustomerSynced(102, "Bluegum Cafe")
+            Assert.True(Store.UpsertFirstEntry(101, "Harbour Plumbing"))
+            Assert.False(Store.UpsertFirstEntry(101, "Harbour Plumbing"))
+            Assert.True(Store.UpsertFirstEntry(101, "Harbour Plumbing Pty"))
+            Store.SaveFirstEntry(101, "Harbour Plumbing Pty")
+            Store.SaveFirstEntry(102, "Bluegum Cafe")
             Assert.Equal(2, Store.Data.Tables("NumericSettings").Rows.Count)
-            Assert.False(Store.ValidateCustomer(101, "Harbour Plumbing Pty"))
+            Assert.False(Store.UpsertFirstEntry(101, "Harbour Plumbing Pty"))
             ' The next start reads the saved file back (its values come back as text).
-            Store.ResetConnection()
+            Store.SaveData()
             Dim NextRun As New OdbcDataStore
             NextRun.Data.ReadXml(Store.DataFilePath)
-            Assert.False(NextRun.ValidateCustomer(102, "Bluegum Cafe"))
-            NextRun.MarkCustomerSynced(102, "Bluegum")
+            Assert.False(NextRun.UpsertFirstEntry(102, "Bluegum Cafe"))
+            NextRun.SaveFirstEntry(102, "Bluegum")
             Assert.Equal(2, NextRun.Data.Tables("NumericSettings").Rows.Count)
         Finally
             File.Delete(Store.DataFilePath)

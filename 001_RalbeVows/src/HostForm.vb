@@ -1018,7 +1018,7 @@ Partial Public NotInheritable Class HostForm
 
         ' The command runs on the shared connection owned by ConnectionProvider. This method never
         ' opens or closes that connection itself.
-        Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.Con.CreateCommand
+        Dim cmd As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         ' The query text is resolved at runtime. The column names read in the loop below must be
         ' among the columns this query returns, or the reader lookup fails.
         cmd.CommandText = StringDecoder.ResolveString(-86026665)
@@ -1077,7 +1077,7 @@ Partial Public NotInheritable Class HostForm
 
         ' The file is opened only for the duration of the account load, so no connection stays
         ' open while the settings window sits idle.
-        If AppHelpers.ConnectionProvider.SelectFile(GetComboBox2().Text, AppSettingsAccess.GetSettings().MYOB_Protocol, False) = True Then
+        If AppHelpers.Session.TryConnect(GetComboBox2().Text, AppSettingsAccess.GetSettings().MYOB_Protocol, False) = True Then
             ' Loading must happen between SelectFile and CloseFile because LoadPaymentAccounts
             ' runs on the connection that SelectFile opens.
             Try
@@ -1085,7 +1085,7 @@ Partial Public NotInheritable Class HostForm
             Finally
                 ' CloseFile runs whenever SelectFile returned True, even if the load throws. When
                 ' SelectFile returns anything other than True, nothing here closes a file.
-                AppHelpers.ConnectionProvider.CloseFile()
+                AppHelpers.Session.CloseConnection()
             End Try
             ' Setting the function name as the return value leaves False in place on every path
             ' that does not reach this line.

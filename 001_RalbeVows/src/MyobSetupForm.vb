@@ -223,7 +223,7 @@ Public NotInheritable Class MyobSetupForm
                 AppHelpers.Session.SetUserName(TextBox5.Text)
                 AppHelpers.Session.SetDataSource(TextBox1.Text)
                 AppHelpers.Session.SetHostName(TextBox2.Text)
-                If (AppHelpers.Session.TestConnection(ComboBox2.Text, ComboBox1.Text, False) = False) Then
+                If (AppHelpers.Session.TryConnect(ComboBox2.Text, ComboBox1.Text, False) = False) Then
                     ' On failure the session gets the saved settings back, and the user stays on
                     ' page 3.
                     AppHelpers.Session.SetDataPath(AppSettingsAccess.GetSettings().MYOB_Path)

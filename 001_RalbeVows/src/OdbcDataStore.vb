@@ -439,38 +439,6 @@ Public NotInheritable Class OdbcDataStore
         AppHelpers.AppendLog(e.Message)
     End Sub
 
-    ' Other names callers reach the connection and the members above by.
-    Public Function afc() As OdbcConnection
-        Return mocnConnection
-    End Function
-    Public Function GetOdbcConnection() As OdbcConnection
-        Return mocnConnection
-    End Function
-    Public Function GetConnection() As OdbcConnection
-        Return mocnConnection
-    End Function
-    Public Function GetDataConnection() As OdbcConnection
-        Return mocnConnection
-    End Function
-    Public ReadOnly Property Con() As OdbcConnection
-        Get
-            Return mocnConnection
-        End Get
-    End Property
-    Public ReadOnly Property Connection() As OdbcConnection
-        Get
-            Return mocnConnection
-        End Get
-    End Property
-    Public Function InitConnection(ByVal strConnectionType As String, ByVal strDatabaseName As String, ByVal blnPrompt As Boolean) As Boolean
-        Return TryConnect(strConnectionType, strDatabaseName, blnPrompt)
-    End Function
-    Public Function SelectFile(ByVal strConnectionType As String, ByVal strDatabaseName As String, ByVal blnPrompt As Boolean) As Boolean
-        Return TryConnect(strConnectionType, strDatabaseName, blnPrompt)
-    End Function
-    Public Function TestConnection(ByVal strConnectionType As String, ByVal strDatabaseName As String, ByVal blnPrompt As Boolean) As Boolean
-        Return TryConnect(strConnectionType, strDatabaseName, blnPrompt)
-    End Function
     ''' <summary>
     ''' Makes sure the connection that TryConnect set up is open, reopening it when it was closed.
     ''' </summary>
@@ -479,37 +447,4 @@ Public NotInheritable Class OdbcDataStore
             mocnConnection.Open()
         End If
     End Sub
-    Public Sub CloseFile()
-        CloseConnection()
-    End Sub
-    Public Sub ResetConnection()
-        SaveData()
-    End Sub
-    Public Sub ClearGarbageCollection()
-        SaveData()
-    End Sub
-    Public Function ValidateCustomer(ByVal intValue As Integer, ByVal strSettingName As String) As Boolean
-        Return UpsertFirstEntry(intValue, strSettingName)
-    End Function
-    Public Sub MarkCustomerSynced(ByVal intValue As Integer, ByVal strSettingName As String)
-        SaveFirstEntry(intValue, strSettingName)
-    End Sub
-    Public Function CustomerMatchValidation(ByVal intValue As Integer, ByVal strSettingName As String) As Boolean
-        Return UpsertSecondEntry(intValue, strSettingName)
-    End Function
-    Public Sub SetLastProcessedRecord(ByVal intValue As Integer, ByVal strSettingName As String)
-        SaveSecondEntry(intValue, strSettingName)
-    End Sub
-    Public Function LogError(ByVal oDBException As OdbcException) As String
-        Return GetErrorMessage(oDBException)
-    End Function
-    Public Function SaveDebugInfoToText(ByVal oDBException As OdbcException) As String
-        Return GetErrorMessage(oDBException)
-    End Function
-    Public Function UseCustomDimensions() As Boolean
-        Return IsValid()
-    End Function
-    Public Function GetCustomDimensionField() As String
-        Return GetVersionLabel()
-    End Function
 End Class

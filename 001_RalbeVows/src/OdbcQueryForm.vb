@@ -26,7 +26,7 @@ Public NotInheritable Class OdbcQueryForm
             ' The typed text is appended as is, so an empty box sends "Select * from " and the
             ' driver's error appears in the message box.
             command.CommandText = "Select * from " & FilterBox.Text
-            command.Connection = AppHelpers.Session.afc()
+            command.Connection = AppHelpers.Session.GetDbConnection()
             adapter.SelectCommand = command
             ' Fill opens the connection if it is closed and leaves it as it found it.
             adapter.Fill(dataSet)
@@ -46,7 +46,7 @@ Public NotInheritable Class OdbcQueryForm
             Dim adapter As New OdbcDataAdapter
             Dim command As OdbcCommand = New OdbcCommand()
             command.CommandText = QueryBox.Text
-            command.Connection = AppHelpers.Session.afc()
+            command.Connection = AppHelpers.Session.GetDbConnection()
             adapter.SelectCommand = command
             adapter.Fill(dataSet)
             If dataSet.Tables.Count > 0 Then DataGrid.DataSource = dataSet.Tables(0)

@@ -78,7 +78,7 @@ Public NotInheritable Class ReceiptRecord
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Odbc.OdbcException
-            LastError = AppHelpers.ConnectionProvider.SaveDebugInfoToText(ex)
+            LastError = AppHelpers.Session.GetErrorMessage(ex)
             cmd.Dispose()
             Return False
         End Try
@@ -86,7 +86,7 @@ Public NotInheritable Class ReceiptRecord
 
         ' The ID lookup matches on Period and Amount and runs on the shared data connection, not
         ' on the connection passed to the constructor.
-        cmd = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand()
+        cmd = AppHelpers.Session.GetDbConnection().CreateCommand()
         cmd.CommandText = StringDecoder.ResolveString(-86043794) & Period & StringDecoder.ResolveString(-86044007) & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringDecoder.ResolveString(-86043915)
         RecordId = 0
         Dim reader As Odbc.OdbcDataReader = cmd.ExecuteReader()

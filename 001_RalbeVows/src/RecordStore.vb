@@ -1103,7 +1103,7 @@ Public NotInheritable Class RecordStore
         Dim idc As OdbcCommand
         idc = New OdbcCommand
         ' Reads go through the provider's connection, not the one passed to the constructor.
-        idc.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        idc.Connection = AppHelpers.Session.GetDbConnection()
         ' PrimaryKey is an Integer, so the appended text is only digits, with a leading minus sign
         ' for negative keys.
         idc.CommandText = StringDecoder.ResolveString(-86042185) & PrimaryKey
@@ -1619,7 +1619,7 @@ Public NotInheritable Class RecordStore
             idc.Transaction.Rollback()
             ' This is the only place lastError is set, so GetLastError returns the text LogError
             ' gave for the most recent failed save.
-            Me.lastError = AppHelpers.ConnectionProvider.LogError(idEX)
+            Me.lastError = AppHelpers.Session.GetErrorMessage(idEX)
 
         Finally
             ' Finally runs after the commit and after the rollback alike. recordId is 0 only when

@@ -208,13 +208,13 @@ Partial Public NotInheritable Class SaleInvoiceWriter
         InsertSaleItem(Order, OrderItem, CompanyNumber, JobID, IsCredit, Command)
 
         ' Inserts the custom dimension item
-        If AppHelpers.ConnectionProvider.UseCustomDimensions() And Not JobType.ToLower() = StringDecoder.ResolveString(-86040996) Then
+        If AppHelpers.Session.IsValid() And Not JobType.ToLower() = StringDecoder.ResolveString(-86040996) Then
             Dim DimensionItem As Item = AppHelpers.Store.GetClient().GetItemByID(OrderItem.ItemID)
             ' Remote_Code must be numeric for CInt to succeed.
             If IsAutoInsertIntoSale(CInt(DimensionItem.Remote_Code), Command.Transaction) Then
                 UserId &= StringDecoder.ResolveString(-86044224)
                 Password &= StringDecoder.ResolveString(-86044361)
-                CustomDimensionParam.Value = AppHelpers.ConnectionProvider.GetCustomDimensionField()
+                CustomDimensionParam.Value = AppHelpers.Session.GetVersionLabel()
                 Command.Parameters.Add(CustomDimensionParam)
             End If
         End If
@@ -230,7 +230,7 @@ Partial Public NotInheritable Class SaleInvoiceWriter
             Command.ExecuteNonQuery()
         Catch ex As Odbc.OdbcException
             Command.Transaction.Rollback()
-            Dim exeMsg As String = AppHelpers.ConnectionProvider.SaveDebugInfoToText(ex)
+            Dim exeMsg As String = AppHelpers.Session.GetErrorMessage(ex)
             StatusText = exeMsg
         End Try
     End Sub
@@ -242,7 +242,7 @@ Partial Public NotInheritable Class SaleInvoiceWriter
     ''' </summary>
     Private Function IsAutoInsertIntoSale(ByVal DimensionID As Integer,
                                           ByVal Trans As Odbc.OdbcTransaction) As Boolean
-        Dim cmd As Odbc.OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand
+        Dim cmd As Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         Dim reader As Odbc.OdbcDataReader
         If Trans IsNot Nothing Then cmd.Transaction = Trans
         cmd.CommandText = StringDecoder.ResolveString(-86044314) & DimensionID
@@ -412,12 +412,12 @@ Partial Public NotInheritable Class SaleInvoiceWriter
 
 #Region "Get Methods"
     Public Function LookupItemCode(ByVal itemCode As Integer, ByVal trans As Odbc.OdbcTransaction) As String
-        Dim cmd As Odbc.OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand
+        Dim cmd As Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         Dim reader As Odbc.OdbcDataReader
         If trans IsNot Nothing Then
             cmd.Transaction = trans
         End If
-        cmd.Connection = AppHelpers.ConnectionProvider.GetDataConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = StringDecoder.ResolveString(-86044526) & itemCode
 
         reader = cmd.ExecuteReader(Data.CommandBehavior.SingleResult)
@@ -434,12 +434,12 @@ Partial Public NotInheritable Class SaleInvoiceWriter
     ''' The ByRef outputs are left unchanged when no row matches the customer.
     ''' </summary>
     Private Sub GetItemTaxCodeAndTax(ByVal id As Integer, ByRef TaxCodeID As Integer, ByRef taxRate As Decimal, ByRef fullTaxRate As Decimal, ByVal trans As Odbc.OdbcTransaction)
-        Dim cmd As Odbc.OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand
+        Dim cmd As Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         Dim reader As Odbc.OdbcDataReader
         If trans IsNot Nothing Then
             cmd.Transaction = trans
         End If
-        cmd.Connection = AppHelpers.ConnectionProvider.GetDataConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = StringDecoder.ResolveString(-86044433) & id & StringDecoder.ResolveString(-86044290)
 
         reader = cmd.ExecuteReader(Data.CommandBehavior.SingleResult)

@@ -100,7 +100,7 @@ Partial Public NotInheritable Class SyncForm
             AppHelpers.Store.Reconnect()
         End If
 
-        If AppHelpers.Session.InitConnection(My.Settings.MYOB_Version, My.Settings.MYOB_Protocol, True) Then
+        If AppHelpers.Session.TryConnect(My.Settings.MYOB_Version, My.Settings.MYOB_Protocol, True) Then
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Connected))
 
             AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_Debug, My.Resources.Debug_Tracking_Connected & My.Application.Info.Description, My.Computer.Name, AppHelpers.Store.GetUserId())
@@ -235,7 +235,7 @@ Partial Public NotInheritable Class SyncForm
     Private Sub CloseAndExit(sender As Object, e As System.EventArgs) Handles ExitMenuItem.Click
         Try
             ' Close errors are ignored so the exit always goes ahead.
-            AppHelpers.Session.Connection.Close()
+            AppHelpers.Session.GetDbConnection().Close()
         Catch
 
         End Try
@@ -271,7 +271,7 @@ Partial Public NotInheritable Class SyncForm
         Dim _readerCmd As System.Data.Odbc.OdbcCommand
         Dim _readerExecute As System.Data.Odbc.OdbcDataReader
 
-        _readerCmd = AppHelpers.Session.Connection.CreateCommand
+        _readerCmd = AppHelpers.Session.GetDbConnection().CreateCommand
         _readerCmd.CommandText = My.Resources.SQL_ImportCustomers_Part1 & fromCustomerCode & My.Resources.SQL_ImportCustomers_Part2
         _readerExecute = _readerCmd.ExecuteReader(CommandBehavior.SingleResult)
 
@@ -351,7 +351,7 @@ Partial Public NotInheritable Class SyncForm
         Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, 0))
         Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, My.Resources.Progress_Customer_Matching_Customers_Header))
 
-        Dim _odcCmd As System.Data.Odbc.OdbcCommand = AppHelpers.Session.Connection.CreateCommand
+        Dim _odcCmd As System.Data.Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         _odcCmd.CommandText = My.Resources.SQL_ImportCustomers_CountCustomers
         ' The count only sizes the progress bar. The read below drives the loop, so the two can
         ' disagree if rows change in between.
@@ -379,7 +379,7 @@ Partial Public NotInheritable Class SyncForm
 
         Do While dtrCustomers.Read
 
-            If AppHelpers.Session.ValidateCustomer(dtrCustomers.Item(My.Resources.SQL_Field_ID), dtrCustomers.Item(My.Resources.SQL_Field_Name)) = False Then
+            If AppHelpers.Session.UpsertFirstEntry(dtrCustomers.Item(My.Resources.SQL_Field_ID), dtrCustomers.Item(My.Resources.SQL_Field_Name)) = False Then
                 noOfCustomers_Ignored = noOfCustomers_Ignored + 1
             Else
 
@@ -492,8 +492,8 @@ Partial Public NotInheritable Class SyncForm
 
                     ' Reached only when both the customer and address steps finished without an
                     ' exception.
-                    AppHelpers.Session.MarkCustomerSynced(dtrCustomers.Item(My.Resources.SQL_Field_ID), dtrCustomers.Item(My.Resources.SQL_Field_Name))
-                    AppHelpers.Session.ResetConnection()
+                    AppHelpers.Session.SaveFirstEntry(dtrCustomers.Item(My.Resources.SQL_Field_ID), dtrCustomers.Item(My.Resources.SQL_Field_Name))
+                    AppHelpers.Session.SaveData()
 
                 End If
 
@@ -517,7 +517,7 @@ NextCustomer:
         Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Customer_Pre_Processing_Updated & noOfCustomers_Updated))
         Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Customer_Pre_Processing_Ignored & noOfCustomers_Ignored))
 
-        AppHelpers.Session.ResetConnection()
+        AppHelpers.Session.SaveData()
 
         AppHelpers.Store.GetClient().InsertLog(My.Resources.Caption_MYOB_Import_Problem, My.Resources.Debug_Tracking_PreProcess_Customers & noOfNewCustomers & My.Resources.Debug_Tracking_PreProcess_Customers_Updated & noOfCustomers_Updated & My.Resources.Debug_Tracking_PreProcess_Customers_Ignored & noOfCustomers_Ignored, My.Computer.Name, AppHelpers.Store.GetUserId())
         AppHelpers.Store.Reconnect() 'Commit all those log entries we just made

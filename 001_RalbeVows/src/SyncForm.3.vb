@@ -164,7 +164,7 @@ Partial Public NotInheritable Class SyncForm
 
     Private Function FindItemByID(ByRef users As List(Of User), autoId As Integer) As User
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
 
         cmd.CommandText = "SELECT EMPNAME, EMPID FROM EMPLOYEE WHERE AUTOID = " & autoId
 
@@ -220,7 +220,7 @@ Partial Public NotInheritable Class SyncForm
         End Select
 
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = "SELECT FREESALES FROM FREESALESYR WHERE AUTOID = " & autoId & " AND FINALYR = " & lastYear
 
         Dim reader As OdbcDataReader = cmd.ExecuteReader
@@ -240,7 +240,7 @@ Partial Public NotInheritable Class SyncForm
 
         'contactinfo
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         ' Only the default contact is read. Quotes in the card code are doubled so the literal
         ' stays closed.
         cmd.CommandText = "SELECT * FROM CARD_CONT WHERE CARDID = '" & Replace(cust.Remote_Code, "'", "''") & "' AND ISDEFAULT = 1"
@@ -300,7 +300,7 @@ Partial Public NotInheritable Class SyncForm
 
     Private Sub LoadAddress(remotecode As String, addr As Address)
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         ' Unlike LoadCustomerAddress there is no ISDEFAULT filter, so the first contact row
         ' returned is used.
         cmd.CommandText = "SELECT * FROM CARD_CONT WHERE CARDID = '" & Replace(remotecode, "'", "''") & "'"
@@ -488,7 +488,7 @@ Partial Public NotInheritable Class SyncForm
 
         Dim change As Boolean = False
         Dim cmd As OdbcCommand
-        cmd = AppHelpers.ConnectionProvider.GetConnection().CreateCommand
+        cmd = AppHelpers.Session.GetDbConnection().CreateCommand
         cmd.CommandText = "SELECT * FROM DISCOUNT ORDER BY AUTOID"
 
         ' Fetched once before the loop. Discounts inserted during the loop are not added to this

@@ -21,7 +21,7 @@ Partial Public NotInheritable Class SyncForm
 
     Private Sub ApplyDiscountToItems(ByRef discount As RalbeVo.ws.Discount, ByVal customerId As Integer, ByVal itemId As Integer, ByVal taxCode As RalbeVo.ws.TaxCode)
 
-        Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.afc().CreateCommand
+        Dim cmd As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         With cmd
             .CommandText = StringDecoder.ResolveString(-86046954) & discount.Remote_Code & StringDecoder.ResolveString(-86046868) & CStr(customerId) & StringDecoder.ResolveString(-86046906)
         End With

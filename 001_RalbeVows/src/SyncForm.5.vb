@@ -19,7 +19,7 @@ Partial Public NotInheritable Class SyncForm
 
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.Description, "Reading Data into SysaVio..."))
 
-            cmd = AppHelpers.ConnectionProvider.GetODBCConnection().CreateCommand()
+            cmd = AppHelpers.Session.GetDbConnection().CreateCommand()
             cmd.CommandText = "Select COUNT(*) From _BTName With (NoLock) Where CO_Cust_Acc = -1"
 
             ' The count uses the same filter as the row query, so progress reaches recordCount
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class SyncForm
 
                 ' Rows that fail this validation are counted as skipped and are not marked as last
                 ' processed.
-                If AppHelpers.ConnectionProvider.CustomerMatchValidation(CInt(dr("Remote_Code")), CStr(dr("Branch"))) = False Then
+                If AppHelpers.Session.UpsertSecondEntry(CInt(dr("Remote_Code")), CStr(dr("Branch"))) = False Then
 
                     skipCount += 1
 
@@ -357,8 +357,8 @@ Partial Public NotInheritable Class SyncForm
 
                         ' Only rows that reach this point are recorded as last processed. Rows
                         ' that left through NextRecord or were skipped for their tax code are not.
-                        AppHelpers.ConnectionProvider.SetLastProcessedRecord(CInt(dr("Remote_Code")), CStr(dr("Branch")))
-                        AppHelpers.ConnectionProvider.ClearGarbageCollection()
+                        AppHelpers.Session.SaveSecondEntry(CInt(dr("Remote_Code")), CStr(dr("Branch")))
+                        AppHelpers.Session.SaveData()
                     End If
 
                 End If
@@ -410,7 +410,7 @@ NextRecord:
                 AppHelpers.Store.Reconnect()
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Item Prices updated."))
             End If
-            AppHelpers.ConnectionProvider.ClearGarbageCollection()
+            AppHelpers.Session.SaveData()
         Catch ex As Exception
             Dim LocalStackTrace As String = ex.Message
             If dr IsNot Nothing Then dr.Close()
@@ -430,7 +430,7 @@ NextRecord:
     ''' </summary>
     Private Sub LoadTaxCode(ByVal code As String, ByRef target As TaxCode)
         Dim cmd As OdbcCommand = New OdbcCommand()
-        cmd.Connection = AppHelpers.ConnectionProvider.GetODBCConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = "SELECT * FROM _BTTaxCode WITH (NOLOCK) Where TC_Is_In_Use_Flag = 'Y' AND TC_Code = ?"
         ' ODBC binds "?" by position, so the parameter name is not used for matching.
         cmd.Parameters.AddWithValue("@TC_Code", code)

@@ -276,7 +276,7 @@ Partial Public Class SyncForm
     Private Function HasMatchingRecord(ByVal firstValue As String, ByVal secondValue As String) As Boolean
         Dim found As Boolean = False
         Dim dr As OdbcDataReader
-        Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.GetConnection().CreateCommand
+        Dim cmd As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         Dim sql As New StringBuilder(StringDecoder.ResolveString(-86032453))
         sql.AppendLine()
         sql.AppendLine(StringDecoder.ResolveString(-86032492) & Replace(firstValue, "'", "") & StringDecoder.ResolveString(-86032404) & Replace(secondValue, "'", "") & "'")
@@ -313,7 +313,7 @@ Partial Public Class SyncForm
         Dim dr As OdbcDataReader
         Dim _QuoteTotalItemQty As System.Nullable(Of Double) = Nothing
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = "SELECT SUM(Quantity) AS sumst FROM OrderItemRecord WHERE OrderID=" & orderId & " AND OrderTypeID=" & orderTypeId
         dr = cmd.ExecuteReader
         Dim Qty As System.Nullable(Of Double)
@@ -338,7 +338,7 @@ Partial Public Class SyncForm
         Dim dr As OdbcDataReader
         Dim _CustomerQuantityOfGoodsToShip As System.Nullable(Of Double) = Nothing
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = "SELECT Custom_Float_5 FROM Customer WHERE ID=" & customerId
         dr = cmd.ExecuteReader
         Dim Qty As System.Nullable(Of Double)
@@ -359,7 +359,7 @@ Partial Public Class SyncForm
     ''' </summary>
     Private Function HasFlagSet(ByVal recordId As Integer) As Boolean
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = StringDecoder.ResolveString(-86044314) & recordId
         Dim dr As OdbcDataReader = cmd.ExecuteReader
         Dim flagSet As Boolean
@@ -382,7 +382,7 @@ Partial Public Class SyncForm
         Dim CheckExportedIDReturn As Boolean = False
         Dim dr As OdbcDataReader
         Dim cmd As New OdbcCommand
-        cmd.Connection = AppHelpers.ConnectionProvider.GetConnection()
+        cmd.Connection = AppHelpers.Session.GetDbConnection()
         cmd.CommandText = "SELECT Remote_Code FROM SalesOrderExportRecord WHERE OrderID =" & _OrderID
         dr = cmd.ExecuteReader
         If dr.Read Then
@@ -440,7 +440,7 @@ Partial Public Class SyncForm
         Dim dr As OdbcDataReader
         Dim RecentCreatedOrderID As Integer = 0
         Dim _invoiceNumber As String = String.Empty
-        Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.GetConnection().CreateCommand
+        Dim cmd As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         Dim sql As New StringBuilder
         sql.AppendLine("SELECT top 1 Remote_Code FROM SalesOrderExportRecord WHERE CustomerID = " & customerId)
         cmd.CommandText = sql.ToString
@@ -477,7 +477,7 @@ Partial Public Class SyncForm
     Private Function ReadRemoteCode(ByVal _OrderID As Integer) As String
         Dim m_sReturn As String = String.Empty
         Dim dr As OdbcDataReader
-        Dim cmd As OdbcCommand = AppHelpers.ConnectionProvider.GetConnection().CreateCommand
+        Dim cmd As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand
         Dim sql As New StringBuilder
         sql.AppendLine("SELECT Remote_Code FROM SalesOrderExportRecord WHERE OrderID=" & _OrderID)
         cmd.CommandText = sql.ToString
@@ -518,9 +518,9 @@ Partial Public Class SyncForm
         ' The invoice number rule of SaleInvoiceWriter: the order number, or its ID when blank.
         If String.IsNullOrEmpty(o.Number) Then orderReference = CStr(o.ID) Else orderReference = o.Number
 
-        Dim Trans As OdbcTransaction = AppHelpers.ConnectionProvider.GetDataConnection().BeginTransaction()
+        Dim Trans As OdbcTransaction = AppHelpers.Session.GetDbConnection().BeginTransaction()
         Try
-            Dim SaleCommand As OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand()
+            Dim SaleCommand As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
             SaleCommand.Transaction = Trans
             ' The tax rounding left over from one line is carried into the next.
             Dim Remainder As Double = 0
@@ -533,7 +533,7 @@ Partial Public Class SyncForm
                 Remainder = Writer.RoundingRemainder
             Next
 
-            Dim SalesCommand As OdbcCommand = AppHelpers.ConnectionProvider.GetDataConnection().CreateCommand()
+            Dim SalesCommand As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
             SalesCommand.Transaction = Trans
             SalesCommand.CommandText = "INSERT INTO [sales] ([Item_Number]) VALUES (?)"
             SalesCommand.Parameters.AddWithValue("Item_Number", orderReference)

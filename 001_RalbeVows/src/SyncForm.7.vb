@@ -15,7 +15,7 @@ Partial Public NotInheritable Class SyncForm
     Private Sub LoadStatusCodes(ByVal PaymentID As Integer, ByRef PaymentTypeID As Integer, ByRef PaymentMode As Integer)
         Dim IsNull As Boolean
 
-        Dim XeroConnection As System.Data.Odbc.OdbcConnection = AppHelpers.Session.afc()
+        Dim XeroConnection As System.Data.Odbc.OdbcConnection = AppHelpers.Session.GetDbConnection()
         Dim XeroCommand As System.Data.Odbc.OdbcCommand = XeroConnection.CreateCommand()
 
         Dim [Lib] As New System.Text.StringBuilder("SELECT *")
@@ -83,7 +83,7 @@ Partial Public NotInheritable Class SyncForm
     Private Function LoadFlagState(ByVal PaymentID As Integer, ByRef PaymentTypeID As Integer, ByRef IsBPay As Boolean, ByRef IsElectronic As Boolean) As Boolean
         Dim ReturnVal As Boolean = False
 
-        Dim XeroConnection As System.Data.Odbc.OdbcConnection = AppHelpers.Session.afc()
+        Dim XeroConnection As System.Data.Odbc.OdbcConnection = AppHelpers.Session.GetDbConnection()
         Dim XeroCommand As System.Data.Odbc.OdbcCommand = XeroConnection.CreateCommand()
 
         Dim [Lib] As New System.Text.StringBuilder("SELECT *")
@@ -159,7 +159,7 @@ Partial Public NotInheritable Class SyncForm
     ''' </summary>
     Private Sub LoadCodeAndName(ByVal ID As Integer, ByRef ItemNumber As String, ByRef Description As String)
 
-        Dim XeroConnection As System.Data.Odbc.OdbcConnection = AppHelpers.Session.afc()
+        Dim XeroConnection As System.Data.Odbc.OdbcConnection = AppHelpers.Session.GetDbConnection()
         Dim XeroCommand As System.Data.Odbc.OdbcCommand = XeroConnection.CreateCommand()
         Dim [Lib] As New System.Text.StringBuilder("SELECT *")
 
@@ -198,7 +198,7 @@ Partial Public NotInheritable Class SyncForm
     ''' </summary>
     Private Function ExportCustomer(ByRef Cust As Customer) As String
 
-        Dim ObjCustomer As New RecordStore(AppHelpers.Session.afc())
+        Dim ObjCustomer As New RecordStore(AppHelpers.Session.GetDbConnection())
 
         ' The customer is keyed by the prefix "CU" plus the ID, so ID 42 becomes "CU42".
         ObjCustomer.SetPrimaryPhone("CU" & Cust.ID)
@@ -328,7 +328,7 @@ Partial Public NotInheritable Class SyncForm
     ''' </summary>
     Private Function GetRemoteCode(ByVal InvoiceID As Integer) As String
 
-        Dim XeroCommand As System.Data.Odbc.OdbcCommand = AppHelpers.Session.afc().CreateCommand()
+        Dim XeroCommand As System.Data.Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
 
         XeroCommand.CommandText = "SELECT ContactID from Invoice where ID = " & InvoiceID _
             & ";"
@@ -436,7 +436,7 @@ Partial Public NotInheritable Class SyncForm
 
                 Dim Cust As Customer = AppHelpers.Store.GetClient().GetCustomerByID(Ord.CustomerID)
 
-                ObjPayment = New ReceiptRecord(AppHelpers.Session.afc())
+                ObjPayment = New ReceiptRecord(AppHelpers.Session.GetDbConnection())
                 ObjPayment.Reference = Cust.Name
                 ' Midpoints round away from zero, so 12.345 becomes 12.35 and -12.345 becomes
                 ' -12.35.
@@ -481,7 +481,7 @@ Partial Public NotInheritable Class SyncForm
     Private Function CountMatchingRecords(ByVal OriginalOrder As String) As Integer
         Dim ReturnValue As Integer = 0
 
-        Dim XeroCommand As System.Data.Odbc.OdbcCommand = AppHelpers.Session.afc().CreateCommand()
+        Dim XeroCommand As System.Data.Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
 
         ' Single quotes are doubled so a reference such as O'Brien stays inside the SQL literal.
         XeroCommand.CommandText = "SELECT COUNT(ID) from [sales] where [Item_Number]='" & Replace(OriginalOrder, "'", "''") _

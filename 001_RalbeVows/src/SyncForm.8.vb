@@ -93,7 +93,7 @@ Partial Public NotInheritable Class SyncForm
         End If
         strSQL = strSQL & StringDecoder.ResolveString(-86044290)
 
-        dbOdbcCommand = AppHelpers.Session.GetOdbcConnection().CreateCommand()
+        dbOdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
         ' The count and the row query share the same strSQL filter, so the progress maximum
         ' matches the number of rows the loop will read.
         dbOdbcCommand.CommandText = "SELECT COUNT(SaleID) FROM Sale WHERE ((TypeCode='I' OR TypeCode='S')" & strSQL
@@ -202,7 +202,7 @@ Partial Public NotInheritable Class SyncForm
             End If
         End If
 
-        Dim cntCustomer As OdbcCommand = AppHelpers.Session.GetOdbcConnection().CreateCommand()
+        Dim cntCustomer As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
         cntCustomer.CommandText = StringDecoder.ResolveString(-86039587) & intRemoteInvoiceID
 
         Dim drNextRecord As Odbc.OdbcDataReader = cntCustomer.ExecuteReader()
@@ -216,7 +216,7 @@ Partial Public NotInheritable Class SyncForm
         If currentCustomer Is Nothing Then
             currentCustomer = New Customer()
 
-            Dim cntremoteCustomer As OdbcCommand = AppHelpers.Session.GetOdbcConnection().CreateCommand()
+            Dim cntremoteCustomer As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
             cntremoteCustomer.CommandText = "SELECT * FROM Customer Where CardID=" & drNextRecord("CardID")
 
             Dim drCustomer As Odbc.OdbcDataReader = cntremoteCustomer.ExecuteReader()
@@ -290,7 +290,7 @@ Partial Public NotInheritable Class SyncForm
             arrOrderItems.AddRange(currentOrder.OrderItems)
         End If
 
-        Dim cntremote As Odbc.OdbcCommand = AppHelpers.Session.GetOdbcConnection().CreateCommand()
+        Dim cntremote As Odbc.OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
         cntremote.CommandText = "SELECT * FROM SaleItem WHERE SaleID=" & intRemoteInvoiceID & ";"
         Dim dtTable As DataTable = New DataTable()
         Dim dba As OdbcDataAdapter = New OdbcDataAdapter(cntremote)

@@ -14,12 +14,6 @@ Module AppHelpers
     Public Store As MyobConnection
     Public Session As New OdbcDataStore
 
-    Public ReadOnly Property ConnectionProvider() As OdbcDataStore
-        Get
-            Return Session
-        End Get
-    End Property
-
 
     Public LogText As String = String.Empty
     Public UpdateRequired As Boolean = False
