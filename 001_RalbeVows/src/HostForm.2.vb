@@ -223,14 +223,14 @@ Partial Public NotInheritable Class HostForm
         End Try
 
         Try
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029687), MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029687), My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             AppHelpers.Store.GetClient().SetItemStatusByByRemote_Codes(aItems.ToArray, 1, True)
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029606), MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029606), My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             MsgBox(StringDecoder.ResolveString(-86029813), MsgBoxStyle.Information)
         Catch ex As Exception
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029732) & ex.Message, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029669), StringDecoder.ResolveString(-86029732) & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             MsgBox(StringDecoder.ResolveString(-86029747), vbExclamation)
         End Try
@@ -313,14 +313,14 @@ Partial Public NotInheritable Class HostForm
         End Try
 
         Try
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029200), MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029200), My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             AppHelpers.Store.GetClient().SetCustomerStatusByByRemote_Codes(aItems.ToArray, 1, True)
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029243), MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029243), My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             MsgBox(StringDecoder.ResolveString(-86028294), MsgBoxStyle.Information)
         Catch ex As Exception
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029732) & ex.Message, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86029282), StringDecoder.ResolveString(-86029732) & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             MsgBox(StringDecoder.ResolveString(-86028489), vbExclamation)
         End Try

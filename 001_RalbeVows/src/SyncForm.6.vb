@@ -87,7 +87,7 @@ Partial Public Class SyncForm
                 sIDs &= MYOBOrderTypeIDs(i) & " "
             Next
             sIDs = sIDs.Substring(0, sIDs.Length - 1)
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Jobs with Statusid:" & MYOBJobStatusID & " and Connote:" & sIDs & "-", MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Jobs with Statusid:" & MYOBJobStatusID & " and Connote:" & sIDs & "-", My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
         End If
 
@@ -101,7 +101,7 @@ Partial Public Class SyncForm
         ' An empty fetch is logged both on screen and in the service log before the run ends.
         If UploadOrders.Count = 0 Then
             Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "No Jobs retrieved from Intergrator"))
-            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "No Jobs retrieved from Intergrator", MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+            AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "No Jobs retrieved from Intergrator", My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             Exit Sub
         End If
@@ -125,7 +125,7 @@ Partial Public Class SyncForm
             Try
                 result = Me.ExportOrder(o, OrderTypeName, remoteId, orderReference)
             Catch ex As Exception
-                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), StringDecoder.ResolveString(-86036053) & ex.Message & StringDecoder.ResolveString(-86045119) & ex.StackTrace, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), StringDecoder.ResolveString(-86036053) & ex.Message & StringDecoder.ResolveString(-86045119) & ex.StackTrace, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86036092)))
                 Exit Sub
@@ -145,12 +145,12 @@ Partial Public Class SyncForm
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepName, "Update Job in Intergrator Database"))
                 AppHelpers.Store.GetClient().UpdateOrder(o)
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, OrderTypeName & " number " & o.ID & StringDecoder.ResolveString(-86036216) & orderReference))
-                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Updated Sales Order:" & o.ID & StringDecoder.ResolveString(-86036121) & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Updated Sales Order:" & o.ID & StringDecoder.ResolveString(-86036121) & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
             Else
                 'Create log in WS
                 Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86036131) & OrderTypeName & " could not be synchronized." & result))
-                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Exception occured on Sales Order: " & o.ID & "," & result, MyInstances.GetComputer().Name, AppHelpers.Store.GetUserId())
+                AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Exception occured on Sales Order: " & o.ID & "," & result, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
                 ' With no address configured, only the log entries are written.
                 If AppSettingsAccess.GetSettings().EmailAddress.Length > 0 Then
