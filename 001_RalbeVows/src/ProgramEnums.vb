@@ -54,27 +54,11 @@ End Enum
 
 ''' <summary>
 ''' Where a ProgressReport goes on SyncForm: a log line, the status label, the bar's size or its
-''' position. The sync steps name the same four kinds in their own words.
+''' position.
 ''' </summary>
 Public Enum ProgressKind
     txt_UserProgress
     txt_Errors
     prg_Process_Size
     prg_Process
-
-    Status = txt_UserProgress
-    ProgressLog = txt_UserProgress
-    General = txt_UserProgress
-    Description = txt_Errors
-    StepName = txt_Errors
-    Log = txt_Errors
-    ProgressDetail = txt_Errors
-    Maximum = prg_Process_Size
-    StepCount = prg_Process_Size
-    Total = prg_Process_Size
-    ProgressMaximum = prg_Process_Size
-    Progress = prg_Process
-    StepProgress = prg_Process
-    CurrentEntity = prg_Process
-    ProgressValue = prg_Process
 End Enum

@@ -14,10 +14,10 @@ Partial Public NotInheritable Class SyncForm
         Dim cmd As OdbcCommand = Nothing
         Dim dr As OdbcDataReader = Nothing
         Try
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Database: Customer"))
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Progress, 0))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Database: Customer"))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, 0))
 
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Description, "Reading Data into SysaVio..."))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Reading Data into SysaVio..."))
 
             cmd = AppHelpers.Session.GetDbConnection().CreateCommand()
             cmd.CommandText = "Select COUNT(*) From _BTName With (NoLock) Where CO_Cust_Acc = -1"
@@ -25,8 +25,8 @@ Partial Public NotInheritable Class SyncForm
             ' The count uses the same filter as the row query, so progress reaches recordCount
             ' once every row has passed NextRecord, skipped rows included.
             Dim recordCount As Integer = CInt(cmd.ExecuteScalar)
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Maximum, recordCount))
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Progress, 0))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process_Size, recordCount))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, 0))
 
             cmd.CommandText = "Select Co_UID AS 'Remote_Code', Co_Name AS 'Name', Co_Regd_For_GST_Yorn AS 'Status', Co_Sales_Anal1 AS 'Custom_String_11', Co_Sales_Anal2 AS 'Custom_String_12', Co_Sales_Anal3 AS 'Custom_String_13', Co_Sales_Price_Level AS 'Custom_String_15', Co_Branch_Co_UID AS 'Branch', Co_Visible_on_Web 'Custom_String_29', Co_Float_5 AS 'Custom_Float_5', Co_Float_6 AS 'Custom_Float_6', Co_Float_7 AS 'Custom_Float_7', Co_Float_10 AS 'Custom_Float_10', Co_Float_14 AS 'Custom_Float_14', Co_String_16 AS 'Custom_String_16', Co_String_23 AS 'Custom_String_23' From _BTName With (NoLock) Where CO_Cust_Acc = -1 Order By Co_Branch_Co_UID"
 
@@ -58,23 +58,23 @@ Partial Public NotInheritable Class SyncForm
 
             Dim discounts As Boolean = AppSettingsAccess.GetSettings().Discounts
             If discounts = True Then
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Description, "Reading Data into SysaVio - Discounts..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Reading Data into SysaVio - Discounts..."))
                 SyncDiscounts()
 
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount A..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount A..."))
                 ' The letter in the status text is not the code fetched: C reads "L", D reads "G"
                 ' and E reads "D". The order d0 to d5 must match the later UpdateDiscount messages
                 ' A to F.
                 d0 = GetDiscount("A")
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount B..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount B..."))
                 d1 = GetDiscount("B")
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount C..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount C..."))
                 d2 = GetDiscount("L")
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount D..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount D..."))
                 d3 = GetDiscount("G")
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount E..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount E..."))
                 d4 = GetDiscount("D")
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount F..."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount F..."))
                 d5 = GetDiscount("F")
 
                 ' The discountN values keep whatever CopyDiscount returned before any item was
@@ -365,16 +365,16 @@ Partial Public NotInheritable Class SyncForm
 
 NextRecord:
                 currentRecordNumber += 1
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Progress, currentRecordNumber))
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Description, "Inserting " & currentRecordNumber & " / " & recordCount))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, currentRecordNumber))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Inserting " & currentRecordNumber & " / " & recordCount))
                 AppHelpers.Store.Reconnect()
             End While
             dr.Close()
             cmd.Dispose()
 
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Number of Records Inserted: " & insertCount))
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Number of Records Updated: " & updateCount))
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Number of Records Skipped: " & skipCount))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Number of Records Inserted: " & insertCount))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Number of Records Updated: " & updateCount))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Number of Records Skipped: " & skipCount))
 
             AppHelpers.Store.GetClient().InsertLog("Information", "New Customer Added: " & insertCount & " Customer Updated: " & updateCount, My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
@@ -390,32 +390,32 @@ NextRecord:
                 RemoveUnchangedItems(discount5, d5)
                 AppHelpers.Store.Reconnect()
                 AppHelpers.Store.GetClient().UpdateDiscount(d0)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount A updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount A updated."))
                 AppHelpers.Store.Reconnect()
                 AppHelpers.Store.GetClient().UpdateDiscount(d1)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount B updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount B updated."))
                 AppHelpers.Store.Reconnect()
                 AppHelpers.Store.GetClient().UpdateDiscount(d2)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount C updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount C updated."))
                 AppHelpers.Store.Reconnect()
                 AppHelpers.Store.GetClient().UpdateDiscount(d3)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount D updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount D updated."))
                 AppHelpers.Store.Reconnect()
                 AppHelpers.Store.GetClient().UpdateDiscount(d4)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount E updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount E updated."))
                 AppHelpers.Store.Reconnect()
                 AppHelpers.Store.GetClient().UpdateDiscount(d5)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Discount F updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Discount F updated."))
                 AppHelpers.Store.GetClient().InsertLog("Information", "All Discount Codes set", My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Item Prices updated."))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Item Prices updated."))
             End If
             AppHelpers.Session.SaveData()
         Catch ex As Exception
             Dim LocalStackTrace As String = ex.Message
             If dr IsNot Nothing Then dr.Close()
             If cmd IsNot Nothing Then cmd.Dispose()
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.Status, "Import stopped: " & ex.Message))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Import stopped: " & ex.Message))
             Try
                 AppHelpers.Store.GetClient().InsertLog("Information", "Customer - Import stopped - " & ex.Message, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()

@@ -12,9 +12,9 @@ Partial Public Class SyncForm
     ''' ExportOrder ends the whole run, so later orders wait for the next run.
     ''' </summary>
     Private Sub SyncOrders()
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "Retrieving Sales Orders from Intergrator"))
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepProgress, "0"))
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepName, "Getting Jobs"))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Retrieving Sales Orders from Intergrator"))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, "0"))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Getting Jobs"))
 
         Dim result As String = String.Empty
         Dim MYOBJobStatusID As Integer = AppSettingsAccess.GetSettings().Get_JobStatusID
@@ -34,10 +34,10 @@ Partial Public Class SyncForm
         Next
         ' A setting of 0 means it was never chosen. The run stops before any order is fetched.
         If MYOBJobStatusID = 0 Or IntegratorJobStatusID = 0 Then
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "Setup issue. Please ensure the Default Job Status and the Unsent Job Status have been specified in the system settings."))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Setup issue. Please ensure the Default Job Status and the Unsent Job Status have been specified in the system settings."))
             Exit Sub
         ElseIf MYOBJobStatusID = 0 Or IntegratorJobStatusID = 0 Then
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "Setup issue, please ensure a status for the Default Job Status and the Unsent Job Status have been specified in the system settings."))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Setup issue, please ensure a status for the Default Job Status and the Unsent Job Status have been specified in the system settings."))
             Exit Sub
         End If
 
@@ -76,7 +76,7 @@ Partial Public Class SyncForm
         If MYOBOrderTypeIDPickup <> 0 Then MYOBOrderTypeIDs.Add(MYOBOrderTypeIDPickup)
         If MYOBOrderTypeIDWillcall <> 0 Then MYOBOrderTypeIDs.Add(MYOBOrderTypeIDWillcall)
         If MYOBOrderTypeIDs.Count = 0 Then
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "No order types found for export. Please ensure you have Delivery, Dispatch or Pickup entities setup in MYOB."))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "No order types found for export. Please ensure you have Delivery, Dispatch or Pickup entities setup in MYOB."))
             Exit Sub
         Else
             ' Builds a space-separated list for the log. For IDs 3 and 7 this gives "3 7 ",
@@ -96,11 +96,11 @@ Partial Public Class SyncForm
         ' orders leave this set once their status is changed below.
         UploadOrders.AddRange(AppHelpers.Store.GetClient().GetOrdersByOrderTypeIDAndOrderStatusID(MYOBOrderTypeIDs.ToArray, MYOBJobStatusID, True, False))
         ' StepCount is the total, so the StepProgress values sent in the loop run from 1 to Count.
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepCount, UploadOrders.Count))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process_Size, UploadOrders.Count))
 
         ' An empty fetch is logged both on screen and in the service log before the run ends.
         If UploadOrders.Count = 0 Then
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, "No Jobs retrieved from Intergrator"))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "No Jobs retrieved from Intergrator"))
             AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "No Jobs retrieved from Intergrator", My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             Exit Sub
@@ -110,8 +110,8 @@ Partial Public Class SyncForm
         Dim oc As Integer = 0
         For Each o As Order In UploadOrders
             oc += 1
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepProgress, oc))
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepName, "Processing Job " & oc & " of " & UploadOrders.Count))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, oc))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Processing Job " & oc & " of " & UploadOrders.Count))
 
             ' Empty when the order's type ID is not in _OrderTypes.
             Dim OrderTypeName As String = Me.GetOrderTypeName(_OrderTypes, o.OrderTypeID)
@@ -127,7 +127,7 @@ Partial Public Class SyncForm
             Catch ex As Exception
                 AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), StringDecoder.ResolveString(-86036053) & ex.Message & StringDecoder.ResolveString(-86045119) & ex.StackTrace, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86036092)))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StringDecoder.ResolveString(-86036092)))
                 Exit Sub
             End Try
             ' An empty result means success. Any other text is the failure reason shown, logged
@@ -142,14 +142,14 @@ Partial Public Class SyncForm
                 If IntegratorJobStatusID = OrderStatusIDClosed Then
                     o.Date_Closed = Now
                 End If
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.StepName, "Update Job in Intergrator Database"))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Update Job in Intergrator Database"))
                 AppHelpers.Store.GetClient().UpdateOrder(o)
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, OrderTypeName & " number " & o.ID & StringDecoder.ResolveString(-86036216) & orderReference))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, OrderTypeName & " number " & o.ID & StringDecoder.ResolveString(-86036216) & orderReference))
                 AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Updated Sales Order:" & o.ID & StringDecoder.ResolveString(-86036121) & OrderTypeName & StringDecoder.ResolveString(-86036216) & orderReference, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
             Else
                 'Create log in WS
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86036131) & OrderTypeName & " could not be synchronized." & result))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StringDecoder.ResolveString(-86036131) & OrderTypeName & " could not be synchronized." & result))
                 AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86032863), "Exception occured on Sales Order: " & o.ID & "," & result, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
                 ' With no address configured, only the log entries are written.

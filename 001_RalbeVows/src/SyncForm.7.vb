@@ -362,9 +362,9 @@ Partial Public NotInheritable Class SyncForm
             Exit Sub
         End If
 
-        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, "Commencing Payment Import"))
-        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.CurrentEntity, CStr(0)))
-        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.Log, "Establishing Database connections"))
+        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Commencing Payment Import"))
+        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, CStr(0)))
+        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Establishing Database connections"))
 
         Dim TypeID As Integer = 0
 
@@ -378,17 +378,17 @@ Partial Public NotInheritable Class SyncForm
         Next
 
         If TypeID = 0 Then
-            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, "Cannot find ""Wholesale Order"" type for orders; cannot continue"))
+            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "Cannot find ""Wholesale Order"" type for orders; cannot continue"))
             Exit Sub
         End If
 
         Dim Payments As New List(Of OrderPayment)
         Payments.AddRange(AppHelpers.Store.GetClient().GetOrderPaymentsWithNoRemoteCode)
 
-        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.Total, CStr(Payments.Count)))
+        Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process_Size, CStr(Payments.Count)))
 
         If Payments.Count = 0 Then
-            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, "No payments found to import"))
+            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, "No payments found to import"))
             AppHelpers.Store.GetClient().InsertLog("Connector", "No payments found to import", My.Computer.Name, AppHelpers.Store.GetUserId())
             AppHelpers.Store.Reconnect()
             Exit Sub
@@ -399,8 +399,8 @@ Partial Public NotInheritable Class SyncForm
         For Each Pmt As OrderPayment In Payments
 
             Count += 1
-            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.CurrentEntity, CStr(Count)))
-            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.Log, "Processing Payment " & Count & " of " & Payments.Count))
+            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, CStr(Count)))
+            Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Processing Payment " & Count & " of " & Payments.Count))
 
             Dim Ord As Order = AppHelpers.Store.GetClient().GetOrderByID(Pmt.OrderID)
 
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class SyncForm
             If Ord.Remote_Code Is Nothing OrElse Ord.Remote_Code = String.Empty Then
 
                 Dim StrMessage As String = "Payment " & Pmt.ID & " references Order " & Ord.ID & " which has not been exported"
-                Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
+                Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StrMessage))
                 AppHelpers.Store.GetClient().InsertLog("Connector", "Payment " & Pmt.ID & StringDecoder.ResolveString(-86037352), My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
                 StrBuilder.AppendLine(StrMessage)
@@ -419,7 +419,7 @@ Partial Public NotInheritable Class SyncForm
 
 
                 Dim StrMessage As String = "Payment " & Pmt.ID & " cannot be imported as the original order reference for order " & Ord.ID & " (" & Ord.Custom_Text_1 & ") is not unique. Delete the exported order for this order in MYOB, and re-export all pending orders to resolve this issue."
-                Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
+                Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StrMessage))
                 AppHelpers.Store.GetClient().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
                 StrBuilder.AppendLine(StrMessage)
@@ -427,7 +427,7 @@ Partial Public NotInheritable Class SyncForm
             ElseIf Pmt.Amount = 0 Then
 
                 Dim StrMessage As String = "Payment " & Pmt.ID & " for order " & Ord.ID & " looks like a credit note, so no further work is being done."
-                Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
+                Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StrMessage))
                 AppHelpers.Store.GetClient().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.GetUserId())
                 AppHelpers.Store.Reconnect()
                 StrBuilder.AppendLine(StrMessage)
@@ -462,7 +462,7 @@ Partial Public NotInheritable Class SyncForm
                     AppHelpers.Store.Reconnect()
                 Else
                     Dim StrMessage As String = "Could not insert payment for order " & Pmt.ID & ". Message: " & ObjPayment.GetLastError()
-                    Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.General, StrMessage))
+                    Me.Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StrMessage))
                     AppHelpers.Store.GetClient().InsertLog("Connector", StrMessage, My.Computer.Name, AppHelpers.Store.GetUserId())
                     AppHelpers.Store.Reconnect()
                     StrBuilder.AppendLine(StrMessage)

@@ -100,8 +100,8 @@ Partial Public NotInheritable Class SyncForm
 
         intRecordCount = dbOdbcCommand.ExecuteScalar()
 
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressMaximum, intRecordCount))
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressValue, 0))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process_Size, intRecordCount))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, 0))
         AppHelpers.Store.GetClient().InsertLog("Enter Upload Invoice", "There are " & intRecordCount & " Invoice in MYOB.", My.Computer.Name, AppHelpers.Store.GetUserId())
         AppHelpers.Store.Reconnect()
         intCounter = 0
@@ -129,8 +129,8 @@ Partial Public NotInheritable Class SyncForm
                 lngHighestTransID.Add(ImportOrder(dbOdbcDataReader.Item("SaleID"), AppHelpers.Store, lngOrderTypeID, intStatusId, lstitem, lngPaymentMethodID, arrTerm, arrUsers, intLocationID, totalorderinserted, totalorderupdated, totalpaymentinserted, totalpaymentupdated))
 
                 intCounter = intCounter + 1
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressValue, intCounter))
-                Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressDetail, "Uploading (" & intCounter & " of " & intRecordCount))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, intCounter))
+                Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, "Uploading (" & intCounter & " of " & intRecordCount))
                 AppHelpers.Store.Reconnect()
             Loop
             Finally
@@ -160,8 +160,8 @@ Partial Public NotInheritable Class SyncForm
             errorOrderSaleIDs.Add(dbOdbcDataReader.Item("SaleID"))
 
             intCounter = intCounter + 1
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressValue, intCounter))
-            Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressDetail, StringDecoder.ResolveString(-86040332) & intCounter & " of " & intRecordCount))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.prg_Process, intCounter))
+            Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_Errors, StringDecoder.ResolveString(-86040332) & intCounter & " of " & intRecordCount))
             AppHelpers.Store.Reconnect()
         Loop
 
@@ -177,8 +177,8 @@ Partial Public NotInheritable Class SyncForm
 
         AppHelpers.Store.GetClient().InsertLog(StringDecoder.ResolveString(-86040361), StringDecoder.ResolveString(-86040372) & totalorderinserted & StringDecoder.ResolveString(-86040539) & totalorderupdated & StringDecoder.ResolveString(-86040575) & totalpaymentinserted & StringDecoder.ResolveString(-86040449) & totalpaymentupdated, My.Computer.Name, AppHelpers.Store.GetUserId())
         AppHelpers.Store.Reconnect()
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86040485) & totalorderinserted))
-        Worker.ReportProgress(0, New ProgressReport(ProgressKind.ProgressLog, StringDecoder.ResolveString(-86040500) & totalorderupdated))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StringDecoder.ResolveString(-86040485) & totalorderinserted))
+        Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, StringDecoder.ResolveString(-86040500) & totalorderupdated))
     End Sub
 
     Private Function ImportOrder(ByVal intRemoteInvoiceID As Integer, ByRef dataConnection As MyobConnection, ByVal lngOrderTypeID As Integer, ByVal lngStatusCode As Integer, ByVal arritems As List(Of Item), ByVal lngPaymentMethodID As Integer, ByRef arrTerms As List(Of PaymentTerms), ByRef arrUsers As List(Of User), ByVal intLocationID As Integer, ByRef totalorderinserted As Integer, ByRef totalorderupdated As Integer, ByRef totalpaymentinserted As Integer, ByRef totalpaymentupdated As Integer) As Integer
