@@ -14,8 +14,4 @@ Public NotInheritable Class EntityHelper
             Return CType(serializer.Deserialize(buffer), T)
         End Using
     End Function
-
-    Public Shared Function UnbindObject(Of T)(ByVal source As T) As T
-        Return Clone(source)
-    End Function
 End Class

@@ -395,7 +395,7 @@ Partial Public NotInheritable Class SyncForm
                 Else
                     ' This is taken before MapCustomer writes into customerData, so
                     ' CustomersDiffer compares the stored state with the newly mapped values.
-                    originalCustomer = EntityHelper.UnbindObject(Of Customer)(customerData)
+                    originalCustomer = EntityHelper.Clone(customerData)
                 End If
 
                 ' A customer not yet in the store is skipped and counted as ignored when its
