@@ -87,7 +87,7 @@ Partial Public NotInheritable Class SyncForm
 
         Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Refresh_Running))
 
-        '10.1 Report the time that the polling cycle began
+        'Report the time that the polling cycle began
         Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, My.Resources.Progress_Started_At & Now))
 
         Worker.ReportProgress(0, New ProgressReport(ProgressKind.txt_UserProgress, ""))
