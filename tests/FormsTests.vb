@@ -61,8 +61,8 @@ Public Class FormsTests
         Using Host As HostForm = ShownHostForm()
             Assert.Equal("admin", Host.TextBox1.Text)
             Assert.Equal(Settings.MYOB_User, Host.TextBox5.Text)
-            Assert.Equal("Ready for accounts", Host.CardTypeComboBox.Text)
-            Assert.Equal(2D, Host.MaximumNumeric.Value)
+            Assert.Equal("Ready for accounts", Host.FetchStatusComboBox.Text)
+            Assert.Equal(2D, Host.ForceItemIdNumeric.Value)
             Assert.True(Host.RadioButton8.Checked)
             Host.NumericUpDown1.Value = 15 : Saved("ScheduleInterval") = 15
             Host.Button1.PerformClick()
@@ -121,12 +121,12 @@ Public Class FormsTests
         Settings.Password = "wrong"
         Answer(Click("OK"))
         Using Host As HostForm = ShownHostForm()
-            Assert.Empty(Host.CardTypeComboBox.Items)
+            Assert.Empty(Host.FetchStatusComboBox.Items)
             Host.TextBox2.Text = "secret"
             Answer(Click("OK"))
             Host.Button7.PerformClick()
-            Assert.Equal(4, Host.CardTypeComboBox.Items.Count)
-            Assert.Equal(4, Host.BankAccountComboBox.Items.Count)
+            Assert.Equal(4, Host.FetchStatusComboBox.Items.Count)
+            Assert.Equal(4, Host.ExportedStatusComboBox.Items.Count)
         End Using
     End Sub
 
@@ -188,12 +188,12 @@ Public Class FormsTests
             Assert.False(Host.NumericUpDown1.Enabled Or Host.RadioButton1.Enabled Or Host.RadioButton2.Enabled)
             Host.TabControl1.SelectedIndex = 1
             Host.RadioButton5.Checked = True
-            Assert.False(Host.PrintCheckBox.Visible Or Host.NotifyCheckBox.Visible)
+            Assert.False(Host.MultiLocationSupportCheckBox.Visible Or Host.LessCommittedCheckBox.Visible)
             Host.TabControl1.SelectedIndex = 2
-            Host.FeeCheckBox.Checked = True : Host.CreditRadio.Checked = True : Host.ShowInactiveCheckBox.Checked = True
-            Host.ArchiveCheckBox.Checked = True : Host.ActiveCheckBox.Checked = True
-            Assert.True(Host.SurchargePanel.Enabled And Host.DebitPanel.Visible And Host.OptionsPanel.Enabled)
-            Assert.True(Host.RoundingCheckBox.Visible And Host.StartDatePicker.Enabled)
+            Host.ForceItemCheckBox.Checked = True : Host.RoundingItemRadio.Checked = True : Host.SalesPersonCheckBox.Checked = True
+            Host.JobSyncItemNameCheckBox.Checked = True : Host.UploadInvoicesCheckBox.Checked = True
+            Assert.True(Host.ForceItemPanel.Enabled And Host.RoundingItemPanel.Visible And Host.SalesPersonPanel.Enabled)
+            Assert.True(Host.JobItemCommentsCheckBox.Visible And Host.StartDatePicker.Enabled)
         End Using
     End Sub
 

@@ -6,60 +6,60 @@ Public NotInheritable Partial Class HostForm
     Private _components As System.ComponentModel.IContainer
 
     Private _customerCodeLabel As System.Windows.Forms.Label
-    Private _customerCodeComboBox As System.Windows.Forms.ComboBox
+    Private _protocolComboBox As System.Windows.Forms.ComboBox
     Private _customerTabPage As System.Windows.Forms.TabPage
-    Private _customerHoldCheckBox As System.Windows.Forms.CheckBox
-    Private _customerActiveCheckBox As System.Windows.Forms.CheckBox
-    Private _bankAccountComboBox As System.Windows.Forms.ComboBox
+    Private _salesPersonCheckBox As System.Windows.Forms.CheckBox
+    Private _taxInclusiveCheckBox As System.Windows.Forms.CheckBox
+    Private _exportedStatusComboBox As System.Windows.Forms.ComboBox
     Private _bankAccountLabel As System.Windows.Forms.Label
-    Private _cardTypeComboBox As System.Windows.Forms.ComboBox
+    Private _fetchStatusComboBox As System.Windows.Forms.ComboBox
     Private _cardTypeLabel As System.Windows.Forms.Label
     Private _customerNoteLabel As System.Windows.Forms.Label
-    Private _customerNoteTextBox As System.Windows.Forms.TextBox
-    Private _customerTaxCheckBox As System.Windows.Forms.CheckBox
-    Private _customerCreditCheckBox As System.Windows.Forms.CheckBox
+    Private _emailTextBox As System.Windows.Forms.TextBox
+    Private _jobCommentsCheckBox As System.Windows.Forms.CheckBox
+    Private _jobItemCommentsCheckBox As System.Windows.Forms.CheckBox
     Private _customerCreditLabel As System.Windows.Forms.Label
-    Private _jobPanel As System.Windows.Forms.Panel
+    Private _forceItemPanel As System.Windows.Forms.Panel
     Private _jobNameLabel As System.Windows.Forms.Label
     Private _jobCodeLabel As System.Windows.Forms.Label
     Private _jobStatusLabel As System.Windows.Forms.Label
-    Private _jobIdNumericUpDown As System.Windows.Forms.NumericUpDown
-    Private _jobPriceNumericUpDown As System.Windows.Forms.NumericUpDown
-    Private _jobQuantityNumericUpDown As System.Windows.Forms.NumericUpDown
+    Private _forceItemPriceNumeric As System.Windows.Forms.NumericUpDown
+    Private _forceItemQtyNumeric As System.Windows.Forms.NumericUpDown
+    Private _forceItemIdNumeric As System.Windows.Forms.NumericUpDown
     Private _feeLabel As System.Windows.Forms.Label
-    Private _feeCheckBox As System.Windows.Forms.CheckBox
+    Private _forceItemCheckBox As System.Windows.Forms.CheckBox
     Private _feePanel As System.Windows.Forms.Panel
-    Private _flatFeeRadio As System.Windows.Forms.RadioButton
-    Private _jobOptionTwoRadioButton As System.Windows.Forms.RadioButton
+    Private _orderInvoiceNumberRadio As System.Windows.Forms.RadioButton
+    Private _autoInvoiceNumberRadio As System.Windows.Forms.RadioButton
     Private _jobOptionLabel As System.Windows.Forms.Label
     Private _percentPanel As System.Windows.Forms.Panel
-    Private _percentNumeric As System.Windows.Forms.NumericUpDown
+    Private _roundingItemIdNumeric As System.Windows.Forms.NumericUpDown
     Private _creditLabel As System.Windows.Forms.Label
-    Private _creditRadio As System.Windows.Forms.RadioButton
-    Private _debitRadio As System.Windows.Forms.RadioButton
+    Private _roundingItemRadio As System.Windows.Forms.RadioButton
+    Private _noRoundingItemRadio As System.Windows.Forms.RadioButton
     Private _debitLabel As System.Windows.Forms.Label
-    Private _debitPanel As System.Windows.Forms.Panel
+    Private _roundingItemPanel As System.Windows.Forms.Panel
     Private _logoPictureBox2 As System.Windows.Forms.PictureBox
     Private _helpPictureBox As System.Windows.Forms.PictureBox
-    Private _optionsPanel As System.Windows.Forms.Panel
+    Private _salesPersonPanel As System.Windows.Forms.Panel
     Private _manualRadio As System.Windows.Forms.RadioButton
     Private _automaticRadio As System.Windows.Forms.RadioButton
-    Private _salesCheckBoxOne As System.Windows.Forms.CheckBox
-    Private _exportCheckBox As System.Windows.Forms.CheckBox
-    Private _archiveCheckBox As System.Windows.Forms.CheckBox
-    Private _printCheckBox As System.Windows.Forms.CheckBox
-    Private _emailCheckBox As System.Windows.Forms.CheckBox
-    Private _notifyCheckBox As System.Windows.Forms.CheckBox
-    Private _paymentTypeComboBox As System.Windows.Forms.ComboBox
+    Private _itemDescriptionForNameCheckBox As System.Windows.Forms.CheckBox
+    Private _proxyCheckBox As System.Windows.Forms.CheckBox
+    Private _jobSyncItemNameCheckBox As System.Windows.Forms.CheckBox
+    Private _multiLocationSupportCheckBox As System.Windows.Forms.CheckBox
+    Private _itemDescriptionCheckBox As System.Windows.Forms.CheckBox
+    Private _lessCommittedCheckBox As System.Windows.Forms.CheckBox
+    Private _saleItemSortComboBox As System.Windows.Forms.ComboBox
     Private _accountLabel As System.Windows.Forms.Label
     Private _startDatePicker As System.Windows.Forms.DateTimePicker
-    Private _activeCheckBox As System.Windows.Forms.CheckBox
+    Private _uploadInvoicesCheckBox As System.Windows.Forms.CheckBox
 
     Public Sub New()
         InitializeComponent()
         GetUsernameTextBox().Text = AppSettingsAccess.GetSettings().Username
         GetTextBox2().Text = AppSettingsAccess.GetSettings().Password
-        GetExportCheckBox().Checked = AppSettingsAccess.GetSettings().Proxy
+        GetProxyCheckBox().Checked = AppSettingsAccess.GetSettings().Proxy
         GetTextBox3().Text = AppSettingsAccess.GetSettings().MYOB_Path
         GetTextBox4().Text = AppSettingsAccess.GetSettings().MYOB_Data_Path
         GetTextBox5().Text = AppSettingsAccess.GetSettings().MYOB_User
@@ -69,22 +69,22 @@ Public NotInheritable Partial Class HostForm
         GetCheckBox1().Checked = AppSettingsAccess.GetSettings().ScheduleEnabled
         GetRadioButton2().Checked = AppSettingsAccess.GetSettings().ScheduleFull
         GetRadioButton1().Checked = Not AppSettingsAccess.GetSettings().ScheduleFull
-        GetEnableOnlineCheckBox().Checked = AppSettingsAccess.GetSettings().TaxInclusive
+        GetTaxInclusiveCheckBox().Checked = AppSettingsAccess.GetSettings().TaxInclusive
         GetItemDescriptionCheckBox().Checked = AppSettingsAccess.GetSettings().UseMYOBItemDescription
 
         If AppSettingsAccess.GetSettings().InvoiceNumbering = 0 Then
-            GetPercentFeeRadio().Checked = True
-            GetFlatFeeRadio().Checked = False
+            GetAutoInvoiceNumberRadio().Checked = True
+            GetOrderInvoiceNumberRadio().Checked = False
         Else
-            GetPercentFeeRadio().Checked = False
-            GetFlatFeeRadio().Checked = True
+            GetAutoInvoiceNumberRadio().Checked = False
+            GetOrderInvoiceNumberRadio().Checked = True
         End If
         GetNumericUpDown1().Value = CDec(AppSettingsAccess.GetSettings().ScheduleInterval)
         OnScheduleToggled(Nothing, Nothing)
         GetEmailTextBox().Text = AppSettingsAccess.GetSettings().EmailAddress
         GetCheckBox2().Checked = AppSettingsAccess.GetSettings().Discounts
-        GetTestModeCheckBox().Checked = AppSettingsAccess.GetSettings().ItemDescriptionForName
-        GetArchiveCheckBox().Checked = AppSettingsAccess.GetSettings().UseJobSyncItemNameInSale
+        GetItemDescriptionForNameCheckBox().Checked = AppSettingsAccess.GetSettings().ItemDescriptionForName
+        GetJobSyncItemNameCheckBox().Checked = AppSettingsAccess.GetSettings().UseJobSyncItemNameInSale
 
         If AppSettingsAccess.GetSettings().CustomerJSUsers = 0 Then
             GetRadioButton4().Checked = True
@@ -100,26 +100,26 @@ Public NotInheritable Partial Class HostForm
         If AppSettingsAccess.GetSettings().StockLevels = 0 Then
             GetRadioButton6().Checked = True
             GetRadioButton5().Checked = False
-            GetPrintCheckBox().Checked = AppSettingsAccess.GetSettings().MultiLocationSupport
-            GetNotifyCheckBox().Checked = AppSettingsAccess.GetSettings().QuantityOnHandLessCommitted
+            GetMultiLocationSupportCheckBox().Checked = AppSettingsAccess.GetSettings().MultiLocationSupport
+            GetLessCommittedCheckBox().Checked = AppSettingsAccess.GetSettings().QuantityOnHandLessCommitted
         Else
             GetRadioButton6().Checked = False
             GetRadioButton5().Checked = True
-            GetPrintCheckBox().Checked = False
-            GetNotifyCheckBox().Checked = False
+            GetMultiLocationSupportCheckBox().Checked = False
+            GetLessCommittedCheckBox().Checked = False
         End If
         OnStockLevelsToggled(Nothing, Nothing)
 
         If AppSettingsAccess.GetSettings().ForceItemID = 0 Then
-            GetFeeCheckBox().Checked = False
+            GetForceItemCheckBox().Checked = False
         Else
-            GetFeeCheckBox().Checked = True
-            GetMaximumNumeric().Value = CDec(AppSettingsAccess.GetSettings().ForceItemID)
-            GetRateNumeric().Value = AppSettingsAccess.GetSettings().ForceItemPrice
-            GetMinimumNumeric().Value = CDec(AppSettingsAccess.GetSettings().ForceItemQty)
+            GetForceItemCheckBox().Checked = True
+            GetForceItemIdNumeric().Value = CDec(AppSettingsAccess.GetSettings().ForceItemID)
+            GetForceItemPriceNumeric().Value = AppSettingsAccess.GetSettings().ForceItemPrice
+            GetForceItemQtyNumeric().Value = CDec(AppSettingsAccess.GetSettings().ForceItemQty)
         End If
-        GetSurchargeCheckBox().Checked = AppSettingsAccess.GetSettings().IncludeJobComments
-        GetRoundingCheckBox().Checked = AppSettingsAccess.GetSettings().AppendJobItemComments
+        GetJobCommentsCheckBox().Checked = AppSettingsAccess.GetSettings().IncludeJobComments
+        GetJobItemCommentsCheckBox().Checked = AppSettingsAccess.GetSettings().AppendJobItemComments
 
         GetRadioButton9().Checked = False
         GetRadioButton8().Checked = False
@@ -135,15 +135,15 @@ Public NotInheritable Partial Class HostForm
         End If
 
         If AppSettingsAccess.GetSettings().RoundingItemID = 0 Then
-            GetDebitRadio().Checked = True
-            GetCreditRadio().Checked = False
+            GetNoRoundingItemRadio().Checked = True
+            GetRoundingItemRadio().Checked = False
         Else
-            GetDebitRadio().Checked = False
-            GetCreditRadio().Checked = True
-            GetPercentNumeric().Value = CDec(AppSettingsAccess.GetSettings().RoundingItemID)
+            GetNoRoundingItemRadio().Checked = False
+            GetRoundingItemRadio().Checked = True
+            GetRoundingItemIdNumeric().Value = CDec(AppSettingsAccess.GetSettings().RoundingItemID)
         End If
 
-        GetShowInactiveCheckBox().Checked = AppSettingsAccess.GetSettings().MYOBSalesPerson
+        GetSalesPersonCheckBox().Checked = AppSettingsAccess.GetSettings().MYOBSalesPerson
         If AppSettingsAccess.GetSettings().MYOBInvoiceSalesPerson = 1 Then
             GetAutomaticRadio().Checked = True
             GetManualRadio().Checked = False
@@ -152,13 +152,13 @@ Public NotInheritable Partial Class HostForm
             GetManualRadio().Checked = True
         End If
 
-        GetPaymentTypeComboBox().SelectedIndex = AppSettingsAccess.GetSettings().SaleItemSort
+        GetSaleItemSortComboBox().SelectedIndex = AppSettingsAccess.GetSettings().SaleItemSort
 
         If AppSettingsAccess.GetSettings().UploadInvoiceDate = DateTime.MinValue Then
             GetStartDatePicker().Value = New DateTime(Now.Year - 1, 7, 1)
-            GetActiveCheckBox().Checked = False
+            GetUploadInvoicesCheckBox().Checked = False
         Else
-            GetActiveCheckBox().Checked = True
+            GetUploadInvoicesCheckBox().Checked = True
             GetStartDatePicker().Value = AppSettingsAccess.GetSettings().UploadInvoiceDate
         End If
         OnUploadDateToggled(Nothing, Nothing)
@@ -167,7 +167,7 @@ Public NotInheritable Partial Class HostForm
             PopulateStatusLists()
         End If
         TryApplyProtocol()
-        OnCustomerStatusToggled(Nothing, Nothing)
+        OnForceItemToggled(Nothing, Nothing)
         OnRoundingToggled(Nothing, Nothing)
         OnSalesPersonToggled(Nothing, Nothing)
     End Sub

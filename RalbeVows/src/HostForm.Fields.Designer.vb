@@ -1,8 +1,8 @@
 Partial NotInheritable Class HostForm
     Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
-	Friend WithEvents _browseButton As System.Windows.Forms.Button
-	Friend WithEvents _testConnectionButton As System.Windows.Forms.Button
+	Friend WithEvents _okButton As System.Windows.Forms.Button
+	Friend WithEvents _cancelButton As System.Windows.Forms.Button
 	Friend WithEvents _usernameTextBox As System.Windows.Forms.TextBox
 	Friend WithEvents _passwordTextBox As System.Windows.Forms.TextBox
 	Friend WithEvents _usernameLabel As System.Windows.Forms.Label
@@ -13,17 +13,17 @@ Partial NotInheritable Class HostForm
 	Friend WithEvents _invoiceTabPage As System.Windows.Forms.TabPage
 	Friend WithEvents _logoPictureBox As System.Windows.Forms.PictureBox
 	Friend WithEvents _versionLabel As System.Windows.Forms.Label
-	Friend WithEvents _proxyEnabledRadioButton As System.Windows.Forms.RadioButton
-	Friend WithEvents _proxyDisabledRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _scheduleOrdersRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _scheduleFullRadioButton As System.Windows.Forms.RadioButton
 	Friend WithEvents _scheduleEnabledCheckBox As System.Windows.Forms.CheckBox
 	Friend WithEvents _scheduleIntervalNumericUpDown As System.Windows.Forms.NumericUpDown
 	Friend WithEvents _scheduleIntervalLabel As System.Windows.Forms.Label
 	Friend WithEvents _scheduleUnitLabel As System.Windows.Forms.Label
 	Friend WithEvents _scheduleTabPage As System.Windows.Forms.TabPage
 	Friend WithEvents _dataPathLabel As System.Windows.Forms.Label
-	Friend WithEvents _dataPathBrowseButton As System.Windows.Forms.Button
+	Friend WithEvents _syncItemStatusButton As System.Windows.Forms.Button
 	Friend WithEvents _userLabel As System.Windows.Forms.Label
-	Friend WithEvents _passwordBrowseButton As System.Windows.Forms.Button
+	Friend WithEvents _resetButton As System.Windows.Forms.Button
 	Friend WithEvents _numberingTabPage As System.Windows.Forms.TabPage
 	Friend WithEvents _numberingAutoRadioButton As System.Windows.Forms.RadioButton
 	Friend WithEvents _numberingManualRadioButton As System.Windows.Forms.RadioButton
@@ -32,48 +32,48 @@ Partial NotInheritable Class HostForm
 	Friend WithEvents _numberingSuffixRadioButton As System.Windows.Forms.RadioButton
 	Friend WithEvents _numberingSampleLabel As System.Windows.Forms.Label
 	Friend WithEvents _stockLevelsPanel As System.Windows.Forms.Panel
-	Friend WithEvents _multiLocationCheckBox As System.Windows.Forms.CheckBox
-	Friend WithEvents _stockLocationComboBox As System.Windows.Forms.ComboBox
+	Friend WithEvents _discountsCheckBox As System.Windows.Forms.CheckBox
+	Friend WithEvents _paymentAccountComboBox As System.Windows.Forms.ComboBox
 	Friend WithEvents _stockLocationLabel As System.Windows.Forms.Label
-	Friend WithEvents _stockItemTextBox As System.Windows.Forms.TextBox
-	Friend WithEvents _stockBrowseButton As System.Windows.Forms.Button
-	Friend WithEvents _stockResetButton As System.Windows.Forms.Button
+	Friend WithEvents _myobPathTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _browseDataPathButton As System.Windows.Forms.Button
+	Friend WithEvents _browseMyobPathButton As System.Windows.Forms.Button
 	Friend WithEvents _stockLabelOne As System.Windows.Forms.Label
 	Friend WithEvents _stockLabelTwo As System.Windows.Forms.Label
 	Friend WithEvents _stockLabelThree As System.Windows.Forms.Label
-	Friend WithEvents _stockCodeTextBox As System.Windows.Forms.TextBox
-	Friend WithEvents _stockCodeButton As System.Windows.Forms.Button
+	Friend WithEvents _dataPathTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _testLoginButton As System.Windows.Forms.Button
 	Friend WithEvents _stockCodeLabel As System.Windows.Forms.Label
-	Friend WithEvents _stockUnitComboBox As System.Windows.Forms.ComboBox
-	Friend WithEvents _stockNameTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _myobVersionComboBox As System.Windows.Forms.ComboBox
+	Friend WithEvents _myobUserTextBox As System.Windows.Forms.TextBox
 	Friend WithEvents _stockNameLabel As System.Windows.Forms.Label
-	Friend WithEvents _stockDescriptionTextBox As System.Windows.Forms.TextBox
+	Friend WithEvents _myobPasswordTextBox As System.Windows.Forms.TextBox
 	Friend WithEvents _stockDescriptionLabel As System.Windows.Forms.Label
 	Friend WithEvents _stockNoteLabel As System.Windows.Forms.Label
-	Friend WithEvents _stockNoteButton As System.Windows.Forms.Button
+	Friend WithEvents _syncCustomerStatusButton As System.Windows.Forms.Button
 	Friend WithEvents _customerPanel As System.Windows.Forms.Panel
-	Friend WithEvents _customerOptionOneRadioButton As System.Windows.Forms.RadioButton
-	Friend WithEvents _customerOptionTwoRadioButton As System.Windows.Forms.RadioButton
-	Friend WithEvents _customerOptionThreeRadioButton As System.Windows.Forms.RadioButton
-	Friend WithEvents _customerSearchButton As System.Windows.Forms.Button
+	Friend WithEvents _creditHoldEnableStopRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _creditHoldEnableRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _creditHoldDisableRadioButton As System.Windows.Forms.RadioButton
+	Friend WithEvents _queryWindowButton As System.Windows.Forms.Button
 	Friend WithEvents _customerNameLabel As System.Windows.Forms.Label
 #End Region
 	' InitializeComponent creates these controls under the designer's default names, numbered per
 	' type in the order of the fields above.
 	Friend Property Button1 As System.Windows.Forms.Button
 		Get
-			Return _browseButton
+			Return _okButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_browseButton = value
+			_okButton = value
 		End Set
 	End Property
 	Friend Property Button2 As System.Windows.Forms.Button
 		Get
-			Return _testConnectionButton
+			Return _cancelButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_testConnectionButton = value
+			_cancelButton = value
 		End Set
 	End Property
 	Friend Property TextBox1 As System.Windows.Forms.TextBox
@@ -158,18 +158,18 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property RadioButton1 As System.Windows.Forms.RadioButton
 		Get
-			Return _proxyEnabledRadioButton
+			Return _scheduleOrdersRadioButton
 		End Get
 		Set(value As System.Windows.Forms.RadioButton)
-			_proxyEnabledRadioButton = value
+			_scheduleOrdersRadioButton = value
 		End Set
 	End Property
 	Friend Property RadioButton2 As System.Windows.Forms.RadioButton
 		Get
-			Return _proxyDisabledRadioButton
+			Return _scheduleFullRadioButton
 		End Get
 		Set(value As System.Windows.Forms.RadioButton)
-			_proxyDisabledRadioButton = value
+			_scheduleFullRadioButton = value
 		End Set
 	End Property
 	Friend Property CheckBox1 As System.Windows.Forms.CheckBox
@@ -222,10 +222,10 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property Button3 As System.Windows.Forms.Button
 		Get
-			Return _dataPathBrowseButton
+			Return _syncItemStatusButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_dataPathBrowseButton = value
+			_syncItemStatusButton = value
 		End Set
 	End Property
 	Friend Property Label8 As System.Windows.Forms.Label
@@ -238,10 +238,10 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property Button4 As System.Windows.Forms.Button
 		Get
-			Return _passwordBrowseButton
+			Return _resetButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_passwordBrowseButton = value
+			_resetButton = value
 		End Set
 	End Property
 	Friend Property TabPage4 As System.Windows.Forms.TabPage
@@ -310,18 +310,18 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property CheckBox2 As System.Windows.Forms.CheckBox
 		Get
-			Return _multiLocationCheckBox
+			Return _discountsCheckBox
 		End Get
 		Set(value As System.Windows.Forms.CheckBox)
-			_multiLocationCheckBox = value
+			_discountsCheckBox = value
 		End Set
 	End Property
 	Friend Property ComboBox1 As System.Windows.Forms.ComboBox
 		Get
-			Return _stockLocationComboBox
+			Return _paymentAccountComboBox
 		End Get
 		Set(value As System.Windows.Forms.ComboBox)
-			_stockLocationComboBox = value
+			_paymentAccountComboBox = value
 		End Set
 	End Property
 	Friend Property Label11 As System.Windows.Forms.Label
@@ -334,26 +334,26 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property TextBox3 As System.Windows.Forms.TextBox
 		Get
-			Return _stockItemTextBox
+			Return _myobPathTextBox
 		End Get
 		Set(value As System.Windows.Forms.TextBox)
-			_stockItemTextBox = value
+			_myobPathTextBox = value
 		End Set
 	End Property
 	Friend Property Button5 As System.Windows.Forms.Button
 		Get
-			Return _stockBrowseButton
+			Return _browseDataPathButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_stockBrowseButton = value
+			_browseDataPathButton = value
 		End Set
 	End Property
 	Friend Property Button6 As System.Windows.Forms.Button
 		Get
-			Return _stockResetButton
+			Return _browseMyobPathButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_stockResetButton = value
+			_browseMyobPathButton = value
 		End Set
 	End Property
 	Friend Property Label12 As System.Windows.Forms.Label
@@ -382,18 +382,18 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property TextBox4 As System.Windows.Forms.TextBox
 		Get
-			Return _stockCodeTextBox
+			Return _dataPathTextBox
 		End Get
 		Set(value As System.Windows.Forms.TextBox)
-			_stockCodeTextBox = value
+			_dataPathTextBox = value
 		End Set
 	End Property
 	Friend Property Button7 As System.Windows.Forms.Button
 		Get
-			Return _stockCodeButton
+			Return _testLoginButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_stockCodeButton = value
+			_testLoginButton = value
 		End Set
 	End Property
 	Friend Property Label15 As System.Windows.Forms.Label
@@ -406,18 +406,18 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property ComboBox2 As System.Windows.Forms.ComboBox
 		Get
-			Return _stockUnitComboBox
+			Return _myobVersionComboBox
 		End Get
 		Set(value As System.Windows.Forms.ComboBox)
-			_stockUnitComboBox = value
+			_myobVersionComboBox = value
 		End Set
 	End Property
 	Friend Property TextBox5 As System.Windows.Forms.TextBox
 		Get
-			Return _stockNameTextBox
+			Return _myobUserTextBox
 		End Get
 		Set(value As System.Windows.Forms.TextBox)
-			_stockNameTextBox = value
+			_myobUserTextBox = value
 		End Set
 	End Property
 	Friend Property Label16 As System.Windows.Forms.Label
@@ -430,10 +430,10 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property TextBox6 As System.Windows.Forms.TextBox
 		Get
-			Return _stockDescriptionTextBox
+			Return _myobPasswordTextBox
 		End Get
 		Set(value As System.Windows.Forms.TextBox)
-			_stockDescriptionTextBox = value
+			_myobPasswordTextBox = value
 		End Set
 	End Property
 	Friend Property Label17 As System.Windows.Forms.Label
@@ -454,10 +454,10 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property Button8 As System.Windows.Forms.Button
 		Get
-			Return _stockNoteButton
+			Return _syncCustomerStatusButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_stockNoteButton = value
+			_syncCustomerStatusButton = value
 		End Set
 	End Property
 	Friend Property Panel2 As System.Windows.Forms.Panel
@@ -470,34 +470,34 @@ Partial NotInheritable Class HostForm
 	End Property
 	Friend Property RadioButton7 As System.Windows.Forms.RadioButton
 		Get
-			Return _customerOptionOneRadioButton
+			Return _creditHoldEnableStopRadioButton
 		End Get
 		Set(value As System.Windows.Forms.RadioButton)
-			_customerOptionOneRadioButton = value
+			_creditHoldEnableStopRadioButton = value
 		End Set
 	End Property
 	Friend Property RadioButton8 As System.Windows.Forms.RadioButton
 		Get
-			Return _customerOptionTwoRadioButton
+			Return _creditHoldEnableRadioButton
 		End Get
 		Set(value As System.Windows.Forms.RadioButton)
-			_customerOptionTwoRadioButton = value
+			_creditHoldEnableRadioButton = value
 		End Set
 	End Property
 	Friend Property RadioButton9 As System.Windows.Forms.RadioButton
 		Get
-			Return _customerOptionThreeRadioButton
+			Return _creditHoldDisableRadioButton
 		End Get
 		Set(value As System.Windows.Forms.RadioButton)
-			_customerOptionThreeRadioButton = value
+			_creditHoldDisableRadioButton = value
 		End Set
 	End Property
 	Friend Property Button9 As System.Windows.Forms.Button
 		Get
-			Return _customerSearchButton
+			Return _queryWindowButton
 		End Get
 		Set(value As System.Windows.Forms.Button)
-			_customerSearchButton = value
+			_queryWindowButton = value
 		End Set
 	End Property
 	Friend Property Label19 As System.Windows.Forms.Label

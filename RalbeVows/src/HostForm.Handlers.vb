@@ -5,7 +5,7 @@ Partial Public NotInheritable Class HostForm
         If ValidateCredentials() = True Then
             AppSettingsAccess.GetSettings().Username = GetUsernameTextBox().Text
             AppSettingsAccess.GetSettings().Password = GetTextBox2().Text
-            AppSettingsAccess.GetSettings().Proxy = GetExportCheckBox().Checked
+            AppSettingsAccess.GetSettings().Proxy = GetProxyCheckBox().Checked
         Else
             Return False
         End If
@@ -15,14 +15,14 @@ Partial Public NotInheritable Class HostForm
         AppHelpers.Session.SetDataSource(GetTextBox5().Text)
         AppHelpers.Session.SetHostName(GetTextBox6().Text)
 
-        If GetFeeCheckBox().Checked = False Then
+        If GetForceItemCheckBox().Checked = False Then
             AppSettingsAccess.GetSettings().ForceItemID = 0
             AppSettingsAccess.GetSettings().ForceItemPrice = 0
             AppSettingsAccess.GetSettings().ForceItemQty = 0
         Else
             Try
-                AppHelpers.Store = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetExportCheckBox().Checked)
-                Dim oItem As Item = AppHelpers.Store.GetClient().GetItemByID(Convert.ToInt32(GetMaximumNumeric().Value))
+                AppHelpers.Store = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetProxyCheckBox().Checked)
+                Dim oItem As Item = AppHelpers.Store.GetClient().GetItemByID(Convert.ToInt32(GetForceItemIdNumeric().Value))
 
                 If oItem Is Nothing Then
                     MsgBox(StringDecoder.ResolveString(-86030054), vbExclamation, StringDecoder.ResolveString(-86042939))
@@ -32,21 +32,21 @@ Partial Public NotInheritable Class HostForm
                     Return False
                 End If
 
-                AppSettingsAccess.GetSettings().ForceItemID = Convert.ToInt32(GetMaximumNumeric().Value)
-                AppSettingsAccess.GetSettings().ForceItemPrice = GetRateNumeric().Value
-                AppSettingsAccess.GetSettings().ForceItemQty = Convert.ToInt32(GetMinimumNumeric().Value)
+                AppSettingsAccess.GetSettings().ForceItemID = Convert.ToInt32(GetForceItemIdNumeric().Value)
+                AppSettingsAccess.GetSettings().ForceItemPrice = GetForceItemPriceNumeric().Value
+                AppSettingsAccess.GetSettings().ForceItemQty = Convert.ToInt32(GetForceItemQtyNumeric().Value)
             Catch ex As Exception
                 MsgBox(StringDecoder.ResolveString(-86030004) & ex.Message, vbExclamation, StringDecoder.ResolveString(-86042939))
                 Return False
             End Try
         End If
 
-        If GetCreditRadio().Checked = False Then
+        If GetRoundingItemRadio().Checked = False Then
             AppSettingsAccess.GetSettings().RoundingItemID = 0
         Else
             Try
-                AppHelpers.Store = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetExportCheckBox().Checked)
-                Dim oItem As Item = AppHelpers.Store.GetClient().GetItemByID(Convert.ToInt32(GetPercentNumeric().Value))
+                AppHelpers.Store = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetProxyCheckBox().Checked)
+                Dim oItem As Item = AppHelpers.Store.GetClient().GetItemByID(Convert.ToInt32(GetRoundingItemIdNumeric().Value))
 
                 If oItem Is Nothing Then
                     MsgBox(StringDecoder.ResolveString(-86030099), vbExclamation, StringDecoder.ResolveString(-86042939))
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class HostForm
                     Return False
                 End If
 
-                AppSettingsAccess.GetSettings().RoundingItemID = Convert.ToInt32(GetPercentNumeric().Value)
+                AppSettingsAccess.GetSettings().RoundingItemID = Convert.ToInt32(GetRoundingItemIdNumeric().Value)
             Catch ex As Exception
                 MsgBox(StringDecoder.ResolveString(-86030319) & ex.Message, vbExclamation, StringDecoder.ResolveString(-86042939))
                 Return False
@@ -80,8 +80,8 @@ Partial Public NotInheritable Class HostForm
 
         If GetRadioButton6().Checked = True Then
             AppSettingsAccess.GetSettings().StockLevels = 0
-            AppSettingsAccess.GetSettings().MultiLocationSupport = GetPrintCheckBox().Checked
-            AppSettingsAccess.GetSettings().QuantityOnHandLessCommitted = GetNotifyCheckBox().Checked
+            AppSettingsAccess.GetSettings().MultiLocationSupport = GetMultiLocationSupportCheckBox().Checked
+            AppSettingsAccess.GetSettings().QuantityOnHandLessCommitted = GetLessCommittedCheckBox().Checked
         Else
             AppSettingsAccess.GetSettings().StockLevels = 1
             AppSettingsAccess.GetSettings().MultiLocationSupport = False
@@ -91,7 +91,7 @@ Partial Public NotInheritable Class HostForm
         AppSettingsAccess.GetSettings().EmailAddress = GetEmailTextBox().Text
 
         AppSettingsAccess.GetSettings().Discounts = GetCheckBox2().Checked
-        AppSettingsAccess.GetSettings().ItemDescriptionForName = GetTestModeCheckBox().Checked
+        AppSettingsAccess.GetSettings().ItemDescriptionForName = GetItemDescriptionForNameCheckBox().Checked
 
         Dim oNum As LabelItem
 
@@ -100,36 +100,36 @@ Partial Public NotInheritable Class HostForm
             AppSettingsAccess.GetSettings().PaymentAccountNumber = oNum.Code
         End If
 
-        If GetCardTypeComboBox().SelectedIndex <> -1 Then
-            oNum = GetCardTypeComboBox().SelectedItem
+        If GetFetchStatusComboBox().SelectedIndex <> -1 Then
+            oNum = GetFetchStatusComboBox().SelectedItem
             AppSettingsAccess.GetSettings().Get_JobStatusID = oNum.Code
         End If
-        If GetBankAccountComboBox().SelectedIndex <> -1 Then
-            oNum = GetBankAccountComboBox().SelectedItem
+        If GetExportedStatusComboBox().SelectedIndex <> -1 Then
+            oNum = GetExportedStatusComboBox().SelectedItem
             AppSettingsAccess.GetSettings().Set_JobStatusID = oNum.Code
         End If
 
-        If GetPercentFeeRadio().Checked = True Then AppSettingsAccess.GetSettings().InvoiceNumbering = 0
-        If GetFlatFeeRadio().Checked = True Then AppSettingsAccess.GetSettings().InvoiceNumbering = 1
+        If GetAutoInvoiceNumberRadio().Checked = True Then AppSettingsAccess.GetSettings().InvoiceNumbering = 0
+        If GetOrderInvoiceNumberRadio().Checked = True Then AppSettingsAccess.GetSettings().InvoiceNumbering = 1
 
-        AppSettingsAccess.GetSettings().IncludeJobComments = GetSurchargeCheckBox().Checked
-        AppSettingsAccess.GetSettings().AppendJobItemComments = GetRoundingCheckBox().Checked
-        AppSettingsAccess.GetSettings().UseJobSyncItemNameInSale = GetArchiveCheckBox().Checked
+        AppSettingsAccess.GetSettings().IncludeJobComments = GetJobCommentsCheckBox().Checked
+        AppSettingsAccess.GetSettings().AppendJobItemComments = GetJobItemCommentsCheckBox().Checked
+        AppSettingsAccess.GetSettings().UseJobSyncItemNameInSale = GetJobSyncItemNameCheckBox().Checked
 
         If GetRadioButton9().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = 0
         If GetRadioButton8().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = 1
         If GetRadioButton7().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = 2
 
-        AppSettingsAccess.GetSettings().TaxInclusive = GetEnableOnlineCheckBox().Checked
-        AppSettingsAccess.GetSettings().MYOBSalesPerson = GetShowInactiveCheckBox().Checked
+        AppSettingsAccess.GetSettings().TaxInclusive = GetTaxInclusiveCheckBox().Checked
+        AppSettingsAccess.GetSettings().MYOBSalesPerson = GetSalesPersonCheckBox().Checked
 
-        If GetInvoiceSalesPersonRadio().Checked = True Then
+        If GetAutomaticRadio().Checked = True Then
             AppSettingsAccess.GetSettings().MYOBInvoiceSalesPerson = 1
         Else
             AppSettingsAccess.GetSettings().MYOBInvoiceSalesPerson = 0
         End If
 
-        If GetActiveCheckBox().Checked = True Then
+        If GetUploadInvoicesCheckBox().Checked = True Then
             If AppSettingsAccess.GetSettings().UploadInvoiceDate > GetStartDatePicker().Value Then
                 AppSettingsAccess.GetSettings().UploadInvoiceLastSaleID = 0
             End If
@@ -139,7 +139,7 @@ Partial Public NotInheritable Class HostForm
             AppSettingsAccess.GetSettings().UploadInvoiceDate = Nothing
         End If
 
-        AppSettingsAccess.GetSettings().SaleItemSort = GetPaymentTypeComboBox().SelectedIndex
+        AppSettingsAccess.GetSettings().SaleItemSort = GetSaleItemSortComboBox().SelectedIndex
 
         AppSettingsAccess.GetSettings().UseMYOBItemDescription = GetItemDescriptionCheckBox().Checked
 
@@ -148,14 +148,14 @@ Partial Public NotInheritable Class HostForm
     End Function
 
     Private Sub OnUploadDateToggled(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetStartDatePicker().Enabled = GetActiveCheckBox().Checked
+        GetStartDatePicker().Enabled = GetUploadInvoicesCheckBox().Checked
     End Sub
-    Private Sub OnOkClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _browseButton.Click ' Button1
+    Private Sub OnOkClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _okButton.Click ' Button1
         If SaveSettings() = True Then
             DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
-    Private Sub BrowseMyobPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockResetButton.Click ' Button6
+    Private Sub BrowseMyobPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles _browseMyobPathButton.Click ' Button6
         Dim oDialog As New OpenFileDialog
         oDialog.Filter = StringDecoder.ResolveString(-86030269)
         oDialog.InitialDirectory = StringDecoder.ResolveString(-86029402)
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class HostForm
         End If
 
     End Sub
-    Private Sub BrowseDataPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockBrowseButton.Click ' Button5
+    Private Sub BrowseDataPath(ByVal sender As Object, ByVal e As System.EventArgs) Handles _browseDataPathButton.Click ' Button5
         Dim oDialog As New OpenFileDialog
         oDialog.Filter = StringDecoder.ResolveString(-86029418)
         oDialog.InitialDirectory = StringDecoder.ResolveString(-86029402)
@@ -196,7 +196,7 @@ Partial Public NotInheritable Class HostForm
         GetRadioButton2().Enabled = GetCheckBox1().Checked
         GetRadioButton1().Enabled = GetCheckBox1().Checked
     End Sub
-    Private Sub OnSyncItemsClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _dataPathBrowseButton.Click ' Button3
+    Private Sub OnSyncItemsClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _syncItemStatusButton.Click ' Button3
         Dim confirmed As Boolean = MsgBox(StringDecoder.ResolveString(-86029350), vbYesNo Or vbQuestion) = vbYes
         If confirmed = False Then Return
 
@@ -235,7 +235,7 @@ Partial Public NotInheritable Class HostForm
             MsgBox(StringDecoder.ResolveString(-86029747), vbExclamation)
         End Try
     End Sub
-    Private Sub OnResetClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _passwordBrowseButton.Click ' Button4
+    Private Sub OnResetClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _resetButton.Click ' Button4
         If MsgBox(StringDecoder.ResolveString(-86028902), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, StringDecoder.ResolveString(-86042939)) = MsgBoxResult.Yes Then
             If System.IO.File.Exists(AppHelpers.Session.DataFilePath) Then System.IO.File.Delete(AppHelpers.Session.DataFilePath)
             AppSettingsAccess.GetSettings().UploadInvoiceLastSaleID = 0
@@ -243,16 +243,16 @@ Partial Public NotInheritable Class HostForm
             AppHelpers.Session = New OdbcDataStore()
         End If
     End Sub
-    Private Sub OnTestConnectionClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockCodeButton.Click ' Button7
+    Private Sub OnTestConnectionClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _testLoginButton.Click ' Button7
         If ValidateCredentials() = True Then PopulateStatusLists() : MsgBox(StringDecoder.ResolveString(-86029026), vbInformation, StringDecoder.ResolveString(-86042939))
     End Sub
     Private Sub PopulateStatusLists()
         Dim defaultGetStatusId As Integer = 0
         Dim defaultSetStatusId As Integer = 0
         Dim statuses As OrderStatus()
-        Dim connection As MyobConnection = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetExportCheckBox().Checked)
-        GetCardTypeComboBox().Items.Clear()
-        GetBankAccountComboBox().Items.Clear()
+        Dim connection As MyobConnection = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetProxyCheckBox().Checked)
+        GetFetchStatusComboBox().Items.Clear()
+        GetExportedStatusComboBox().Items.Clear()
         If connection.GetUserId() <> 0 Then
             statuses = connection.GetClient().GetOrderStatuses()
             For i As Integer = 0 To statuses.Length - 1
@@ -261,9 +261,9 @@ Partial Public NotInheritable Class HostForm
                 oItem.Description = statuses(i).Name
                 If oItem.Description = StringDecoder.ResolveString(-86028975) Then defaultGetStatusId = oItem.Code
 
-                GetCardTypeComboBox().Items.Add(oItem)
+                GetFetchStatusComboBox().Items.Add(oItem)
             Next
-            If AppHelpers.SelectComboItem(GetCardTypeComboBox(), AppSettingsAccess.GetSettings().Get_JobStatusID) = False Then AppHelpers.SelectComboItem(GetCardTypeComboBox(), defaultGetStatusId)
+            If AppHelpers.SelectComboItem(GetFetchStatusComboBox(), AppSettingsAccess.GetSettings().Get_JobStatusID) = False Then AppHelpers.SelectComboItem(GetFetchStatusComboBox(), defaultGetStatusId)
 
             statuses = connection.GetClient().GetOrderStatuses()
             For i As Integer = 0 To statuses.Length - 1
@@ -272,9 +272,9 @@ Partial Public NotInheritable Class HostForm
                 oItem.Description = statuses(i).Name
                 If oItem.Description = StringDecoder.ResolveString(-86028962) Then defaultSetStatusId = oItem.Code
 
-                GetBankAccountComboBox().Items.Add(oItem)
+                GetExportedStatusComboBox().Items.Add(oItem)
             Next
-            If AppHelpers.SelectComboItem(GetBankAccountComboBox(), AppSettingsAccess.GetSettings().Set_JobStatusID) = False Then AppHelpers.SelectComboItem(GetBankAccountComboBox(), defaultSetStatusId)
+            If AppHelpers.SelectComboItem(GetExportedStatusComboBox(), AppSettingsAccess.GetSettings().Set_JobStatusID) = False Then AppHelpers.SelectComboItem(GetExportedStatusComboBox(), defaultSetStatusId)
         End If
     End Sub
 
@@ -282,12 +282,12 @@ Partial Public NotInheritable Class HostForm
         If GetUsernameTextBox().Text.Length = 0 Or GetTextBox2().Text.Length = 0 Then MsgBox(StringDecoder.ResolveString(-86028983), vbExclamation, StringDecoder.ResolveString(-86042939)) : Return False
         If GetTextBox3().Text.Length = 0 Then MsgBox(StringDecoder.ResolveString(-86029184), vbExclamation, StringDecoder.ResolveString(-86042939)) : Return False
 
-        AppHelpers.Store = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetExportCheckBox().Checked)
+        AppHelpers.Store = New MyobConnection(GetUsernameTextBox().Text, AppHelpers.ComputeMd5Hash(GetTextBox2().Text), GetProxyCheckBox().Checked)
 
         If AppHelpers.Store.GetUserId() = 0 Then MsgBox(StringDecoder.ResolveString(-86029078), vbExclamation, StringDecoder.ResolveString(-86042939)) : Return False
         Return True
     End Function
-    Private Sub OnSyncCustomerStatusClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _stockNoteButton.Click ' Button8
+    Private Sub OnSyncCustomerStatusClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _syncCustomerStatusButton.Click ' Button8
         Dim confirmed As Boolean = MsgBox(StringDecoder.ResolveString(-86029350), vbYesNo Or vbQuestion) = vbYes
         If confirmed = False Then Return
 
@@ -325,27 +325,27 @@ Partial Public NotInheritable Class HostForm
             MsgBox(StringDecoder.ResolveString(-86028489), vbExclamation)
         End Try
     End Sub
-    Private Sub OnCustomerStatusToggled(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetSurchargePanel().Enabled = GetFeeCheckBox().Checked
+    Private Sub OnForceItemToggled(ByVal sender As Object, ByVal e As System.EventArgs)
+        GetForceItemPanel().Enabled = GetForceItemCheckBox().Checked
     End Sub
-    Private Sub OnVersionClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _customerSearchButton.Click ' Button9
+    Private Sub OnQueryWindowClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles _queryWindowButton.Click ' Button9
         If AppHelpers.Session.TryConnect(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True) = True Then
             Dim queryForm As New OdbcQueryForm : queryForm.ShowDialog()
             AppHelpers.Session.CloseConnection()
         End If
     End Sub
     Private Sub OnRoundingToggled(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetDebitPanel().Visible = GetCreditRadio().Checked
+        GetRoundingItemPanel().Visible = GetRoundingItemRadio().Checked
     End Sub
     Private Sub OnSalesPersonToggled(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetOptionsPanel().Enabled = GetShowInactiveCheckBox().Checked
+        GetSalesPersonPanel().Enabled = GetSalesPersonCheckBox().Checked
     End Sub
     Private Sub OnJobCommentsToggled(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetRoundingCheckBox().Visible = GetArchiveCheckBox().Checked
+        GetJobItemCommentsCheckBox().Visible = GetJobSyncItemNameCheckBox().Checked
     End Sub
 
     Private Sub OnStockLevelsToggled(ByVal sender As Object, ByVal e As System.EventArgs) Handles _numberingSuffixRadioButton.CheckedChanged ' RadioButton6
-        GetPrintCheckBox().Visible = GetRadioButton6().Checked
-        GetNotifyCheckBox().Visible = GetRadioButton6().Checked
+        GetMultiLocationSupportCheckBox().Visible = GetRadioButton6().Checked
+        GetLessCommittedCheckBox().Visible = GetRadioButton6().Checked
     End Sub
 End Class

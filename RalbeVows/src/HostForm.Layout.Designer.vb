@@ -16,7 +16,7 @@ Partial NotInheritable Class HostForm
         Me.Label3 = New System.Windows.Forms.Label
         Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.TabPage1 = New System.Windows.Forms.TabPage
-        Me.ExportCheckBox = New System.Windows.Forms.CheckBox
+        Me.ProxyCheckBox = New System.Windows.Forms.CheckBox
         Me.TitleLabel = New System.Windows.Forms.Label
         Me.ProtocolComboBox = New System.Windows.Forms.ComboBox
         Me.Label18 = New System.Windows.Forms.Label
@@ -37,10 +37,10 @@ Partial NotInheritable Class HostForm
         Me.LogoPictureBox = New System.Windows.Forms.PictureBox
         Me.HelpPictureBox = New System.Windows.Forms.PictureBox
         Me.TabPage4 = New System.Windows.Forms.TabPage
-        Me.EmailCheckBox = New System.Windows.Forms.CheckBox
-        Me.TestModeCheckBox = New System.Windows.Forms.CheckBox
+        Me.ItemDescriptionCheckBox = New System.Windows.Forms.CheckBox
+        Me.ItemDescriptionForNameCheckBox = New System.Windows.Forms.CheckBox
         Me.ReferenceLabel = New System.Windows.Forms.Label
-        Me.ReferenceTextBox = New System.Windows.Forms.TextBox
+        Me.EmailTextBox = New System.Windows.Forms.TextBox
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.RadioButton7 = New System.Windows.Forms.RadioButton
         Me.RadioButton8 = New System.Windows.Forms.RadioButton
@@ -49,8 +49,8 @@ Partial NotInheritable Class HostForm
         Me.Label11 = New System.Windows.Forms.Label
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.Panel1 = New System.Windows.Forms.Panel
-        Me.NotifyCheckBox = New System.Windows.Forms.CheckBox
-        Me.PrintCheckBox = New System.Windows.Forms.CheckBox
+        Me.LessCommittedCheckBox = New System.Windows.Forms.CheckBox
+        Me.MultiLocationSupportCheckBox = New System.Windows.Forms.CheckBox
         Me.RadioButton5 = New System.Windows.Forms.RadioButton
         Me.RadioButton6 = New System.Windows.Forms.RadioButton
         Me.Label10 = New System.Windows.Forms.Label
@@ -59,41 +59,41 @@ Partial NotInheritable Class HostForm
         Me.Label9 = New System.Windows.Forms.Label
         Me.GeneralTab = New System.Windows.Forms.TabPage
         Me.StartDatePicker = New System.Windows.Forms.DateTimePicker
-        Me.ActiveCheckBox = New System.Windows.Forms.CheckBox
-        Me.PaymentTypeComboBox = New System.Windows.Forms.ComboBox
+        Me.UploadInvoicesCheckBox = New System.Windows.Forms.CheckBox
+        Me.SaleItemSortComboBox = New System.Windows.Forms.ComboBox
         Me.CustomerFieldLabel = New System.Windows.Forms.Label
-        Me.ArchiveCheckBox = New System.Windows.Forms.CheckBox
-        Me.OptionsPanel = New System.Windows.Forms.Panel
+        Me.JobSyncItemNameCheckBox = New System.Windows.Forms.CheckBox
+        Me.SalesPersonPanel = New System.Windows.Forms.Panel
         Me.ManualRadio = New System.Windows.Forms.RadioButton
         Me.AutomaticRadio = New System.Windows.Forms.RadioButton
         Me.PercentPanel = New System.Windows.Forms.Panel
-        Me.DebitPanel = New System.Windows.Forms.Panel
+        Me.RoundingItemPanel = New System.Windows.Forms.Panel
         Me.DebitLabel = New System.Windows.Forms.Label
-        Me.PercentNumeric = New System.Windows.Forms.NumericUpDown
-        Me.CreditRadio = New System.Windows.Forms.RadioButton
-        Me.DebitRadio = New System.Windows.Forms.RadioButton
+        Me.RoundingItemIdNumeric = New System.Windows.Forms.NumericUpDown
+        Me.RoundingItemRadio = New System.Windows.Forms.RadioButton
+        Me.NoRoundingItemRadio = New System.Windows.Forms.RadioButton
         Me.EstimateLabel = New System.Windows.Forms.Label
-        Me.SurchargeCheckBox = New System.Windows.Forms.CheckBox
-        Me.RoundingCheckBox = New System.Windows.Forms.CheckBox
+        Me.JobCommentsCheckBox = New System.Windows.Forms.CheckBox
+        Me.JobItemCommentsCheckBox = New System.Windows.Forms.CheckBox
         Me.SurchargeLabel = New System.Windows.Forms.Label
-        Me.SurchargePanel = New System.Windows.Forms.Panel
+        Me.ForceItemPanel = New System.Windows.Forms.Panel
         Me.RateLabel = New System.Windows.Forms.Label
         Me.MinimumLabel = New System.Windows.Forms.Label
         Me.MaximumLabel = New System.Windows.Forms.Label
-        Me.RateNumeric = New System.Windows.Forms.NumericUpDown
-        Me.MinimumNumeric = New System.Windows.Forms.NumericUpDown
-        Me.MaximumNumeric = New System.Windows.Forms.NumericUpDown
+        Me.ForceItemPriceNumeric = New System.Windows.Forms.NumericUpDown
+        Me.ForceItemQtyNumeric = New System.Windows.Forms.NumericUpDown
+        Me.ForceItemIdNumeric = New System.Windows.Forms.NumericUpDown
         Me.FeeLabel = New System.Windows.Forms.Label
-        Me.FeeCheckBox = New System.Windows.Forms.CheckBox
+        Me.ForceItemCheckBox = New System.Windows.Forms.CheckBox
         Me.FeePanel = New System.Windows.Forms.Panel
-        Me.FlatFeeRadio = New System.Windows.Forms.RadioButton
-        Me.PercentFeeRadio = New System.Windows.Forms.RadioButton
+        Me.OrderInvoiceNumberRadio = New System.Windows.Forms.RadioButton
+        Me.AutoInvoiceNumberRadio = New System.Windows.Forms.RadioButton
         Me.PercentLabel = New System.Windows.Forms.Label
-        Me.ShowInactiveCheckBox = New System.Windows.Forms.CheckBox
-        Me.EnableOnlineCheckBox = New System.Windows.Forms.CheckBox
-        Me.BankAccountComboBox = New System.Windows.Forms.ComboBox
+        Me.SalesPersonCheckBox = New System.Windows.Forms.CheckBox
+        Me.TaxInclusiveCheckBox = New System.Windows.Forms.CheckBox
+        Me.ExportedStatusComboBox = New System.Windows.Forms.ComboBox
         Me.CustomerNameLabel = New System.Windows.Forms.Label
-        Me.CardTypeComboBox = New System.Windows.Forms.ComboBox
+        Me.FetchStatusComboBox = New System.Windows.Forms.ComboBox
         Me.CardTypeLabel = New System.Windows.Forms.Label
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
@@ -120,14 +120,14 @@ Partial NotInheritable Class HostForm
         Me.Panel2.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.GeneralTab.SuspendLayout()
-        Me.OptionsPanel.SuspendLayout()
+        Me.SalesPersonPanel.SuspendLayout()
         Me.PercentPanel.SuspendLayout()
-        Me.DebitPanel.SuspendLayout()
-        CType(Me.PercentNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.SurchargePanel.SuspendLayout()
-        CType(Me.RateNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.MinimumNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.MaximumNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.RoundingItemPanel.SuspendLayout()
+        CType(Me.RoundingItemIdNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ForceItemPanel.SuspendLayout()
+        CType(Me.ForceItemPriceNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ForceItemQtyNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ForceItemIdNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.FeePanel.SuspendLayout()
         Me.TabPage2.SuspendLayout()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -211,7 +211,7 @@ Partial NotInheritable Class HostForm
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.ExportCheckBox)
+        Me.TabPage1.Controls.Add(Me.ProxyCheckBox)
         Me.TabPage1.Controls.Add(Me.TitleLabel)
         Me.TabPage1.Controls.Add(Me.ProtocolComboBox)
         Me.TabPage1.Controls.Add(Me.Label18)
@@ -244,15 +244,15 @@ Partial NotInheritable Class HostForm
         Me.TabPage1.Text = "Connection"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
-        'ExportCheckBox
+        'ProxyCheckBox
         '
-        Me.ExportCheckBox.AutoSize = True
-        Me.ExportCheckBox.Location = New System.Drawing.Point(37, 143)
-        Me.ExportCheckBox.Name = "cbxQBPriceLevel"
-        Me.ExportCheckBox.Size = New System.Drawing.Size(128, 17)
-        Me.ExportCheckBox.TabIndex = 47
-        Me.ExportCheckBox.Text = "Use Price Levels [x]"
-        Me.ExportCheckBox.UseVisualStyleBackColor = True
+        Me.ProxyCheckBox.AutoSize = True
+        Me.ProxyCheckBox.Location = New System.Drawing.Point(37, 143)
+        Me.ProxyCheckBox.Name = "cbxQBPriceLevel"
+        Me.ProxyCheckBox.Size = New System.Drawing.Size(128, 17)
+        Me.ProxyCheckBox.TabIndex = 47
+        Me.ProxyCheckBox.Text = "Use Price Levels [x]"
+        Me.ProxyCheckBox.UseVisualStyleBackColor = True
         '
         'TitleLabel
         '
@@ -425,10 +425,10 @@ Partial NotInheritable Class HostForm
         '
         'TabPage4
         '
-        Me.TabPage4.Controls.Add(Me.EmailCheckBox)
-        Me.TabPage4.Controls.Add(Me.TestModeCheckBox)
+        Me.TabPage4.Controls.Add(Me.ItemDescriptionCheckBox)
+        Me.TabPage4.Controls.Add(Me.ItemDescriptionForNameCheckBox)
         Me.TabPage4.Controls.Add(Me.ReferenceLabel)
-        Me.TabPage4.Controls.Add(Me.ReferenceTextBox)
+        Me.TabPage4.Controls.Add(Me.EmailTextBox)
         Me.TabPage4.Controls.Add(Me.Panel2)
         Me.TabPage4.Controls.Add(Me.ComboBox1)
         Me.TabPage4.Controls.Add(Me.Label11)
@@ -446,25 +446,25 @@ Partial NotInheritable Class HostForm
         Me.TabPage4.Text = "Output"
         Me.TabPage4.UseVisualStyleBackColor = True
         '
-        'EmailCheckBox
+        'ItemDescriptionCheckBox
         '
-        Me.EmailCheckBox.AutoSize = True
-        Me.EmailCheckBox.Location = New System.Drawing.Point(59, 266)
-        Me.EmailCheckBox.Name = "cbxQBSingleUser"
-        Me.EmailCheckBox.Size = New System.Drawing.Size(298, 17)
-        Me.EmailCheckBox.TabIndex = 76
-        Me.EmailCheckBox.Text = "Connect in single-user mode (some orders need multi-user)"
-        Me.EmailCheckBox.UseVisualStyleBackColor = True
+        Me.ItemDescriptionCheckBox.AutoSize = True
+        Me.ItemDescriptionCheckBox.Location = New System.Drawing.Point(59, 266)
+        Me.ItemDescriptionCheckBox.Name = "cbxQBSingleUser"
+        Me.ItemDescriptionCheckBox.Size = New System.Drawing.Size(298, 17)
+        Me.ItemDescriptionCheckBox.TabIndex = 76
+        Me.ItemDescriptionCheckBox.Text = "Connect in single-user mode (some orders need multi-user)"
+        Me.ItemDescriptionCheckBox.UseVisualStyleBackColor = True
         '
-        'TestModeCheckBox
+        'ItemDescriptionForNameCheckBox
         '
-        Me.TestModeCheckBox.AutoSize = True
-        Me.TestModeCheckBox.Location = New System.Drawing.Point(59, 289)
-        Me.TestModeCheckBox.Name = "cbxQBCustomerFields"
-        Me.TestModeCheckBox.Size = New System.Drawing.Size(308, 17)
-        Me.TestModeCheckBox.TabIndex = 75
-        Me.TestModeCheckBox.Text = "Customer/Supplier codes are entered from WinPelleNia"
-        Me.TestModeCheckBox.UseVisualStyleBackColor = True
+        Me.ItemDescriptionForNameCheckBox.AutoSize = True
+        Me.ItemDescriptionForNameCheckBox.Location = New System.Drawing.Point(59, 289)
+        Me.ItemDescriptionForNameCheckBox.Name = "cbxQBCustomerFields"
+        Me.ItemDescriptionForNameCheckBox.Size = New System.Drawing.Size(308, 17)
+        Me.ItemDescriptionForNameCheckBox.TabIndex = 75
+        Me.ItemDescriptionForNameCheckBox.Text = "Customer/Supplier codes are entered from WinPelleNia"
+        Me.ItemDescriptionForNameCheckBox.UseVisualStyleBackColor = True
         '
         'ReferenceLabel
         '
@@ -475,12 +475,12 @@ Partial NotInheritable Class HostForm
         Me.ReferenceLabel.TabIndex = 74
         Me.ReferenceLabel.Text = "Maximum Invoice Line Items (zero=65000)"
         '
-        'ReferenceTextBox
+        'EmailTextBox
         '
-        Me.ReferenceTextBox.Location = New System.Drawing.Point(59, 423)
-        Me.ReferenceTextBox.Name = "txtQBMaxLines"
-        Me.ReferenceTextBox.Size = New System.Drawing.Size(301, 20)
-        Me.ReferenceTextBox.TabIndex = 73
+        Me.EmailTextBox.Location = New System.Drawing.Point(59, 423)
+        Me.EmailTextBox.Name = "txtQBMaxLines"
+        Me.EmailTextBox.Size = New System.Drawing.Size(301, 20)
+        Me.EmailTextBox.TabIndex = 73
         '
         'Panel2
         '
@@ -554,8 +554,8 @@ Partial NotInheritable Class HostForm
         '
         'Panel1
         '
-        Me.Panel1.Controls.Add(Me.NotifyCheckBox)
-        Me.Panel1.Controls.Add(Me.PrintCheckBox)
+        Me.Panel1.Controls.Add(Me.LessCommittedCheckBox)
+        Me.Panel1.Controls.Add(Me.MultiLocationSupportCheckBox)
         Me.Panel1.Controls.Add(Me.RadioButton5)
         Me.Panel1.Controls.Add(Me.RadioButton6)
         Me.Panel1.Location = New System.Drawing.Point(59, 177)
@@ -563,25 +563,25 @@ Partial NotInheritable Class HostForm
         Me.Panel1.Size = New System.Drawing.Size(382, 72)
         Me.Panel1.TabIndex = 28
         '
-        'NotifyCheckBox
+        'LessCommittedCheckBox
         '
-        Me.NotifyCheckBox.AutoSize = True
-        Me.NotifyCheckBox.Location = New System.Drawing.Point(0, 27)
-        Me.NotifyCheckBox.Name = "cbxQBCashAccount"
-        Me.NotifyCheckBox.Size = New System.Drawing.Size(366, 17)
-        Me.NotifyCheckBox.TabIndex = 77
-        Me.NotifyCheckBox.Text = "Fetch EFT/Cash Account ID from # field in customer card (or use the emplyee#)"
-        Me.NotifyCheckBox.UseVisualStyleBackColor = True
+        Me.LessCommittedCheckBox.AutoSize = True
+        Me.LessCommittedCheckBox.Location = New System.Drawing.Point(0, 27)
+        Me.LessCommittedCheckBox.Name = "cbxQBCashAccount"
+        Me.LessCommittedCheckBox.Size = New System.Drawing.Size(366, 17)
+        Me.LessCommittedCheckBox.TabIndex = 77
+        Me.LessCommittedCheckBox.Text = "Fetch EFT/Cash Account ID from # field in customer card (or use the emplyee#)"
+        Me.LessCommittedCheckBox.UseVisualStyleBackColor = True
         '
-        'PrintCheckBox
+        'MultiLocationSupportCheckBox
         '
-        Me.PrintCheckBox.AutoSize = True
-        Me.PrintCheckBox.Location = New System.Drawing.Point(0, 48)
-        Me.PrintCheckBox.Name = "cbxQBChequeAccount"
-        Me.PrintCheckBox.Size = New System.Drawing.Size(328, 17)
-        Me.PrintCheckBox.TabIndex = 76
-        Me.PrintCheckBox.Text = "Fetch Cheque Account ID from # field in customer card ( or use reg cheque)"
-        Me.PrintCheckBox.UseVisualStyleBackColor = True
+        Me.MultiLocationSupportCheckBox.AutoSize = True
+        Me.MultiLocationSupportCheckBox.Location = New System.Drawing.Point(0, 48)
+        Me.MultiLocationSupportCheckBox.Name = "cbxQBChequeAccount"
+        Me.MultiLocationSupportCheckBox.Size = New System.Drawing.Size(328, 17)
+        Me.MultiLocationSupportCheckBox.TabIndex = 76
+        Me.MultiLocationSupportCheckBox.Text = "Fetch Cheque Account ID from # field in customer card ( or use reg cheque)"
+        Me.MultiLocationSupportCheckBox.UseVisualStyleBackColor = True
         '
         'RadioButton5
         '
@@ -648,25 +648,25 @@ Partial NotInheritable Class HostForm
         'GeneralTab
         '
         Me.GeneralTab.Controls.Add(Me.StartDatePicker)
-        Me.GeneralTab.Controls.Add(Me.ActiveCheckBox)
-        Me.GeneralTab.Controls.Add(Me.PaymentTypeComboBox)
+        Me.GeneralTab.Controls.Add(Me.UploadInvoicesCheckBox)
+        Me.GeneralTab.Controls.Add(Me.SaleItemSortComboBox)
         Me.GeneralTab.Controls.Add(Me.CustomerFieldLabel)
-        Me.GeneralTab.Controls.Add(Me.ArchiveCheckBox)
-        Me.GeneralTab.Controls.Add(Me.OptionsPanel)
+        Me.GeneralTab.Controls.Add(Me.JobSyncItemNameCheckBox)
+        Me.GeneralTab.Controls.Add(Me.SalesPersonPanel)
         Me.GeneralTab.Controls.Add(Me.PercentPanel)
         Me.GeneralTab.Controls.Add(Me.EstimateLabel)
-        Me.GeneralTab.Controls.Add(Me.SurchargeCheckBox)
-        Me.GeneralTab.Controls.Add(Me.RoundingCheckBox)
+        Me.GeneralTab.Controls.Add(Me.JobCommentsCheckBox)
+        Me.GeneralTab.Controls.Add(Me.JobItemCommentsCheckBox)
         Me.GeneralTab.Controls.Add(Me.SurchargeLabel)
-        Me.GeneralTab.Controls.Add(Me.SurchargePanel)
-        Me.GeneralTab.Controls.Add(Me.FeeCheckBox)
+        Me.GeneralTab.Controls.Add(Me.ForceItemPanel)
+        Me.GeneralTab.Controls.Add(Me.ForceItemCheckBox)
         Me.GeneralTab.Controls.Add(Me.FeePanel)
         Me.GeneralTab.Controls.Add(Me.PercentLabel)
-        Me.GeneralTab.Controls.Add(Me.ShowInactiveCheckBox)
-        Me.GeneralTab.Controls.Add(Me.EnableOnlineCheckBox)
-        Me.GeneralTab.Controls.Add(Me.BankAccountComboBox)
+        Me.GeneralTab.Controls.Add(Me.SalesPersonCheckBox)
+        Me.GeneralTab.Controls.Add(Me.TaxInclusiveCheckBox)
+        Me.GeneralTab.Controls.Add(Me.ExportedStatusComboBox)
         Me.GeneralTab.Controls.Add(Me.CustomerNameLabel)
-        Me.GeneralTab.Controls.Add(Me.CardTypeComboBox)
+        Me.GeneralTab.Controls.Add(Me.FetchStatusComboBox)
         Me.GeneralTab.Controls.Add(Me.CardTypeLabel)
         Me.GeneralTab.Location = New System.Drawing.Point(4, 22)
         Me.GeneralTab.Name = "tabSystem2"
@@ -685,25 +685,25 @@ Partial NotInheritable Class HostForm
         Me.StartDatePicker.Size = New System.Drawing.Size(98, 20)
         Me.StartDatePicker.TabIndex = 81
         '
-        'ActiveCheckBox
+        'UploadInvoicesCheckBox
         '
-        Me.ActiveCheckBox.AutoSize = True
-        Me.ActiveCheckBox.Location = New System.Drawing.Point(45, 438)
-        Me.ActiveCheckBox.Name = "cbxQBUseShipDateAsDueDate"
-        Me.ActiveCheckBox.Size = New System.Drawing.Size(259, 17)
-        Me.ActiveCheckBox.TabIndex = 80
-        Me.ActiveCheckBox.Text = "If empty, use this as the due date for Invoices"
-        Me.ActiveCheckBox.UseVisualStyleBackColor = True
+        Me.UploadInvoicesCheckBox.AutoSize = True
+        Me.UploadInvoicesCheckBox.Location = New System.Drawing.Point(45, 438)
+        Me.UploadInvoicesCheckBox.Name = "cbxQBUseShipDateAsDueDate"
+        Me.UploadInvoicesCheckBox.Size = New System.Drawing.Size(259, 17)
+        Me.UploadInvoicesCheckBox.TabIndex = 80
+        Me.UploadInvoicesCheckBox.Text = "If empty, use this as the due date for Invoices"
+        Me.UploadInvoicesCheckBox.UseVisualStyleBackColor = True
         '
-        'PaymentTypeComboBox
+        'SaleItemSortComboBox
         '
-        Me.PaymentTypeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.PaymentTypeComboBox.FormattingEnabled = True
-        Me.PaymentTypeComboBox.Items.AddRange(New Object() {"Company File Card 2 (normal position)", "Company File Card 3", "Company File Card 4", "Company File Card 5", "Company File Card 6"})
-        Me.PaymentTypeComboBox.Location = New System.Drawing.Point(280, 34)
-        Me.PaymentTypeComboBox.Name = "cbxQBCusCode2Location"
-        Me.PaymentTypeComboBox.Size = New System.Drawing.Size(135, 21)
-        Me.PaymentTypeComboBox.TabIndex = 77
+        Me.SaleItemSortComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SaleItemSortComboBox.FormattingEnabled = True
+        Me.SaleItemSortComboBox.Items.AddRange(New Object() {"Company File Card 2 (normal position)", "Company File Card 3", "Company File Card 4", "Company File Card 5", "Company File Card 6"})
+        Me.SaleItemSortComboBox.Location = New System.Drawing.Point(280, 34)
+        Me.SaleItemSortComboBox.Name = "cbxQBCusCode2Location"
+        Me.SaleItemSortComboBox.Size = New System.Drawing.Size(135, 21)
+        Me.SaleItemSortComboBox.TabIndex = 77
         '
         'CustomerFieldLabel
         '
@@ -714,24 +714,24 @@ Partial NotInheritable Class HostForm
         Me.CustomerFieldLabel.TabIndex = 76
         Me.CustomerFieldLabel.Text = "Customer Card # field"
         '
-        'ArchiveCheckBox
+        'JobSyncItemNameCheckBox
         '
-        Me.ArchiveCheckBox.AutoSize = True
-        Me.ArchiveCheckBox.Location = New System.Drawing.Point(45, 343)
-        Me.ArchiveCheckBox.Name = "cbxQBCusCode2Organize"
-        Me.ArchiveCheckBox.Size = New System.Drawing.Size(204, 17)
-        Me.ArchiveCheckBox.TabIndex = 75
-        Me.ArchiveCheckBox.Text = "Customer Name (and ID) reversed"
-        Me.ArchiveCheckBox.UseVisualStyleBackColor = True
+        Me.JobSyncItemNameCheckBox.AutoSize = True
+        Me.JobSyncItemNameCheckBox.Location = New System.Drawing.Point(45, 343)
+        Me.JobSyncItemNameCheckBox.Name = "cbxQBCusCode2Organize"
+        Me.JobSyncItemNameCheckBox.Size = New System.Drawing.Size(204, 17)
+        Me.JobSyncItemNameCheckBox.TabIndex = 75
+        Me.JobSyncItemNameCheckBox.Text = "Customer Name (and ID) reversed"
+        Me.JobSyncItemNameCheckBox.UseVisualStyleBackColor = True
         '
-        'OptionsPanel
+        'SalesPersonPanel
         '
-        Me.OptionsPanel.Controls.Add(Me.ManualRadio)
-        Me.OptionsPanel.Controls.Add(Me.AutomaticRadio)
-        Me.OptionsPanel.Location = New System.Drawing.Point(69, 402)
-        Me.OptionsPanel.Name = StringDecoder.ResolveString(-86024552)
-        Me.OptionsPanel.Size = New System.Drawing.Size(380, 21)
-        Me.OptionsPanel.TabIndex = 74
+        Me.SalesPersonPanel.Controls.Add(Me.ManualRadio)
+        Me.SalesPersonPanel.Controls.Add(Me.AutomaticRadio)
+        Me.SalesPersonPanel.Location = New System.Drawing.Point(69, 402)
+        Me.SalesPersonPanel.Name = StringDecoder.ResolveString(-86024552)
+        Me.SalesPersonPanel.Size = New System.Drawing.Size(380, 21)
+        Me.SalesPersonPanel.TabIndex = 74
         '
         'ManualRadio
         '
@@ -757,22 +757,22 @@ Partial NotInheritable Class HostForm
         '
         'PercentPanel
         '
-        Me.PercentPanel.Controls.Add(Me.DebitPanel)
-        Me.PercentPanel.Controls.Add(Me.CreditRadio)
-        Me.PercentPanel.Controls.Add(Me.DebitRadio)
+        Me.PercentPanel.Controls.Add(Me.RoundingItemPanel)
+        Me.PercentPanel.Controls.Add(Me.RoundingItemRadio)
+        Me.PercentPanel.Controls.Add(Me.NoRoundingItemRadio)
         Me.PercentPanel.Location = New System.Drawing.Point(58, 488)
         Me.PercentPanel.Name = "Panel8"
         Me.PercentPanel.Size = New System.Drawing.Size(350, 88)
         Me.PercentPanel.TabIndex = 72
         '
-        'DebitPanel
+        'RoundingItemPanel
         '
-        Me.DebitPanel.Controls.Add(Me.DebitLabel)
-        Me.DebitPanel.Controls.Add(Me.PercentNumeric)
-        Me.DebitPanel.Location = New System.Drawing.Point(15, 57)
-        Me.DebitPanel.Name = StringDecoder.ResolveString(-86024703)
-        Me.DebitPanel.Size = New System.Drawing.Size(334, 30)
-        Me.DebitPanel.TabIndex = 75
+        Me.RoundingItemPanel.Controls.Add(Me.DebitLabel)
+        Me.RoundingItemPanel.Controls.Add(Me.RoundingItemIdNumeric)
+        Me.RoundingItemPanel.Location = New System.Drawing.Point(15, 57)
+        Me.RoundingItemPanel.Name = StringDecoder.ResolveString(-86024703)
+        Me.RoundingItemPanel.Size = New System.Drawing.Size(334, 30)
+        Me.RoundingItemPanel.TabIndex = 75
         '
         'DebitLabel
         '
@@ -783,36 +783,36 @@ Partial NotInheritable Class HostForm
         Me.DebitLabel.TabIndex = 74
         Me.DebitLabel.Text = "Code Location"
         '
-        'PercentNumeric
+        'RoundingItemIdNumeric
         '
-        Me.PercentNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PercentNumeric.Location = New System.Drawing.Point(103, 5)
-        Me.PercentNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
-        Me.PercentNumeric.Name = "cboItemPriceChange"
-        Me.PercentNumeric.Size = New System.Drawing.Size(104, 21)
-        Me.PercentNumeric.TabIndex = 50
+        Me.RoundingItemIdNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RoundingItemIdNumeric.Location = New System.Drawing.Point(103, 5)
+        Me.RoundingItemIdNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
+        Me.RoundingItemIdNumeric.Name = "cboItemPriceChange"
+        Me.RoundingItemIdNumeric.Size = New System.Drawing.Size(104, 21)
+        Me.RoundingItemIdNumeric.TabIndex = 50
         '
-        'CreditRadio
+        'RoundingItemRadio
         '
-        Me.CreditRadio.AutoSize = True
-        Me.CreditRadio.Location = New System.Drawing.Point(10, 25)
-        Me.CreditRadio.Name = StringDecoder.ResolveString(-86027859)
-        Me.CreditRadio.Size = New System.Drawing.Size(318, 30)
-        Me.CreditRadio.TabIndex = 52
-        Me.CreditRadio.Text = StringDecoder.ResolveString(-86027903)
-        Me.CreditRadio.UseVisualStyleBackColor = True
+        Me.RoundingItemRadio.AutoSize = True
+        Me.RoundingItemRadio.Location = New System.Drawing.Point(10, 25)
+        Me.RoundingItemRadio.Name = StringDecoder.ResolveString(-86027859)
+        Me.RoundingItemRadio.Size = New System.Drawing.Size(318, 30)
+        Me.RoundingItemRadio.TabIndex = 52
+        Me.RoundingItemRadio.Text = StringDecoder.ResolveString(-86027903)
+        Me.RoundingItemRadio.UseVisualStyleBackColor = True
         '
-        'DebitRadio
+        'NoRoundingItemRadio
         '
-        Me.DebitRadio.AutoSize = True
-        Me.DebitRadio.Checked = True
-        Me.DebitRadio.Location = New System.Drawing.Point(10, 3)
-        Me.DebitRadio.Name = StringDecoder.ResolveString(-86028027)
-        Me.DebitRadio.Size = New System.Drawing.Size(154, 17)
-        Me.DebitRadio.TabIndex = 51
-        Me.DebitRadio.TabStop = True
-        Me.DebitRadio.Text = StringDecoder.ResolveString(-86027910)
-        Me.DebitRadio.UseVisualStyleBackColor = True
+        Me.NoRoundingItemRadio.AutoSize = True
+        Me.NoRoundingItemRadio.Checked = True
+        Me.NoRoundingItemRadio.Location = New System.Drawing.Point(10, 3)
+        Me.NoRoundingItemRadio.Name = StringDecoder.ResolveString(-86028027)
+        Me.NoRoundingItemRadio.Size = New System.Drawing.Size(154, 17)
+        Me.NoRoundingItemRadio.TabIndex = 51
+        Me.NoRoundingItemRadio.TabStop = True
+        Me.NoRoundingItemRadio.Text = StringDecoder.ResolveString(-86027910)
+        Me.NoRoundingItemRadio.UseVisualStyleBackColor = True
         '
         'EstimateLabel
         '
@@ -823,25 +823,25 @@ Partial NotInheritable Class HostForm
         Me.EstimateLabel.TabIndex = 49
         Me.EstimateLabel.Text = "Price Level Estimates"
         '
-        'SurchargeCheckBox
+        'JobCommentsCheckBox
         '
-        Me.SurchargeCheckBox.AutoSize = True
-        Me.SurchargeCheckBox.Location = New System.Drawing.Point(245, 121)
-        Me.SurchargeCheckBox.Name = StringDecoder.ResolveString(-86028121)
-        Me.SurchargeCheckBox.Size = New System.Drawing.Size(163, 17)
-        Me.SurchargeCheckBox.TabIndex = 70
-        Me.SurchargeCheckBox.Text = StringDecoder.ResolveString(-86028157)
-        Me.SurchargeCheckBox.UseVisualStyleBackColor = True
+        Me.JobCommentsCheckBox.AutoSize = True
+        Me.JobCommentsCheckBox.Location = New System.Drawing.Point(245, 121)
+        Me.JobCommentsCheckBox.Name = StringDecoder.ResolveString(-86028121)
+        Me.JobCommentsCheckBox.Size = New System.Drawing.Size(163, 17)
+        Me.JobCommentsCheckBox.TabIndex = 70
+        Me.JobCommentsCheckBox.Text = StringDecoder.ResolveString(-86028157)
+        Me.JobCommentsCheckBox.UseVisualStyleBackColor = True
         '
-        'RoundingCheckBox
+        'JobItemCommentsCheckBox
         '
-        Me.RoundingCheckBox.AutoSize = True
-        Me.RoundingCheckBox.Location = New System.Drawing.Point(259, 343)
-        Me.RoundingCheckBox.Name = StringDecoder.ResolveString(-86028064)
-        Me.RoundingCheckBox.Size = New System.Drawing.Size(204, 17)
-        Me.RoundingCheckBox.TabIndex = 69
-        Me.RoundingCheckBox.Text = StringDecoder.ResolveString(-86028095)
-        Me.RoundingCheckBox.UseVisualStyleBackColor = True
+        Me.JobItemCommentsCheckBox.AutoSize = True
+        Me.JobItemCommentsCheckBox.Location = New System.Drawing.Point(259, 343)
+        Me.JobItemCommentsCheckBox.Name = StringDecoder.ResolveString(-86028064)
+        Me.JobItemCommentsCheckBox.Size = New System.Drawing.Size(204, 17)
+        Me.JobItemCommentsCheckBox.TabIndex = 69
+        Me.JobItemCommentsCheckBox.Text = StringDecoder.ResolveString(-86028095)
+        Me.JobItemCommentsCheckBox.UseVisualStyleBackColor = True
         '
         'SurchargeLabel
         '
@@ -852,19 +852,19 @@ Partial NotInheritable Class HostForm
         Me.SurchargeLabel.TabIndex = 68
         Me.SurchargeLabel.Text = "Item Code Display"
         '
-        'SurchargePanel
+        'ForceItemPanel
         '
-        Me.SurchargePanel.Controls.Add(Me.RateLabel)
-        Me.SurchargePanel.Controls.Add(Me.MinimumLabel)
-        Me.SurchargePanel.Controls.Add(Me.MaximumLabel)
-        Me.SurchargePanel.Controls.Add(Me.RateNumeric)
-        Me.SurchargePanel.Controls.Add(Me.MinimumNumeric)
-        Me.SurchargePanel.Controls.Add(Me.MaximumNumeric)
-        Me.SurchargePanel.Controls.Add(Me.FeeLabel)
-        Me.SurchargePanel.Location = New System.Drawing.Point(58, 167)
-        Me.SurchargePanel.Name = StringDecoder.ResolveString(-86028172)
-        Me.SurchargePanel.Size = New System.Drawing.Size(321, 55)
-        Me.SurchargePanel.TabIndex = 67
+        Me.ForceItemPanel.Controls.Add(Me.RateLabel)
+        Me.ForceItemPanel.Controls.Add(Me.MinimumLabel)
+        Me.ForceItemPanel.Controls.Add(Me.MaximumLabel)
+        Me.ForceItemPanel.Controls.Add(Me.ForceItemPriceNumeric)
+        Me.ForceItemPanel.Controls.Add(Me.ForceItemQtyNumeric)
+        Me.ForceItemPanel.Controls.Add(Me.ForceItemIdNumeric)
+        Me.ForceItemPanel.Controls.Add(Me.FeeLabel)
+        Me.ForceItemPanel.Location = New System.Drawing.Point(58, 167)
+        Me.ForceItemPanel.Name = StringDecoder.ResolveString(-86028172)
+        Me.ForceItemPanel.Size = New System.Drawing.Size(321, 55)
+        Me.ForceItemPanel.TabIndex = 67
         '
         'RateLabel
         '
@@ -893,33 +893,33 @@ Partial NotInheritable Class HostForm
         Me.MaximumLabel.TabIndex = 53
         Me.MaximumLabel.Text = StringDecoder.ResolveString(-86027351)
         '
-        'RateNumeric
+        'ForceItemPriceNumeric
         '
-        Me.RateNumeric.DecimalPlaces = 2
-        Me.RateNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RateNumeric.Location = New System.Drawing.Point(217, 23)
-        Me.RateNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
-        Me.RateNumeric.Name = "NumericUpDown2"
-        Me.RateNumeric.Size = New System.Drawing.Size(93, 21)
-        Me.RateNumeric.TabIndex = 52
+        Me.ForceItemPriceNumeric.DecimalPlaces = 2
+        Me.ForceItemPriceNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ForceItemPriceNumeric.Location = New System.Drawing.Point(217, 23)
+        Me.ForceItemPriceNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
+        Me.ForceItemPriceNumeric.Name = "NumericUpDown2"
+        Me.ForceItemPriceNumeric.Size = New System.Drawing.Size(93, 21)
+        Me.ForceItemPriceNumeric.TabIndex = 52
         '
-        'MinimumNumeric
+        'ForceItemQtyNumeric
         '
-        Me.MinimumNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MinimumNumeric.Location = New System.Drawing.Point(125, 23)
-        Me.MinimumNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
-        Me.MinimumNumeric.Name = StringDecoder.ResolveString(-86027383)
-        Me.MinimumNumeric.Size = New System.Drawing.Size(66, 21)
-        Me.MinimumNumeric.TabIndex = 51
+        Me.ForceItemQtyNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ForceItemQtyNumeric.Location = New System.Drawing.Point(125, 23)
+        Me.ForceItemQtyNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
+        Me.ForceItemQtyNumeric.Name = StringDecoder.ResolveString(-86027383)
+        Me.ForceItemQtyNumeric.Size = New System.Drawing.Size(66, 21)
+        Me.ForceItemQtyNumeric.TabIndex = 51
         '
-        'MaximumNumeric
+        'ForceItemIdNumeric
         '
-        Me.MaximumNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MaximumNumeric.Location = New System.Drawing.Point(9, 23)
-        Me.MaximumNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
-        Me.MaximumNumeric.Name = StringDecoder.ResolveString(-86027293)
-        Me.MaximumNumeric.Size = New System.Drawing.Size(104, 21)
-        Me.MaximumNumeric.TabIndex = 50
+        Me.ForceItemIdNumeric.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ForceItemIdNumeric.Location = New System.Drawing.Point(9, 23)
+        Me.ForceItemIdNumeric.Maximum = New Decimal(New Integer() {1410065407, 2, 0, 0})
+        Me.ForceItemIdNumeric.Name = StringDecoder.ResolveString(-86027293)
+        Me.ForceItemIdNumeric.Size = New System.Drawing.Size(104, 21)
+        Me.ForceItemIdNumeric.TabIndex = 50
         '
         'FeeLabel
         '
@@ -930,46 +930,46 @@ Partial NotInheritable Class HostForm
         Me.FeeLabel.TabIndex = 49
         Me.FeeLabel.Text = "Code Location"
         '
-        'FeeCheckBox
+        'ForceItemCheckBox
         '
-        Me.FeeCheckBox.AutoSize = True
-        Me.FeeCheckBox.Location = New System.Drawing.Point(49, 149)
-        Me.FeeCheckBox.Name = "cbxPriceLevelsChoose"
-        Me.FeeCheckBox.Size = New System.Drawing.Size(308, 17)
-        Me.FeeCheckBox.TabIndex = 66
-        Me.FeeCheckBox.Text = "Always prompt for Price if more than one price is available."
-        Me.FeeCheckBox.UseVisualStyleBackColor = True
+        Me.ForceItemCheckBox.AutoSize = True
+        Me.ForceItemCheckBox.Location = New System.Drawing.Point(49, 149)
+        Me.ForceItemCheckBox.Name = "cbxPriceLevelsChoose"
+        Me.ForceItemCheckBox.Size = New System.Drawing.Size(308, 17)
+        Me.ForceItemCheckBox.TabIndex = 66
+        Me.ForceItemCheckBox.Text = "Always prompt for Price if more than one price is available."
+        Me.ForceItemCheckBox.UseVisualStyleBackColor = True
         '
         'FeePanel
         '
-        Me.FeePanel.Controls.Add(Me.FlatFeeRadio)
-        Me.FeePanel.Controls.Add(Me.PercentFeeRadio)
+        Me.FeePanel.Controls.Add(Me.OrderInvoiceNumberRadio)
+        Me.FeePanel.Controls.Add(Me.AutoInvoiceNumberRadio)
         Me.FeePanel.Location = New System.Drawing.Point(68, 255)
         Me.FeePanel.Name = "Panel7"
         Me.FeePanel.Size = New System.Drawing.Size(276, 55)
         Me.FeePanel.TabIndex = 65
         '
-        'FlatFeeRadio
+        'OrderInvoiceNumberRadio
         '
-        Me.FlatFeeRadio.AutoSize = True
-        Me.FlatFeeRadio.Location = New System.Drawing.Point(0, 27)
-        Me.FlatFeeRadio.Name = "cbxQBSupCode2Organize"
-        Me.FlatFeeRadio.Size = New System.Drawing.Size(233, 17)
-        Me.FlatFeeRadio.TabIndex = 26
-        Me.FlatFeeRadio.Text = "Supplier Name (and SCode) reversed "
-        Me.FlatFeeRadio.UseVisualStyleBackColor = True
+        Me.OrderInvoiceNumberRadio.AutoSize = True
+        Me.OrderInvoiceNumberRadio.Location = New System.Drawing.Point(0, 27)
+        Me.OrderInvoiceNumberRadio.Name = "cbxQBSupCode2Organize"
+        Me.OrderInvoiceNumberRadio.Size = New System.Drawing.Size(233, 17)
+        Me.OrderInvoiceNumberRadio.TabIndex = 26
+        Me.OrderInvoiceNumberRadio.Text = "Supplier Name (and SCode) reversed "
+        Me.OrderInvoiceNumberRadio.UseVisualStyleBackColor = True
         '
-        'PercentFeeRadio
+        'AutoInvoiceNumberRadio
         '
-        Me.PercentFeeRadio.AutoSize = True
-        Me.PercentFeeRadio.Checked = True
-        Me.PercentFeeRadio.Location = New System.Drawing.Point(0, 3)
-        Me.PercentFeeRadio.Name = "cbxQBSupCode1Organize"
-        Me.PercentFeeRadio.Size = New System.Drawing.Size(275, 17)
-        Me.PercentFeeRadio.TabIndex = 25
-        Me.PercentFeeRadio.TabStop = True
-        Me.PercentFeeRadio.Text = "Supplier Name (and ID) reversed with 'SCode' field"
-        Me.PercentFeeRadio.UseVisualStyleBackColor = True
+        Me.AutoInvoiceNumberRadio.AutoSize = True
+        Me.AutoInvoiceNumberRadio.Checked = True
+        Me.AutoInvoiceNumberRadio.Location = New System.Drawing.Point(0, 3)
+        Me.AutoInvoiceNumberRadio.Name = "cbxQBSupCode1Organize"
+        Me.AutoInvoiceNumberRadio.Size = New System.Drawing.Size(275, 17)
+        Me.AutoInvoiceNumberRadio.TabIndex = 25
+        Me.AutoInvoiceNumberRadio.TabStop = True
+        Me.AutoInvoiceNumberRadio.Text = "Supplier Name (and ID) reversed with 'SCode' field"
+        Me.AutoInvoiceNumberRadio.UseVisualStyleBackColor = True
         '
         'PercentLabel
         '
@@ -980,34 +980,34 @@ Partial NotInheritable Class HostForm
         Me.PercentLabel.TabIndex = 64
         Me.PercentLabel.Text = "Item Code Max Length"
         '
-        'ShowInactiveCheckBox
+        'SalesPersonCheckBox
         '
-        Me.ShowInactiveCheckBox.AutoSize = True
-        Me.ShowInactiveCheckBox.Location = New System.Drawing.Point(45, 381)
-        Me.ShowInactiveCheckBox.Name = "cbxQBCusCode2Code"
-        Me.ShowInactiveCheckBox.Size = New System.Drawing.Size(323, 17)
-        Me.ShowInactiveCheckBox.TabIndex = 63
-        Me.ShowInactiveCheckBox.Text = "Fetch Customer Code/Name and use these that shares the Title ID."
-        Me.ShowInactiveCheckBox.UseVisualStyleBackColor = True
+        Me.SalesPersonCheckBox.AutoSize = True
+        Me.SalesPersonCheckBox.Location = New System.Drawing.Point(45, 381)
+        Me.SalesPersonCheckBox.Name = "cbxQBCusCode2Code"
+        Me.SalesPersonCheckBox.Size = New System.Drawing.Size(323, 17)
+        Me.SalesPersonCheckBox.TabIndex = 63
+        Me.SalesPersonCheckBox.Text = "Fetch Customer Code/Name and use these that shares the Title ID."
+        Me.SalesPersonCheckBox.UseVisualStyleBackColor = True
         '
-        'EnableOnlineCheckBox
+        'TaxInclusiveCheckBox
         '
-        Me.EnableOnlineCheckBox.AutoSize = True
-        Me.EnableOnlineCheckBox.Location = New System.Drawing.Point(49, 121)
-        Me.EnableOnlineCheckBox.Name = StringDecoder.ResolveString(-86026830)
-        Me.EnableOnlineCheckBox.Size = New System.Drawing.Size(162, 17)
-        Me.EnableOnlineCheckBox.TabIndex = 62
-        Me.EnableOnlineCheckBox.Text = StringDecoder.ResolveString(-86026833)
-        Me.EnableOnlineCheckBox.UseVisualStyleBackColor = True
+        Me.TaxInclusiveCheckBox.AutoSize = True
+        Me.TaxInclusiveCheckBox.Location = New System.Drawing.Point(49, 121)
+        Me.TaxInclusiveCheckBox.Name = StringDecoder.ResolveString(-86026830)
+        Me.TaxInclusiveCheckBox.Size = New System.Drawing.Size(162, 17)
+        Me.TaxInclusiveCheckBox.TabIndex = 62
+        Me.TaxInclusiveCheckBox.Text = StringDecoder.ResolveString(-86026833)
+        Me.TaxInclusiveCheckBox.UseVisualStyleBackColor = True
         '
-        'BankAccountComboBox
+        'ExportedStatusComboBox
         '
-        Me.BankAccountComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BankAccountComboBox.FormattingEnabled = True
-        Me.BankAccountComboBox.Location = New System.Drawing.Point(70, 87)
-        Me.BankAccountComboBox.Name = "cboQBItemsIDorName"
-        Me.BankAccountComboBox.Size = New System.Drawing.Size(169, 21)
-        Me.BankAccountComboBox.TabIndex = 61
+        Me.ExportedStatusComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ExportedStatusComboBox.FormattingEnabled = True
+        Me.ExportedStatusComboBox.Location = New System.Drawing.Point(70, 87)
+        Me.ExportedStatusComboBox.Name = "cboQBItemsIDorName"
+        Me.ExportedStatusComboBox.Size = New System.Drawing.Size(169, 21)
+        Me.ExportedStatusComboBox.TabIndex = 61
         '
         'CustomerNameLabel
         '
@@ -1018,14 +1018,14 @@ Partial NotInheritable Class HostForm
         Me.CustomerNameLabel.TabIndex = 60
         Me.CustomerNameLabel.Text = "Customer Name is put in (Fieldname)"
         '
-        'CardTypeComboBox
+        'FetchStatusComboBox
         '
-        Me.CardTypeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.CardTypeComboBox.FormattingEnabled = True
-        Me.CardTypeComboBox.Location = New System.Drawing.Point(69, 34)
-        Me.CardTypeComboBox.Name = "cbxQBCusCode1Code"
-        Me.CardTypeComboBox.Size = New System.Drawing.Size(169, 21)
-        Me.CardTypeComboBox.TabIndex = 59
+        Me.FetchStatusComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.FetchStatusComboBox.FormattingEnabled = True
+        Me.FetchStatusComboBox.Location = New System.Drawing.Point(69, 34)
+        Me.FetchStatusComboBox.Name = "cbxQBCusCode1Code"
+        Me.FetchStatusComboBox.Size = New System.Drawing.Size(169, 21)
+        Me.FetchStatusComboBox.TabIndex = 59
         '
         'CardTypeLabel
         '
@@ -1237,18 +1237,18 @@ Partial NotInheritable Class HostForm
         Me.Panel1.PerformLayout()
         Me.GeneralTab.ResumeLayout(False)
         Me.GeneralTab.PerformLayout()
-        Me.OptionsPanel.ResumeLayout(False)
-        Me.OptionsPanel.PerformLayout()
+        Me.SalesPersonPanel.ResumeLayout(False)
+        Me.SalesPersonPanel.PerformLayout()
         Me.PercentPanel.ResumeLayout(False)
         Me.PercentPanel.PerformLayout()
-        Me.DebitPanel.ResumeLayout(False)
-        Me.DebitPanel.PerformLayout()
-        CType(Me.PercentNumeric, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.SurchargePanel.ResumeLayout(False)
-        Me.SurchargePanel.PerformLayout()
-        CType(Me.RateNumeric, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.MinimumNumeric, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.MaximumNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.RoundingItemPanel.ResumeLayout(False)
+        Me.RoundingItemPanel.PerformLayout()
+        CType(Me.RoundingItemIdNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ForceItemPanel.ResumeLayout(False)
+        Me.ForceItemPanel.PerformLayout()
+        CType(Me.ForceItemPriceNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ForceItemQtyNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ForceItemIdNumeric, System.ComponentModel.ISupportInitialize).EndInit()
         Me.FeePanel.ResumeLayout(False)
         Me.FeePanel.PerformLayout()
         Me.TabPage2.ResumeLayout(False)

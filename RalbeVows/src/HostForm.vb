@@ -20,13 +20,13 @@ Partial Public NotInheritable Class HostForm
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Friend Function GetProtocolComboBox() As System.Windows.Forms.ComboBox
-        Return _customerCodeComboBox
+        Return _protocolComboBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
     Friend Sub SetProtocolComboBox(value As System.Windows.Forms.ComboBox)
-        _customerCodeComboBox = value
+        _protocolComboBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -41,49 +41,49 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetShowInactiveCheckBox() As System.Windows.Forms.CheckBox
-        Return _customerHoldCheckBox
+    Friend Function GetSalesPersonCheckBox() As System.Windows.Forms.CheckBox
+        Return _salesPersonCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetShowInactiveCheckBox(value As System.Windows.Forms.CheckBox)
+    Friend Sub SetSalesPersonCheckBox(value As System.Windows.Forms.CheckBox)
         ' A fresh delegate can remove the one added earlier because delegate equality compares
         ' target and method, not instance. Removing from the old checkbox before assigning keeps a
         ' replaced control from still calling OnSalesPersonToggled. It also keeps a re-assigned
         ' control at one subscription.
         Dim handler As New System.EventHandler(AddressOf OnSalesPersonToggled)
-        If _customerHoldCheckBox IsNot Nothing Then
+        If _salesPersonCheckBox IsNot Nothing Then
             ' Skipped on the first assignment, when no control has been set yet.
-            RemoveHandler _customerHoldCheckBox.CheckedChanged, handler
+            RemoveHandler _salesPersonCheckBox.CheckedChanged, handler
         End If
-        _customerHoldCheckBox = value
+        _salesPersonCheckBox = value
         ' Passing Nothing detaches the old control and leaves no handler attached.
-        If _customerHoldCheckBox IsNot Nothing Then
-            AddHandler _customerHoldCheckBox.CheckedChanged, handler
+        If _salesPersonCheckBox IsNot Nothing Then
+            AddHandler _salesPersonCheckBox.CheckedChanged, handler
         End If
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetEnableOnlineCheckBox() As System.Windows.Forms.CheckBox
-        Return _customerActiveCheckBox
+    Friend Function GetTaxInclusiveCheckBox() As System.Windows.Forms.CheckBox
+        Return _taxInclusiveCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetEnableOnlineCheckBox(value As System.Windows.Forms.CheckBox)
-        _customerActiveCheckBox = value
+    Friend Sub SetTaxInclusiveCheckBox(value As System.Windows.Forms.CheckBox)
+        _taxInclusiveCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetBankAccountComboBox() As System.Windows.Forms.ComboBox
-        Return _bankAccountComboBox
+    Friend Function GetExportedStatusComboBox() As System.Windows.Forms.ComboBox
+        Return _exportedStatusComboBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetBankAccountComboBox(value As System.Windows.Forms.ComboBox)
-        _bankAccountComboBox = value
+    Friend Sub SetExportedStatusComboBox(value As System.Windows.Forms.ComboBox)
+        _exportedStatusComboBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -98,14 +98,14 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetCardTypeComboBox() As System.Windows.Forms.ComboBox
-        Return _cardTypeComboBox
+    Friend Function GetFetchStatusComboBox() As System.Windows.Forms.ComboBox
+        Return _fetchStatusComboBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetCardTypeComboBox(value As System.Windows.Forms.ComboBox)
-        _cardTypeComboBox = value
+    Friend Sub SetFetchStatusComboBox(value As System.Windows.Forms.ComboBox)
+        _fetchStatusComboBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -131,36 +131,36 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetReferenceTextBox() As System.Windows.Forms.TextBox
-        Return _customerNoteTextBox
+    Friend Function GetEmailTextBox() As System.Windows.Forms.TextBox
+        Return _emailTextBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetReferenceTextBox(value As System.Windows.Forms.TextBox)
-        _customerNoteTextBox = value
+    Friend Sub SetEmailTextBox(value As System.Windows.Forms.TextBox)
+        _emailTextBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetSurchargeCheckBox() As System.Windows.Forms.CheckBox
-        Return _customerTaxCheckBox
+    Friend Function GetJobCommentsCheckBox() As System.Windows.Forms.CheckBox
+        Return _jobCommentsCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetSurchargeCheckBox(value As System.Windows.Forms.CheckBox)
-        _customerTaxCheckBox = value
+    Friend Sub SetJobCommentsCheckBox(value As System.Windows.Forms.CheckBox)
+        _jobCommentsCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetRoundingCheckBox() As System.Windows.Forms.CheckBox
-        Return _customerCreditCheckBox
+    Friend Function GetJobItemCommentsCheckBox() As System.Windows.Forms.CheckBox
+        Return _jobItemCommentsCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetRoundingCheckBox(value As System.Windows.Forms.CheckBox)
-        _customerCreditCheckBox = value
+    Friend Sub SetJobItemCommentsCheckBox(value As System.Windows.Forms.CheckBox)
+        _jobItemCommentsCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -175,14 +175,14 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetSurchargePanel() As System.Windows.Forms.Panel
-        Return _jobPanel
+    Friend Function GetForceItemPanel() As System.Windows.Forms.Panel
+        Return _forceItemPanel
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetSurchargePanel(value As System.Windows.Forms.Panel)
-        _jobPanel = value
+    Friend Sub SetForceItemPanel(value As System.Windows.Forms.Panel)
+        _forceItemPanel = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -219,36 +219,36 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetRateNumeric() As System.Windows.Forms.NumericUpDown
-        Return _jobIdNumericUpDown
+    Friend Function GetForceItemPriceNumeric() As System.Windows.Forms.NumericUpDown
+        Return _forceItemPriceNumeric
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetRateNumeric(value As System.Windows.Forms.NumericUpDown)
-        _jobIdNumericUpDown = value
+    Friend Sub SetForceItemPriceNumeric(value As System.Windows.Forms.NumericUpDown)
+        _forceItemPriceNumeric = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetMinimumNumeric() As System.Windows.Forms.NumericUpDown
-        Return _jobPriceNumericUpDown
+    Friend Function GetForceItemQtyNumeric() As System.Windows.Forms.NumericUpDown
+        Return _forceItemQtyNumeric
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetMinimumNumeric(value As System.Windows.Forms.NumericUpDown)
-        _jobPriceNumericUpDown = value
+    Friend Sub SetForceItemQtyNumeric(value As System.Windows.Forms.NumericUpDown)
+        _forceItemQtyNumeric = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetMaximumNumeric() As System.Windows.Forms.NumericUpDown
-        Return _jobQuantityNumericUpDown
+    Friend Function GetForceItemIdNumeric() As System.Windows.Forms.NumericUpDown
+        Return _forceItemIdNumeric
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetMaximumNumeric(value As System.Windows.Forms.NumericUpDown)
-        _jobQuantityNumericUpDown = value
+    Friend Sub SetForceItemIdNumeric(value As System.Windows.Forms.NumericUpDown)
+        _forceItemIdNumeric = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -263,22 +263,22 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetFeeCheckBox() As System.Windows.Forms.CheckBox
-        Return _feeCheckBox
+    Friend Function GetForceItemCheckBox() As System.Windows.Forms.CheckBox
+        Return _forceItemCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetFeeCheckBox(value As System.Windows.Forms.CheckBox)
+    Friend Sub SetForceItemCheckBox(value As System.Windows.Forms.CheckBox)
         ' Same detach-then-attach pattern as the other event-wired setters, here for
-        ' OnCustomerStatusToggled. A swapped-in checkbox must not leave the old one subscribed.
-        Dim handler As New System.EventHandler(AddressOf OnCustomerStatusToggled)
-        If _feeCheckBox IsNot Nothing Then
-            RemoveHandler _feeCheckBox.CheckedChanged, handler
+        ' OnForceItemToggled. A swapped-in checkbox must not leave the old one subscribed.
+        Dim handler As New System.EventHandler(AddressOf OnForceItemToggled)
+        If _forceItemCheckBox IsNot Nothing Then
+            RemoveHandler _forceItemCheckBox.CheckedChanged, handler
         End If
-        _feeCheckBox = value
-        If _feeCheckBox IsNot Nothing Then
-            AddHandler _feeCheckBox.CheckedChanged, handler
+        _forceItemCheckBox = value
+        If _forceItemCheckBox IsNot Nothing Then
+            AddHandler _forceItemCheckBox.CheckedChanged, handler
         End If
     End Sub
 
@@ -294,25 +294,25 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetFlatFeeRadio() As System.Windows.Forms.RadioButton
-        Return _flatFeeRadio
+    Friend Function GetOrderInvoiceNumberRadio() As System.Windows.Forms.RadioButton
+        Return _orderInvoiceNumberRadio
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetFlatFeeRadio(value As System.Windows.Forms.RadioButton)
-        _flatFeeRadio = value
+    Friend Sub SetOrderInvoiceNumberRadio(value As System.Windows.Forms.RadioButton)
+        _orderInvoiceNumberRadio = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetPercentFeeRadio() As System.Windows.Forms.RadioButton
-        Return _jobOptionTwoRadioButton
+    Friend Function GetAutoInvoiceNumberRadio() As System.Windows.Forms.RadioButton
+        Return _autoInvoiceNumberRadio
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetPercentFeeRadio(value As System.Windows.Forms.RadioButton)
-        _jobOptionTwoRadioButton = value
+    Friend Sub SetAutoInvoiceNumberRadio(value As System.Windows.Forms.RadioButton)
+        _autoInvoiceNumberRadio = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -338,14 +338,14 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetPercentNumeric() As System.Windows.Forms.NumericUpDown
-        Return _percentNumeric
+    Friend Function GetRoundingItemIdNumeric() As System.Windows.Forms.NumericUpDown
+        Return _roundingItemIdNumeric
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetPercentNumeric(value As System.Windows.Forms.NumericUpDown)
-        _percentNumeric = value
+    Friend Sub SetRoundingItemIdNumeric(value As System.Windows.Forms.NumericUpDown)
+        _roundingItemIdNumeric = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -360,43 +360,43 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetCreditRadio() As System.Windows.Forms.RadioButton
-        Return _creditRadio
+    Friend Function GetRoundingItemRadio() As System.Windows.Forms.RadioButton
+        Return _roundingItemRadio
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetCreditRadio(value As System.Windows.Forms.RadioButton)
+    Friend Sub SetRoundingItemRadio(value As System.Windows.Forms.RadioButton)
         ' The credit and debit radios share OnRoundingToggled. If both sit in the same container,
         ' switching between them raises CheckedChanged on each, so the handler runs twice per
         ' switch: once for the button that clears and once for the one that sets.
         Dim handler As New System.EventHandler(AddressOf OnRoundingToggled)
-        If _creditRadio IsNot Nothing Then
-            RemoveHandler _creditRadio.CheckedChanged, handler
+        If _roundingItemRadio IsNot Nothing Then
+            RemoveHandler _roundingItemRadio.CheckedChanged, handler
         End If
-        _creditRadio = value
-        If _creditRadio IsNot Nothing Then
-            AddHandler _creditRadio.CheckedChanged, handler
+        _roundingItemRadio = value
+        If _roundingItemRadio IsNot Nothing Then
+            AddHandler _roundingItemRadio.CheckedChanged, handler
         End If
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetDebitRadio() As System.Windows.Forms.RadioButton
-        Return _debitRadio
+    Friend Function GetNoRoundingItemRadio() As System.Windows.Forms.RadioButton
+        Return _noRoundingItemRadio
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetDebitRadio(value As System.Windows.Forms.RadioButton)
+    Friend Sub SetNoRoundingItemRadio(value As System.Windows.Forms.RadioButton)
         ' Must use the same handler as the credit radio so both sides of the choice reach
         ' OnRoundingToggled. Keep the two setters in step if the handler changes.
         Dim handler As New System.EventHandler(AddressOf OnRoundingToggled)
-        If _debitRadio IsNot Nothing Then
-            RemoveHandler _debitRadio.CheckedChanged, handler
+        If _noRoundingItemRadio IsNot Nothing Then
+            RemoveHandler _noRoundingItemRadio.CheckedChanged, handler
         End If
-        _debitRadio = value
-        If _debitRadio IsNot Nothing Then
-            AddHandler _debitRadio.CheckedChanged, handler
+        _noRoundingItemRadio = value
+        If _noRoundingItemRadio IsNot Nothing Then
+            AddHandler _noRoundingItemRadio.CheckedChanged, handler
         End If
     End Sub
 
@@ -412,14 +412,14 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetDebitPanel() As System.Windows.Forms.Panel
-        Return _debitPanel
+    Friend Function GetRoundingItemPanel() As System.Windows.Forms.Panel
+        Return _roundingItemPanel
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetDebitPanel(value As System.Windows.Forms.Panel)
-        _debitPanel = value
+    Friend Sub SetRoundingItemPanel(value As System.Windows.Forms.Panel)
+        _roundingItemPanel = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -445,14 +445,14 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetOptionsPanel() As System.Windows.Forms.Panel
-        Return _optionsPanel
+    Friend Function GetSalesPersonPanel() As System.Windows.Forms.Panel
+        Return _salesPersonPanel
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetOptionsPanel(value As System.Windows.Forms.Panel)
-        _optionsPanel = value
+    Friend Sub SetSalesPersonPanel(value As System.Windows.Forms.Panel)
+        _salesPersonPanel = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -478,89 +478,89 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetTestModeCheckBox() As System.Windows.Forms.CheckBox
-        Return _salesCheckBoxOne
+    Friend Function GetItemDescriptionForNameCheckBox() As System.Windows.Forms.CheckBox
+        Return _itemDescriptionForNameCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetTestModeCheckBox(value As System.Windows.Forms.CheckBox)
-        _salesCheckBoxOne = value
+    Friend Sub SetItemDescriptionForNameCheckBox(value As System.Windows.Forms.CheckBox)
+        _itemDescriptionForNameCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetExportCheckBox() As System.Windows.Forms.CheckBox
-        Return _exportCheckBox
+    Friend Function GetProxyCheckBox() As System.Windows.Forms.CheckBox
+        Return _proxyCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetExportCheckBox(value As System.Windows.Forms.CheckBox)
-        _exportCheckBox = value
+    Friend Sub SetProxyCheckBox(value As System.Windows.Forms.CheckBox)
+        _proxyCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetArchiveCheckBox() As System.Windows.Forms.CheckBox
-        Return _archiveCheckBox
+    Friend Function GetJobSyncItemNameCheckBox() As System.Windows.Forms.CheckBox
+        Return _jobSyncItemNameCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetArchiveCheckBox(value As System.Windows.Forms.CheckBox)
+    Friend Sub SetJobSyncItemNameCheckBox(value As System.Windows.Forms.CheckBox)
         ' Only this checkbox in the options group is wired to an event. The other option
         ' checkboxes are read without notification.
         Dim handler As New System.EventHandler(AddressOf OnJobCommentsToggled)
-        If _archiveCheckBox IsNot Nothing Then
-            RemoveHandler _archiveCheckBox.CheckedChanged, handler
+        If _jobSyncItemNameCheckBox IsNot Nothing Then
+            RemoveHandler _jobSyncItemNameCheckBox.CheckedChanged, handler
         End If
-        _archiveCheckBox = value
-        If _archiveCheckBox IsNot Nothing Then
-            AddHandler _archiveCheckBox.CheckedChanged, handler
+        _jobSyncItemNameCheckBox = value
+        If _jobSyncItemNameCheckBox IsNot Nothing Then
+            AddHandler _jobSyncItemNameCheckBox.CheckedChanged, handler
         End If
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetPrintCheckBox() As System.Windows.Forms.CheckBox
-        Return _printCheckBox
+    Friend Function GetMultiLocationSupportCheckBox() As System.Windows.Forms.CheckBox
+        Return _multiLocationSupportCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetPrintCheckBox(value As System.Windows.Forms.CheckBox)
-        _printCheckBox = value
+    Friend Sub SetMultiLocationSupportCheckBox(value As System.Windows.Forms.CheckBox)
+        _multiLocationSupportCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetEmailCheckBox() As System.Windows.Forms.CheckBox
-        Return _emailCheckBox
+    Friend Function GetItemDescriptionCheckBox() As System.Windows.Forms.CheckBox
+        Return _itemDescriptionCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetEmailCheckBox(value As System.Windows.Forms.CheckBox)
-        _emailCheckBox = value
+    Friend Sub SetItemDescriptionCheckBox(value As System.Windows.Forms.CheckBox)
+        _itemDescriptionCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetNotifyCheckBox() As System.Windows.Forms.CheckBox
-        Return _notifyCheckBox
+    Friend Function GetLessCommittedCheckBox() As System.Windows.Forms.CheckBox
+        Return _lessCommittedCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetNotifyCheckBox(value As System.Windows.Forms.CheckBox)
-        _notifyCheckBox = value
+    Friend Sub SetLessCommittedCheckBox(value As System.Windows.Forms.CheckBox)
+        _lessCommittedCheckBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetPaymentTypeComboBox() As System.Windows.Forms.ComboBox
-        Return _paymentTypeComboBox
+    Friend Function GetSaleItemSortComboBox() As System.Windows.Forms.ComboBox
+        Return _saleItemSortComboBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetPaymentTypeComboBox(value As System.Windows.Forms.ComboBox)
-        _paymentTypeComboBox = value
+    Friend Sub SetSaleItemSortComboBox(value As System.Windows.Forms.ComboBox)
+        _saleItemSortComboBox = value
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -586,21 +586,21 @@ Partial Public NotInheritable Class HostForm
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Function GetActiveCheckBox() As System.Windows.Forms.CheckBox
-        Return _activeCheckBox
+    Friend Function GetUploadInvoicesCheckBox() As System.Windows.Forms.CheckBox
+        Return _uploadInvoicesCheckBox
     End Function
 
     <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     <System.Diagnostics.DebuggerNonUserCode()>
-    Friend Sub SetActiveCheckBox(value As System.Windows.Forms.CheckBox)
+    Friend Sub SetUploadInvoicesCheckBox(value As System.Windows.Forms.CheckBox)
         ' Detach-then-attach as above, so only the current checkbox raises OnUploadDateToggled.
         Dim handler As New System.EventHandler(AddressOf OnUploadDateToggled)
-        If _activeCheckBox IsNot Nothing Then
-            RemoveHandler _activeCheckBox.CheckedChanged, handler
+        If _uploadInvoicesCheckBox IsNot Nothing Then
+            RemoveHandler _uploadInvoicesCheckBox.CheckedChanged, handler
         End If
-        _activeCheckBox = value
-        If _activeCheckBox IsNot Nothing Then
-            AddHandler _activeCheckBox.CheckedChanged, handler
+        _uploadInvoicesCheckBox = value
+        If _uploadInvoicesCheckBox IsNot Nothing Then
+            AddHandler _uploadInvoicesCheckBox.CheckedChanged, handler
         End If
     End Sub
 
@@ -630,28 +630,28 @@ Partial Public NotInheritable Class HostForm
             SetGeneralTab(value)
         End Set
     End Property
-    Friend Property ShowInactiveCheckBox As System.Windows.Forms.CheckBox
+    Friend Property SalesPersonCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetShowInactiveCheckBox()
+            Return GetSalesPersonCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetShowInactiveCheckBox(value)
+            SetSalesPersonCheckBox(value)
         End Set
     End Property
-    Friend Property EnableOnlineCheckBox As System.Windows.Forms.CheckBox
+    Friend Property TaxInclusiveCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetEnableOnlineCheckBox()
+            Return GetTaxInclusiveCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetEnableOnlineCheckBox(value)
+            SetTaxInclusiveCheckBox(value)
         End Set
     End Property
-    Friend Property BankAccountComboBox As System.Windows.Forms.ComboBox
+    Friend Property ExportedStatusComboBox As System.Windows.Forms.ComboBox
         Get
-            Return GetBankAccountComboBox()
+            Return GetExportedStatusComboBox()
         End Get
         Set(value As System.Windows.Forms.ComboBox)
-            SetBankAccountComboBox(value)
+            SetExportedStatusComboBox(value)
         End Set
     End Property
     Friend Property CustomerNameLabel As System.Windows.Forms.Label ' Get/SetBankAccountLabel
@@ -662,12 +662,12 @@ Partial Public NotInheritable Class HostForm
             SetBankAccountLabel(value)
         End Set
     End Property
-    Friend Property CardTypeComboBox As System.Windows.Forms.ComboBox
+    Friend Property FetchStatusComboBox As System.Windows.Forms.ComboBox
         Get
-            Return GetCardTypeComboBox()
+            Return GetFetchStatusComboBox()
         End Get
         Set(value As System.Windows.Forms.ComboBox)
-            SetCardTypeComboBox(value)
+            SetFetchStatusComboBox(value)
         End Set
     End Property
     Friend Property CardTypeLabel As System.Windows.Forms.Label
@@ -686,28 +686,28 @@ Partial Public NotInheritable Class HostForm
             SetReferenceLabel(value)
         End Set
     End Property
-    Friend Property ReferenceTextBox As System.Windows.Forms.TextBox
+    Friend Property EmailTextBox As System.Windows.Forms.TextBox
         Get
-            Return GetReferenceTextBox()
+            Return GetEmailTextBox()
         End Get
         Set(value As System.Windows.Forms.TextBox)
-            SetReferenceTextBox(value)
+            SetEmailTextBox(value)
         End Set
     End Property
-    Friend Property SurchargeCheckBox As System.Windows.Forms.CheckBox
+    Friend Property JobCommentsCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetSurchargeCheckBox()
+            Return GetJobCommentsCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetSurchargeCheckBox(value)
+            SetJobCommentsCheckBox(value)
         End Set
     End Property
-    Friend Property RoundingCheckBox As System.Windows.Forms.CheckBox
+    Friend Property JobItemCommentsCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetRoundingCheckBox()
+            Return GetJobItemCommentsCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetRoundingCheckBox(value)
+            SetJobItemCommentsCheckBox(value)
         End Set
     End Property
     Friend Property SurchargeLabel As System.Windows.Forms.Label
@@ -718,12 +718,12 @@ Partial Public NotInheritable Class HostForm
             SetSurchargeLabel(value)
         End Set
     End Property
-    Friend Property SurchargePanel As System.Windows.Forms.Panel
+    Friend Property ForceItemPanel As System.Windows.Forms.Panel
         Get
-            Return GetSurchargePanel()
+            Return GetForceItemPanel()
         End Get
         Set(value As System.Windows.Forms.Panel)
-            SetSurchargePanel(value)
+            SetForceItemPanel(value)
         End Set
     End Property
     Friend Property RateLabel As System.Windows.Forms.Label
@@ -750,28 +750,28 @@ Partial Public NotInheritable Class HostForm
             SetMaximumLabel(value)
         End Set
     End Property
-    Friend Property RateNumeric As System.Windows.Forms.NumericUpDown
+    Friend Property ForceItemPriceNumeric As System.Windows.Forms.NumericUpDown
         Get
-            Return GetRateNumeric()
+            Return GetForceItemPriceNumeric()
         End Get
         Set(value As System.Windows.Forms.NumericUpDown)
-            SetRateNumeric(value)
+            SetForceItemPriceNumeric(value)
         End Set
     End Property
-    Friend Property MinimumNumeric As System.Windows.Forms.NumericUpDown
+    Friend Property ForceItemQtyNumeric As System.Windows.Forms.NumericUpDown
         Get
-            Return GetMinimumNumeric()
+            Return GetForceItemQtyNumeric()
         End Get
         Set(value As System.Windows.Forms.NumericUpDown)
-            SetMinimumNumeric(value)
+            SetForceItemQtyNumeric(value)
         End Set
     End Property
-    Friend Property MaximumNumeric As System.Windows.Forms.NumericUpDown
+    Friend Property ForceItemIdNumeric As System.Windows.Forms.NumericUpDown
         Get
-            Return GetMaximumNumeric()
+            Return GetForceItemIdNumeric()
         End Get
         Set(value As System.Windows.Forms.NumericUpDown)
-            SetMaximumNumeric(value)
+            SetForceItemIdNumeric(value)
         End Set
     End Property
     Friend Property FeeLabel As System.Windows.Forms.Label
@@ -782,12 +782,12 @@ Partial Public NotInheritable Class HostForm
             SetFeeLabel(value)
         End Set
     End Property
-    Friend Property FeeCheckBox As System.Windows.Forms.CheckBox
+    Friend Property ForceItemCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetFeeCheckBox()
+            Return GetForceItemCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetFeeCheckBox(value)
+            SetForceItemCheckBox(value)
         End Set
     End Property
     Friend Property FeePanel As System.Windows.Forms.Panel
@@ -798,20 +798,20 @@ Partial Public NotInheritable Class HostForm
             SetFeePanel(value)
         End Set
     End Property
-    Friend Property FlatFeeRadio As System.Windows.Forms.RadioButton
+    Friend Property OrderInvoiceNumberRadio As System.Windows.Forms.RadioButton
         Get
-            Return GetFlatFeeRadio()
+            Return GetOrderInvoiceNumberRadio()
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            SetFlatFeeRadio(value)
+            SetOrderInvoiceNumberRadio(value)
         End Set
     End Property
-    Friend Property PercentFeeRadio As System.Windows.Forms.RadioButton
+    Friend Property AutoInvoiceNumberRadio As System.Windows.Forms.RadioButton
         Get
-            Return GetPercentFeeRadio()
+            Return GetAutoInvoiceNumberRadio()
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            SetPercentFeeRadio(value)
+            SetAutoInvoiceNumberRadio(value)
         End Set
     End Property
     Friend Property PercentLabel As System.Windows.Forms.Label
@@ -830,12 +830,12 @@ Partial Public NotInheritable Class HostForm
             SetPercentPanel(value)
         End Set
     End Property
-    Friend Property PercentNumeric As System.Windows.Forms.NumericUpDown
+    Friend Property RoundingItemIdNumeric As System.Windows.Forms.NumericUpDown
         Get
-            Return GetPercentNumeric()
+            Return GetRoundingItemIdNumeric()
         End Get
         Set(value As System.Windows.Forms.NumericUpDown)
-            SetPercentNumeric(value)
+            SetRoundingItemIdNumeric(value)
         End Set
     End Property
     Friend Property EstimateLabel As System.Windows.Forms.Label ' Get/SetCreditLabel
@@ -846,20 +846,20 @@ Partial Public NotInheritable Class HostForm
             SetCreditLabel(value)
         End Set
     End Property
-    Friend Property CreditRadio As System.Windows.Forms.RadioButton
+    Friend Property RoundingItemRadio As System.Windows.Forms.RadioButton
         Get
-            Return GetCreditRadio()
+            Return GetRoundingItemRadio()
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            SetCreditRadio(value)
+            SetRoundingItemRadio(value)
         End Set
     End Property
-    Friend Property DebitRadio As System.Windows.Forms.RadioButton
+    Friend Property NoRoundingItemRadio As System.Windows.Forms.RadioButton
         Get
-            Return GetDebitRadio()
+            Return GetNoRoundingItemRadio()
         End Get
         Set(value As System.Windows.Forms.RadioButton)
-            SetDebitRadio(value)
+            SetNoRoundingItemRadio(value)
         End Set
     End Property
     Friend Property DebitLabel As System.Windows.Forms.Label
@@ -870,12 +870,12 @@ Partial Public NotInheritable Class HostForm
             SetDebitLabel(value)
         End Set
     End Property
-    Friend Property DebitPanel As System.Windows.Forms.Panel
+    Friend Property RoundingItemPanel As System.Windows.Forms.Panel
         Get
-            Return GetDebitPanel()
+            Return GetRoundingItemPanel()
         End Get
         Set(value As System.Windows.Forms.Panel)
-            SetDebitPanel(value)
+            SetRoundingItemPanel(value)
         End Set
     End Property
     Friend Property LogoPictureBox As System.Windows.Forms.PictureBox
@@ -894,12 +894,12 @@ Partial Public NotInheritable Class HostForm
             SetHelpPictureBox(value)
         End Set
     End Property
-    Friend Property OptionsPanel As System.Windows.Forms.Panel
+    Friend Property SalesPersonPanel As System.Windows.Forms.Panel
         Get
-            Return GetOptionsPanel()
+            Return GetSalesPersonPanel()
         End Get
         Set(value As System.Windows.Forms.Panel)
-            SetOptionsPanel(value)
+            SetSalesPersonPanel(value)
         End Set
     End Property
     Friend Property ManualRadio As System.Windows.Forms.RadioButton
@@ -918,60 +918,60 @@ Partial Public NotInheritable Class HostForm
             SetAutomaticRadio(value)
         End Set
     End Property
-    Friend Property TestModeCheckBox As System.Windows.Forms.CheckBox
+    Friend Property ItemDescriptionForNameCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetTestModeCheckBox()
+            Return GetItemDescriptionForNameCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetTestModeCheckBox(value)
+            SetItemDescriptionForNameCheckBox(value)
         End Set
     End Property
-    Friend Property ExportCheckBox As System.Windows.Forms.CheckBox
+    Friend Property ProxyCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetExportCheckBox()
+            Return GetProxyCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetExportCheckBox(value)
+            SetProxyCheckBox(value)
         End Set
     End Property
-    Friend Property ArchiveCheckBox As System.Windows.Forms.CheckBox
+    Friend Property JobSyncItemNameCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetArchiveCheckBox()
+            Return GetJobSyncItemNameCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetArchiveCheckBox(value)
+            SetJobSyncItemNameCheckBox(value)
         End Set
     End Property
-    Friend Property PrintCheckBox As System.Windows.Forms.CheckBox
+    Friend Property MultiLocationSupportCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetPrintCheckBox()
+            Return GetMultiLocationSupportCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetPrintCheckBox(value)
+            SetMultiLocationSupportCheckBox(value)
         End Set
     End Property
-    Friend Property EmailCheckBox As System.Windows.Forms.CheckBox
+    Friend Property ItemDescriptionCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetEmailCheckBox()
+            Return GetItemDescriptionCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetEmailCheckBox(value)
+            SetItemDescriptionCheckBox(value)
         End Set
     End Property
-    Friend Property NotifyCheckBox As System.Windows.Forms.CheckBox
+    Friend Property LessCommittedCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetNotifyCheckBox()
+            Return GetLessCommittedCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetNotifyCheckBox(value)
+            SetLessCommittedCheckBox(value)
         End Set
     End Property
-    Friend Property PaymentTypeComboBox As System.Windows.Forms.ComboBox
+    Friend Property SaleItemSortComboBox As System.Windows.Forms.ComboBox
         Get
-            Return GetPaymentTypeComboBox()
+            Return GetSaleItemSortComboBox()
         End Get
         Set(value As System.Windows.Forms.ComboBox)
-            SetPaymentTypeComboBox(value)
+            SetSaleItemSortComboBox(value)
         End Set
     End Property
     Friend Property CustomerFieldLabel As System.Windows.Forms.Label ' Get/SetAccountLabel
@@ -990,24 +990,14 @@ Partial Public NotInheritable Class HostForm
             SetStartDatePicker(value)
         End Set
     End Property
-    Friend Property ActiveCheckBox As System.Windows.Forms.CheckBox
+    Friend Property UploadInvoicesCheckBox As System.Windows.Forms.CheckBox
         Get
-            Return GetActiveCheckBox()
+            Return GetUploadInvoicesCheckBox()
         End Get
         Set(value As System.Windows.Forms.CheckBox)
-            SetActiveCheckBox(value)
+            SetUploadInvoicesCheckBox(value)
         End Set
     End Property
-    ' Accessor names the settings code uses for three of these controls.
-    Friend Function GetEmailTextBox() As System.Windows.Forms.TextBox
-        Return GetReferenceTextBox()
-    End Function
-    Friend Function GetItemDescriptionCheckBox() As System.Windows.Forms.CheckBox
-        Return GetEmailCheckBox()
-    End Function
-    Friend Function GetInvoiceSalesPersonRadio() As System.Windows.Forms.RadioButton
-        Return GetAutomaticRadio()
-    End Function
 
     ''' <summary>
     ''' Fills the payment-account list from the open company file, then selects either the saved
