@@ -124,13 +124,13 @@ Public NotInheritable Partial Class HostForm
         GetRadioButton9().Checked = False
         GetRadioButton8().Checked = False
         GetRadioButton7().Checked = False
-        If AppSettingsAccess.GetSettings().CreditHold = 0 Then
+        If AppSettingsAccess.GetSettings().CreditHold = CreditHold.Disable Then
             GetRadioButton9().Checked = True
         End If
-        If AppSettingsAccess.GetSettings().CreditHold = 1 Then
+        If AppSettingsAccess.GetSettings().CreditHold = CreditHold.Enable Then
             GetRadioButton8().Checked = True
         End If
-        If AppSettingsAccess.GetSettings().CreditHold = 2 Then
+        If AppSettingsAccess.GetSettings().CreditHold = CreditHold.EnableStop Then
             GetRadioButton7().Checked = True
         End If
 

@@ -116,9 +116,9 @@ Partial Public NotInheritable Class HostForm
         AppSettingsAccess.GetSettings().AppendJobItemComments = GetJobItemCommentsCheckBox().Checked
         AppSettingsAccess.GetSettings().UseJobSyncItemNameInSale = GetJobSyncItemNameCheckBox().Checked
 
-        If GetRadioButton9().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = 0
-        If GetRadioButton8().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = 1
-        If GetRadioButton7().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = 2
+        If GetRadioButton9().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = CreditHold.Disable
+        If GetRadioButton8().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = CreditHold.Enable
+        If GetRadioButton7().Checked = True Then AppSettingsAccess.GetSettings().CreditHold = CreditHold.EnableStop
 
         AppSettingsAccess.GetSettings().TaxInclusive = GetTaxInclusiveCheckBox().Checked
         AppSettingsAccess.GetSettings().MYOBSalesPerson = GetSalesPersonCheckBox().Checked

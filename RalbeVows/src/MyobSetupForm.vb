@@ -305,13 +305,13 @@ Public NotInheritable Class MyobSetupForm
 
                 ' The codes are RadioButton5 = 0, RadioButton7 = 1 and RadioButton6 = 2.
                 If (RadioButton5.Checked = True) Then
-                    AppSettingsAccess.GetSettings().CreditHold = 0
+                    AppSettingsAccess.GetSettings().CreditHold = CreditHold.Disable
                 End If
                 If (RadioButton7.Checked = True) Then
-                    AppSettingsAccess.GetSettings().CreditHold = 1
+                    AppSettingsAccess.GetSettings().CreditHold = CreditHold.Enable
                 End If
                 If (RadioButton6.Checked = True) Then
-                    AppSettingsAccess.GetSettings().CreditHold = 2
+                    AppSettingsAccess.GetSettings().CreditHold = CreditHold.EnableStop
                 End If
 
                 If (RadioButton9.Checked = True) Then
