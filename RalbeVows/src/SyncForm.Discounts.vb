@@ -73,11 +73,11 @@ siguiente:
                     .Status = False
                     .Discount_Type = RalbeVo.ws.Discount_Type.ByPriceChange
                     .Customer_Discount_Group = discount.Remote_Code
-                    Dim water As Double = dr.Item(StringDecoder.ResolveString(-86046990))
+                    Dim discountValue As Double = dr.Item(StringDecoder.ResolveString(-86046990))
                     If dr.Item(StringDecoder.ResolveString(-86047001)) = StringDecoder.ResolveString(-86044484) Then
-                        water = ExcludeTax(water, taxCode.Percentage)
+                        discountValue = ExcludeTax(discountValue, taxCode.Percentage)
                     End If
-                    .Discount_Value = Decimal.Round(CDec(water), 2, MidpointRounding.AwayFromZero)
+                    .Discount_Value = Decimal.Round(CDec(discountValue), 2, MidpointRounding.AwayFromZero)
 
                     If dr.Item(StringDecoder.ResolveString(-86047072)) > 1 Then 'break
                         .Quantity = dr.Item(StringDecoder.ResolveString(-86047084)) + 1

@@ -23,8 +23,7 @@ Partial Public NotInheritable Class SyncForm
         TrayIcon.Visible = False
         StatusLabel.Text = String.Empty
         HintLabel.Text = My.Resources.TRD0101
-        Dim aCurrentProxyStatus As Boolean = IsOnline()
-        If aCurrentProxyStatus = False Then
+        If IsOnline() = False Then
             _startupState = StartupState.ConnectionError
             _closeAfterError = True
             Exit Sub
