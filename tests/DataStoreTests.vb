@@ -21,7 +21,7 @@ Public Class DataStoreTests
     <Fact>
     Public Sub SyncRunConnectsAndReadsTheCompanyFile()
         Assert.True(AppHelpers.Session.TryConnect(AppSettingsAccess.GetSettings().MYOB_Version, AppSettingsAccess.GetSettings().MYOB_Protocol, True))
-        Assert.Equal("Cash Sale", AppHelpers.Session.GetDetailSeven())
+        Assert.Equal("Cash Sale", AppHelpers.Session.GetDefaultCardName())
         Using Command As OdbcCommand = AppHelpers.Session.GetDbConnection().CreateCommand()
             Command.CommandText = "Select NAME From Customer Where CARDID = 101"
             Assert.Equal("Harbour Plumbing", Command.ExecuteScalar())

@@ -60,35 +60,35 @@ Public NotInheritable Class OdbcDataStore
         Return mstrFileVersion
     End Function
 
-    Public Function GetDetailOne() As String
+    Public Function GetClientVersion() As String
         Return mstrClientVersion
     End Function
 
-    Public Function GetDetailTwo() As String
+    Public Function GetServerVersion() As String
         Return mstrServerVersion
     End Function
 
-    Public Function GetDetailThree() As String
+    Public Function GetVATCode() As String
         Return mstrVATCode
     End Function
 
-    Public Function GetDetailFour() As String
+    Public Function GetFreightCode() As String
         Return mstrFreightCode
     End Function
 
-    Public Function GetDetailFive() As String
+    Public Function GetDefaultAccountCode() As String
         Return mstrDefaultAccountCode
     End Function
 
-    Public Function GetDetailSix() As String
+    Public Function GetDefaultTDCode() As String
         Return mstrDefaultTDCode
     End Function
 
-    Public Function GetDetailSeven() As String
+    Public Function GetDefaultCardName() As String
         Return mstrDefaultCardName
     End Function
 
-    Public Function GetDetailEight() As String
+    Public Function GetServerName() As String
         Return mstrServerName
     End Function
 
