@@ -84,9 +84,8 @@ Public NotInheritable Class ReceiptRecord
         End Try
         cmd.Dispose()
 
-        ' The ID lookup matches on Period and Amount and runs on the shared data connection, not
-        ' on the connection passed to the constructor.
-        cmd = AppHelpers.Session.GetDbConnection().CreateCommand()
+        ' The ID lookup matches on Period and Amount and runs on the connection the insert used.
+        cmd = Connection.CreateCommand()
         cmd.CommandText = StringDecoder.ResolveString(-86043794) & Period & StringDecoder.ResolveString(-86044007) & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & StringDecoder.ResolveString(-86043915)
         RecordId = 0
         Dim reader As Odbc.OdbcDataReader = cmd.ExecuteReader()
